@@ -1,0 +1,16 @@
+Imports ACELibrary.Production
+Imports WelreRix.Base
+
+Namespace Production
+''' <summary>
+''' All behaviour is inherited. Only the business object type is set.
+''' </summary>
+Public Class ProductionProcess
+    Inherits BaseIntegrationObject
+
+    Public Sub New()
+        MyBase.BusinessObjectType = GetType(ACELibrary.Production.ProductionProcess)
+    End Sub
+
+End Class
+End Namespace
