@@ -43,24 +43,24 @@ Public Class cls3rdPartyInterface
         If objNotificationEventType = NotificationEventType.Delete Then
             bProcess = True
             Select Case objSystemObject
-                Case SystemObject.Invoice
+                Case SystemObject.SalesInvoice
                     eObjectDataType = clsIntegration.ObjectDataType.SalesInvoice
-                Case SystemObject.PurchasePeriod
+                Case SystemObject.PurchaseOrder
                     eObjectDataType = clsIntegration.ObjectDataType.PurchaseOrder
-                Case SystemObject.PurchasePeriodItem
+                Case SystemObject.PurchaseOrderReceipt
                     eObjectDataType = clsIntegration.ObjectDataType.PurchaseOrderReceipt
             End Select
         Else
             Select Case objSystemObject
-                Case SystemObject.Invoice
+                Case SystemObject.SalesInvoice
                     eObjectDataType = clsIntegration.ObjectDataType.SalesInvoice
                     ' Only status 2 is queued. Any other status returns False with no message,
                     ' and the caller marks that message processed.
                     If iStatusID = 2 Then bProcess = True
-                Case SystemObject.PurchasePeriod
+                Case SystemObject.PurchaseOrder
                     eObjectDataType = clsIntegration.ObjectDataType.PurchaseOrder
                     If iStatusID = 2 Then bProcess = True
-                Case SystemObject.PurchasePeriodItem
+                Case SystemObject.PurchaseOrderReceipt
                     Dim objXmlNode1 As XmlNode = xmlObjectData.DocumentElement.SelectSingleNode("//Complete")
                     eObjectDataType = clsIntegration.ObjectDataType.PurchaseOrderReceipt
                     ' A receipt is queued only when Complete is exactly "1".

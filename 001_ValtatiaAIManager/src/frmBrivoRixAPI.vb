@@ -350,7 +350,7 @@ Public Class frmBrivoRixAPI
                 If blnContainsNewRecord = True Then
                     Dim xmlCustomerObject As New XmlDocument
                     xmlCustomerObject.LoadXml(strBrivoRixCustomerNewData)
-                    objBrivoRix.ActionSystemObject("Customer", xmlCustomerObject, NotificationEventType.Create, 0)
+                    objBrivoRix.ActionSystemObject("Customer", xmlCustomerObject, NotificationEventType.Insert, 0)
                 End If
 
                 Me.bgwDownloadlCustomers.ReportProgress(50, "Updating existing Customers in BrivoRix. Please wait...")
@@ -528,7 +528,7 @@ Public Class frmBrivoRixAPI
                 If blnContainsNewRecord = True Then
                     Dim xmlSupplierObject As New XmlDocument
                     xmlSupplierObject.LoadXml(strBrivoRixSupplierNewData)
-                    objBrivoRix.ActionSystemObject("Supplier", xmlSupplierObject, NotificationEventType.Create, 0)
+                    objBrivoRix.ActionSystemObject("Supplier", xmlSupplierObject, NotificationEventType.Insert, 0)
                 End If
 
                 Me.bgwDownloadSuppliers.ReportProgress(0, "Updating existing Suppliers  in BrivoRix. Please wait...")
