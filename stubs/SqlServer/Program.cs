@@ -5,6 +5,8 @@ namespace SqlServerStandIn;
 
 static class Program
 {
+    public static readonly bool Trace = Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") == "1";
+
     static int Main(string[] args)
     {
         if (args.Length < 2 || !int.TryParse(args[0], out var port))

@@ -66,7 +66,7 @@ sealed class Broker
 
     public void Subscribe(string database, IEnumerable<string> tables, string key, string options)
     {
-        var service = System.Text.RegularExpressions.Regex.Match(options ?? "", @"service=([^;]+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups[1].Value.Trim();
+        var service = System.Text.RegularExpressions.Regex.Match(options ?? "", @"service=""?([^;""]+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups[1].Value.Trim();
         lock (this) _subs.Add(new Subscription(database, new HashSet<string>(tables, StringComparer.OrdinalIgnoreCase), key, service, ++_nextId));
     }
 

@@ -142,7 +142,7 @@ sealed class Session
             int hstart = r.Pos;
             int len = r.Int();
             int type = r.UShort();
-            if (type == 1) { _notifyKey = r.UsVarChar(); _notifyOptions = r.UsVarChar(); }
+            if (type == 1) { _notifyKey = r.Unicode(r.UShort() / 2); _notifyOptions = r.Unicode(r.UShort() / 2); }
             r.Pos = hstart + len;
         }
         r.Pos = start + total;
@@ -357,6 +357,7 @@ sealed class Session
     void Execute(string text, Dictionary<string, Param> ps, TdsWriter w, bool rpc)
     {
         byte doneToken = rpc ? (byte)0xFF : (byte)0xFD;
+        if (Program.Trace) Console.WriteLine($"[{_db?.Name}] {(rpc ? "rpc" : "batch")}{(_notifyKey != null ? " notify=" + _notifyKey + " " + _notifyOptions : "")}: {text}");
         try
         {
             if (Broker(text, ps, w, doneToken)) { }
