@@ -199,7 +199,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSet() As clsDsCustomers
+    Friend Shared Function GetDataSet() As clsDsCustomers
         ' Loads every customer row into the typed data set, with no filter.
         Try
             Dim strSQL As String
@@ -231,7 +231,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String) As clsDsCustomers
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String) As clsDsCustomers
         ' Every customer row, ordered by strOrderBy.
         Try
             Dim strSQL As String
@@ -261,7 +261,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSet(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
+    Friend Shared Function GetDataSet(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
         ' Exact matches only. Unlike the Like methods, string parameters are also compared with =.
         Try
             Dim strSQL As String
@@ -303,7 +303,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
         ' Same exact-match filtering as GetDataSet with parameters, then ORDER BY strOrderBy.
         Try
             Dim strSQL As String
@@ -347,7 +347,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetLike(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
+    Friend Shared Function GetDataSetLike(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
         ' Data set counterpart of GetDataTableLike, with the same LIKE and = rules.
         Try
             Dim strSQL As String
@@ -391,7 +391,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetLikeSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
+    Friend Shared Function GetDataSetLikeSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
         ' Data set counterpart of GetDataTableLikeSort. Filtering happens first and the sort check
         ' comes after the WHERE clause.
         Try
@@ -438,7 +438,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSet(ByVal guidID As Guid) As clsDsCustomers
+    Friend Shared Function GetDataSet(ByVal guidID As Guid) As clsDsCustomers
         ' ID lookup into a data set. An unknown ID leaves the Customers table empty.
         Try
             Dim strSQL As String
@@ -468,7 +468,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal guidID As Guid) As clsDsCustomers
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal guidID As Guid) As clsDsCustomers
         ' ID lookup into a data set, sorted by strOrderBy.
         Try
             Dim strSQL As String
@@ -505,7 +505,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' GetRecord only returns ONE record
     ''' </summary>
-    Friend Overloads Shared Function GetRecord(ByVal guidID As Guid) As clsDsCustomers
+    Friend Shared Function GetRecord(ByVal guidID As Guid) As clsDsCustomers
         Try
             Dim strSQL As String
             strSQL = "SELECT [ID], [CustomerNumber], [CompanyName], [FirstName], [LastName], [IsIndividual], " & _
@@ -535,7 +535,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetRecord(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
+    Friend Shared Function GetRecord(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
         ' Exact-match filtering returned as a data set. Every matching row is filled, not just
         ' one.
         Try
@@ -575,7 +575,7 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' <summary>
     ''' Retrieves database records from table "Customers" and fills a strongly typed DataSet object
     ''' </summary>
-    Friend Overloads Shared Function GetRecordLike(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
+    Friend Shared Function GetRecordLike(ByVal ParamArray aspParams As SqlParameter()) As clsDsCustomers
         ' Pattern-matching filter returned as a data set. Every matching row is filled, not just
         ' one.
         Try

@@ -15,7 +15,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed DataTable containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed DataTable containing the requested data</returns>
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDtInterfaceMappings
 
         ' Parameter-name checks and query failures are all reported through the catches below.
@@ -85,7 +85,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed DataTable containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed DataTable containing the requested data</returns>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDtInterfaceMappings
 
         Try
@@ -153,7 +153,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed DataTable containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed DataTable containing the requested data</returns>
-    Friend Overloads Shared Function GetDataTableLike(ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataTableLike(ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDtInterfaceMappings
 
         Try
@@ -213,7 +213,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed DataTable containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed DataTable containing the requested data</returns>
-    Friend Overloads Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDtInterfaceMappings
 
         Try
@@ -278,7 +278,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' </summary>
     ''' <returns>A strongly-typed DataTable containing the requested data</returns>
     ''' <remarks>This overload will return all fields with the record identified by the method parameter</remarks>
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDtInterfaceMappings
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDtInterfaceMappings
 
         Try
 
@@ -317,7 +317,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' </summary>
     ''' <returns>A strongly-typed DataTable containing the requested data</returns>
     ''' <remarks>This overload will return all fields with the record identified by the method parameter</remarks>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDtInterfaceMappings
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDtInterfaceMappings
 
         Try
 
@@ -363,7 +363,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
     ''' <remarks>This overload will return all records within the target table</remarks>
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection) As clsDsInterfaceMappings
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection) As clsDsInterfaceMappings
 
         Try
 
@@ -401,7 +401,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
     ''' <remarks>This overload will return all records within the target table</remarks>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection) As clsDsInterfaceMappings
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection) As clsDsInterfaceMappings
 
         Try
 
@@ -440,7 +440,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed Dataset containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDsInterfaceMappings
 
         Try
@@ -494,7 +494,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed Dataset containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDsInterfaceMappings
 
         Try
@@ -552,7 +552,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed Dataset containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
-    Friend Overloads Shared Function GetDataSetLike(ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataSetLike(ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDsInterfaceMappings
 
         Try
@@ -610,7 +610,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Return a strongly-typed Dataset containing the requested data
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
-    Friend Overloads Shared Function GetDataSetLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetDataSetLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDsInterfaceMappings
 
         Try
@@ -675,7 +675,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
     ''' <remarks>This overload will return all fields with the record identified by the method parameter</remarks>
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDsInterfaceMappings
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDsInterfaceMappings
 
         Try
 
@@ -711,7 +711,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' </summary>
     ''' <returns>A strongly-typed Dataset containing the requested data</returns>
     ''' <remarks>This overload will return all fields with the record identified by the method parameter</remarks>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDsInterfaceMappings
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDsInterfaceMappings
 
         Try
 
@@ -754,7 +754,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Returns the same result as GetDataSet for a single ID. When no row has that ID, the
     ''' dataset's table is empty.
     ''' </summary>
-    Friend Overloads Shared Function GetRecord(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDsInterfaceMappings
+    Friend Shared Function GetRecord(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid) As clsDsInterfaceMappings
 
         Try
 
@@ -789,7 +789,7 @@ Partial Friend NotInheritable Class clsDbInterfaceMappings
     ''' Despite the name, this overload returns every row that matches all filters, so the result
     ''' can hold more than one record. With no parameters it returns the whole table.
     ''' </summary>
-    Friend Overloads Shared Function GetRecord(ByVal scConnection As SqlConnection, _
+    Friend Shared Function GetRecord(ByVal scConnection As SqlConnection, _
     ByVal ParamArray aspParams() As SqlParameter) As clsDsInterfaceMappings
 
         Try

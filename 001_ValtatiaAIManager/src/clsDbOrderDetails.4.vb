@@ -9,22 +9,6 @@ Imports System.Text.RegularExpressions
 Partial Friend NotInheritable Class clsDbOrderDetails
 
 
-	''' <summary>
-	''' Checks a caller-supplied sort expression before it is spliced into the SQL text. Only
-	''' letters, digits, underscore, whitespace, square brackets, commas and dots pass, so "[Qty]
-	''' DESC, [ItemName]" is accepted and anything with quotes, semicolons, parentheses or hyphens
-	''' is rejected.
-	''' </summary>
-	Private Shared Function CheckOrderBy(strOrderBy As String) As String
-		' Nothing and the empty string both pass this test and come back unchanged. Callers must
-		' still send a non-empty expression, because every caller appends the result straight
-		' after "ORDER BY ".
-		If strOrderBy IsNot Nothing AndAlso Not Regex.IsMatch(strOrderBy, "^[\w\s\[\],.]*$") Then
-			Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
-		End If
-		Return strOrderBy
-	End Function
-
 #Region "GetDataTable GetDataTableSort"
 
 	''' <summary>

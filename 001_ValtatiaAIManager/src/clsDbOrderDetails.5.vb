@@ -10,7 +10,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	'   Create Database Methods - Returning a DataSet Object
 	' =========================================================
 
-	Friend Overloads Shared Function GetRecordLike(ByVal scConnection As SqlConnection, ByVal ParamArray aspParams() As SqlParameter) As clsDsOrderDetails
+	Friend Shared Function GetRecordLike(ByVal scConnection As SqlConnection, ByVal ParamArray aspParams() As SqlParameter) As clsDsOrderDetails
 		Try
 			' Build the 'WHERE' clause wild card variables list
             Dim lstWhere As New List(Of String)
@@ -81,7 +81,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
     ''' BY, SQL Server does not define which row comes first, so repeated calls can return different
     ''' rows.
     ''' </summary>
-    Friend Overloads Shared Function GetDataRow(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDbOrderDetails.clsDrOrderDetails
+    Friend Shared Function GetDataRow(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDbOrderDetails.clsDrOrderDetails
         GetDataRow = Nothing
 		Try
 			' Build SQL Select Statement
@@ -114,7 +114,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
     ''' Every parameter is matched with "=" whatever its type, so strings compare exactly and % is
     ''' taken literally. Returns only the first matching row, or Nothing when none match.
     ''' </summary>
-    Friend Overloads Shared Function GetDataRow(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDrOrderDetails
+    Friend Shared Function GetDataRow(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDrOrderDetails
         GetDataRow = Nothing
 		Try
             'build  Where clause
@@ -159,7 +159,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
     ''' Same matching rules as GetRecordLike, but only the first match is returned, or Nothing when
     ''' there is none. With no ORDER BY, which of several matching rows comes back is not defined.
     ''' </summary>
-    Friend Overloads Shared Function GetDataRowLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDrOrderDetails
+    Friend Shared Function GetDataRowLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDrOrderDetails
         GetDataRowLike = Nothing
         Try
             'build  Where clause
@@ -207,7 +207,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
     ''' <summary>
     ''' AddWithValue sends the Guid as uniqueidentifier. Returns Nothing when no row has this ID.
     ''' </summary>
-    Friend Overloads Shared Function GetDataRow(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As Guid) As clsDbOrderDetails.clsDrOrderDetails
+    Friend Shared Function GetDataRow(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As Guid) As clsDbOrderDetails.clsDrOrderDetails
         GetDataRow = Nothing
 		Try
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -239,7 +239,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	'   Create Database Methods - Returning a DataTable Object
 	' =========================================================
 
-	Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDbOrderDetails.clsDtOrderDetails
 		Try
 			' Build SQL Select Statement
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -263,7 +263,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	''' The sort text is concatenated into the SQL because ORDER BY cannot take a column name as a
 	''' parameter, so it goes through CheckedOrderBy first.
 	''' </summary>
-	Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDbOrderDetails.clsDtOrderDetails
 		Try
 			' Build SQL Select Statement
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -287,7 +287,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	''' Equality only, so a parameter set to DBNull.Value produces "= NULL" and returns an empty
 	''' table rather than the rows where that column is null.
 	''' </summary>
-	Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
 		Try
 			'build  Where clause
 			Dim strWhere As String
@@ -322,7 +322,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 		End Try
 	End Function
 
-	Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
 		Try
 			Dim strWhere As String
 			Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -362,7 +362,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	''' Strings use LIKE and every other type "=". All matches come back as a table, which is empty
 	''' rather than Nothing when nothing matches.
 	''' </summary>
-	Friend Overloads Shared Function GetDataTableLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTableLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
 		Try
             Dim strWhere As String
 			Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -404,7 +404,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	''' The filter is built first and the sort appended last; the sort text passes CheckedOrderBy
 	''' before reaching the SQL.
 	''' </summary>
-	Friend Overloads Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDbOrderDetails.clsDtOrderDetails
 		Try
             Dim strWhere As String
 			Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -446,7 +446,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	''' Returns a table holding the rows whose ID equals guidID; an unknown ID gives an empty table,
 	''' not Nothing.
 	''' </summary>
-	Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As Guid) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As Guid) As clsDbOrderDetails.clsDtOrderDetails
 		Try
 			' Build SQL Statement
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -468,7 +468,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 		End Try
 	End Function
 
-	Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As Guid) As clsDbOrderDetails.clsDtOrderDetails
+	Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As Guid) As clsDbOrderDetails.clsDtOrderDetails
 		Try
 			' Build SQL Statement
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -494,7 +494,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	'   Create Database Methods - Returning a DataSet Object
 	' =========================================================
 
-	Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsOrderDetails
+	Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsOrderDetails
 		Try
 			' Build SQL Select Statement
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -514,7 +514,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 		End Try
 	End Function
 
-	Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsOrderDetails
+	Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsOrderDetails
 		Try
 			' Build SQL Select Statement
             Dim strSQL As String = "SELECT [ID], [OrderID], [OrderNumber], [ItemID], [ItemNumber], [ItemName], [Qty], [DateCreated] " & _
@@ -537,7 +537,7 @@ Partial Friend NotInheritable Class clsDbOrderDetails
 	''' <summary>
 	''' Every parameter is matched with "="; the rows land in the data set's OrderDetails table.
 	''' </summary>
-	Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsOrderDetails
+	Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsOrderDetails
 		Try
 			'build  Where clause
 			Dim strWhere As String

@@ -6,7 +6,7 @@ Partial Friend NotInheritable Class clsDbOrders
 
 #Region " Update "
 
-    Friend Shared Overloads Sub Update(ByVal guidID As Guid, ByVal ParamArray aspParams() As SqlClient.SqlParameter)
+    Friend Shared Sub Update(ByVal guidID As Guid, ByVal ParamArray aspParams() As SqlClient.SqlParameter)
         Dim strUpdate As String
         Dim lstParams As New List(Of String)
         Try
@@ -58,7 +58,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' has a pending local transaction, SqlClient refuses a command that is not given it, so use
     ''' the overload that takes the transaction.
     ''' </summary>
-    Friend Shared Overloads Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid, ByVal guidCustomerID As Guid?, ByVal strOrderNumber As String, ByVal strCustomerNumber As String, ByVal strCustomerName As String, ByVal strReference As String, ByVal strComment As String, ByVal blnIsUploaded As Boolean?, ByVal dtDateCreated As Date?, ByVal dtDateUploaded As Date?)
+    Friend Shared Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid, ByVal guidCustomerID As Guid?, ByVal strOrderNumber As String, ByVal strCustomerNumber As String, ByVal strCustomerName As String, ByVal strReference As String, ByVal strComment As String, ByVal blnIsUploaded As Boolean?, ByVal dtDateCreated As Date?, ByVal dtDateUploaded As Date?)
         Dim strUpdate As String
         Try
             ' Format the SQL statement 
@@ -139,7 +139,7 @@ Partial Friend NotInheritable Class clsDbOrders
         End Try
     End Sub
 
-    Friend Shared Overloads Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid, ByVal ParamArray aspParams() As SqlClient.SqlParameter)
+    Friend Shared Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid, ByVal ParamArray aspParams() As SqlClient.SqlParameter)
         Dim strUpdate As String
         Dim lstParams As New List(Of String)
         Try
@@ -174,7 +174,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' Same full overwrite as above, but the command joins the caller's transaction, so the change
     ''' is undone if that transaction rolls back. The transaction must belong to scConnection.
     ''' </summary>
-    Friend Shared Overloads Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal stTransaction As SqlClient.SqlTransaction, ByVal guidID As Guid, ByVal guidCustomerID As Guid?, ByVal strOrderNumber As String, ByVal strCustomerNumber As String, ByVal strCustomerName As String, ByVal strReference As String, ByVal strComment As String, ByVal blnIsUploaded As Boolean?, ByVal dtDateCreated As Date?, ByVal dtDateUploaded As Date?)
+    Friend Shared Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal stTransaction As SqlClient.SqlTransaction, ByVal guidID As Guid, ByVal guidCustomerID As Guid?, ByVal strOrderNumber As String, ByVal strCustomerNumber As String, ByVal strCustomerName As String, ByVal strReference As String, ByVal strComment As String, ByVal blnIsUploaded As Boolean?, ByVal dtDateCreated As Date?, ByVal dtDateUploaded As Date?)
         Dim strUpdate As String
         Try
             ' Format the SQL statement 
@@ -249,7 +249,7 @@ Partial Friend NotInheritable Class clsDbOrders
         End Try
     End Sub
 
-    Friend Shared Overloads Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal stTransaction As SqlClient.SqlTransaction, ByVal guidID As Guid, ByVal ParamArray aspParams() As SqlClient.SqlParameter)
+    Friend Shared Sub Update(ByVal scConnection As SqlClient.SqlConnection, ByVal stTransaction As SqlClient.SqlTransaction, ByVal guidID As Guid, ByVal ParamArray aspParams() As SqlClient.SqlParameter)
         Dim strUpdate As String
         Dim lstParams As New List(Of String)
         Try
@@ -648,18 +648,6 @@ Partial Friend NotInheritable Class clsDbOrders
         End Try
         Return dtReturn
     End Function
-
-    ''' <summary>
-    ''' \w admits letters, digits and underscores, so "[DateCreated] DESC, OrderNumber" passes,
-    ''' while text with a semicolon, quote, parenthesis or dash is rejected. Function calls and
-    ''' expressions therefore cannot be used for sorting.
-    ''' </summary>
-    Private Shared Sub CheckOrderBy(ByVal strOrderBy As String)
-        ' Only letters, digits, underscores, brackets, dots, commas and spaces are allowed
-        If strOrderBy IsNot Nothing AndAlso Not Regex.IsMatch(strOrderBy, "^[\w\[\]\.\s,]*$") Then
-            Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
-        End If
-    End Sub
 
 #End Region
 

@@ -7,7 +7,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
-    Friend Overloads Shared Function GetDataRow(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrOrders
+    Friend Shared Function GetDataRow(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrOrders
 
         ' Stays Nothing when no row matches, so callers must test for Nothing before use.
         Dim drData As clsDrOrders = Nothing
@@ -92,7 +92,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
-    Friend Overloads Shared Function GetDataRowLike(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrOrders
+    Friend Shared Function GetDataRowLike(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrOrders
 
         ' Works like GetDataRow except that String values are matched with LIKE; returns Nothing
         ' when no row matches and keeps only the first row otherwise.
@@ -166,7 +166,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="guidID">The ID of the record to be selected.</param>
-    Friend Overloads Shared Function GetDataRow(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid) As clsDrOrders
+    Friend Shared Function GetDataRow(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid) As clsDrOrders
 
         ' Looks up an order by [ID] and returns Nothing when no row has that ID.
         Dim drData As clsDrOrders = Nothing
@@ -217,7 +217,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' Gets a data table of type clsDtOrders from the database.
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlClient.SqlConnection) As clsDtOrders
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlClient.SqlConnection) As clsDtOrders
 
         ' Reads every row of [Orders]; with no ORDER BY the row order is not guaranteed. On
         ' failure the new table is not returned, because the error is always rethrown wrapped.
@@ -258,7 +258,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="strOrderBy">An SQL ORDER BY clause to determine the sort order.</param>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection) As clsDtOrders
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection) As clsDtOrders
 
         ' strOrderBy goes into the SQL text as given, not as a parameter, so it must be a valid
         ' ORDER BY list for [Orders], for example "[DateCreated] DESC, [OrderNumber]". An empty
@@ -302,7 +302,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
 
         ' Applies the same equality filters as GetDataRow but returns every matching row; when
         ' none match, the result is an empty table rather than Nothing.
@@ -363,7 +363,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
     ''' <param name="strOrderBy">An SQL ORDER BY clause to determine the sort order.</param>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
 
         ' Filters with "=" conditions and then sorts; an empty parameter array sorts the whole
         ' table.
@@ -429,7 +429,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
-    Friend Overloads Shared Function GetDataTableLike(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
+    Friend Shared Function GetDataTableLike(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
 
         ' Applies LIKE to String values and "=" to all others, returning every match as a table,
         ' empty when none match.
@@ -496,7 +496,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
     ''' <param name="strOrderBy">An SQL ORDER BY clause to determine the sort order.</param>
-    Friend Overloads Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
+    Friend Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtOrders
 
         ' LIKE filtering followed by sorting; the ORDER BY text is appended after the conditions.
         Try
@@ -563,7 +563,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="guidID">The ID of the record to be selected.</param>
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid) As clsDtOrders
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid) As clsDtOrders
 
         ' Returns the rows whose [ID] equals guidID, or an empty table when none match.
         Try
@@ -608,7 +608,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="guidID">The ID of the record to be selected.</param>
     ''' <param name="strOrderBy">An SQL ORDER BY clause to determine the sort order.</param>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid) As clsDtOrders
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal guidID As Guid) As clsDtOrders
 
         ' The ORDER BY text follows the fixed "WHERE [ID] = @ID" clause; strOrderBy is inserted
         ' verbatim, so an empty value makes the statement invalid.
@@ -653,7 +653,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' Gets a data set of type clsDsOrders from the database.
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlClient.SqlConnection) As clsDsOrders
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlClient.SqlConnection) As clsDsOrders
 
         ' Loads the whole [Orders] table into a new clsDsOrders under the table name "Orders".
         Try
@@ -696,7 +696,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="strOrderBy">An SQL ORDER BY clause to determine the sort order.</param>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection) As clsDsOrders
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection) As clsDsOrders
 
         ' As GetDataSet, with the rows sorted by strOrderBy.
         Try
@@ -737,7 +737,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDsOrders
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDsOrders
 
         ' Equality filters as in GetDataTable, but the rows go into the "Orders" table of a new
         ' clsDsOrders.
@@ -798,7 +798,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
     ''' <param name="strOrderBy">An SQL ORDER BY clause to determine the sort order.</param>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDsOrders
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDsOrders
 
         ' Equality filters plus sorting, loaded into the "Orders" table of a new clsDsOrders.
         Try
@@ -861,7 +861,7 @@ Partial Friend NotInheritable Class clsDbOrders
     ''' </summary>
     ''' <param name="scConnection">A valid SqlConnection object.</param>
     ''' <param name="aspParams">An array of SqlParameters used to match and retrieve a specific row.</param>
-    Friend Overloads Shared Function GetDataSetLike(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDsOrders
+    Friend Shared Function GetDataSetLike(ByVal scConnection As SqlClient.SqlConnection, ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDsOrders
 
         ' LIKE for String values and "=" for all others, loaded into the "Orders" table of a new
         ' clsDsOrders.

@@ -8,7 +8,7 @@ Partial Friend NotInheritable Class clsDbOrders
   ''' first. Every method that sorts passes its order text through this check.
   ''' </summary>
   Private Shared Function CheckOrderBy(ByVal strOrderBy As String) As String
-    If strOrderBy IsNot Nothing AndAlso (strOrderBy.IndexOfAny(New Char() {";"c, "'"c}) >= 0 OrElse strOrderBy.Contains("--") OrElse strOrderBy.Contains("/*")) Then
+    If strOrderBy IsNot Nothing AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(strOrderBy, "^[\w\[\]\.\s,]*$") Then
       Throw New ApplicationException("Invalid sort expression.")
     End If
     Return strOrderBy

@@ -291,7 +291,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' Retrieves a single record from the "SalesInvoice" table.
 	''' </summary>
 	''' <returns>A filled DataRow, or Nothing if no record was found.</returns>
-	Friend Overloads Shared Function GetDataRow() As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRow() As clsDrSMSalesInvoice
 
 		Dim drSMSalesInvoice As clsDrSMSalesInvoice = Nothing
 
@@ -355,7 +355,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <param name="aspParams">An array of SqlClient.SqlParameters which is used to filter the records returned.</param>
 	''' <returns>A filled DataRow, or Nothing if no record was found.</returns>
 	''' <remarks>The SqlParameter ParameterName property value should be the same as the table's column name but prefixed with "@"</remarks>
-	Friend Overloads Shared Function GetDataRow(ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRow(ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrSMSalesInvoice
 
 		Dim drSMSalesInvoice As clsDrSMSalesInvoice = Nothing
 
@@ -437,7 +437,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <param name="aspParams">An array of SqlClient.SqlParameters which is used to filter the records returned. Strings will be searched for by using the LIKE operator.</param>
 	''' <returns>A filled DataRow, or Nothing if no record was found.</returns>
 	''' <remarks>The SqlParameter ParameterName property value should be the same as the table's column name but prefixed with "@"</remarks>
-	Friend Overloads Shared Function GetDataRowLike(ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRowLike(ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDrSMSalesInvoice
 		Dim drSMSalesInvoice As clsDrSMSalesInvoice = Nothing
 
 		Dim lstFilterFields As New List(Of String)(), strSQL As String
@@ -520,7 +520,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' </summary>
 	''' <param name="intSalesInvoiceID">A value to match with the "SalesInvoiceID" column. </param>
 	''' <returns>A filled DataRow, or Nothing if no record was found.</returns>
-	Friend Overloads Shared Function GetDataRow(ByVal intSalesInvoiceID As Integer) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRow(ByVal intSalesInvoiceID As Integer) As clsDrSMSalesInvoice
 
 		Dim drSMSalesInvoice As clsDrSMSalesInvoice = Nothing
 
@@ -585,7 +585,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' Retrieves all records in the "SalesInvoice" table.
 	''' </summary>
 	''' <returns>A filled DataTable.</returns>
-	Friend Overloads Shared Function GetDataTable() As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTable() As clsDtSMSalesInvoice
 
 		Dim dtSMSalesInvoice As clsDtSMSalesInvoice
 
@@ -640,7 +640,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' </summary>
     ''' <param name="strOrderBy">Expression that determines the sort.</param>
 	''' <returns>A filled DataTable.</returns>
-	Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTableSort(ByVal strOrderBy As String) As clsDtSMSalesInvoice
 
 		Dim dtSMSalesInvoice As clsDtSMSalesInvoice
 
@@ -689,64 +689,12 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
     End Function
 
 	''' <summary>
-	''' Builds an ORDER BY list from a sort expression made of "SalesInvoice" column names, each optionally followed by ASC or DESC.
-	''' </summary>
-	''' <param name="strOrderBy">Expression that determines the sort.</param>
-	''' <returns>The ORDER BY list with bracketed column names.</returns>
-	Private Shared Function BuildOrderBy(ByVal strOrderBy As String) As String
-		' Only the column names listed here can be used in ORDER BY. A column added to the table
-		' must also go into each SELECT list and the full Update statement, or sorting on it is
-		' rejected.
-		Dim astrColumns() As String = {"SalesInvoiceID", "Name", "Description", "SalesInvoiceTypeID", "InvoiceDate", "StatusID", "CustomerID", "CustomerBillingAddressID", "CustomerReference", "OrderCategory", "CurrencyID", "ExchangeRateDate", "ExchangeRate", "PaymentTermsID", "PaymentDueBy", "TaxCodeID", "ContractID", "Notes", "Exported", "ExportedBy", "ExportedOn", "CreatedBy", "CreatedOn", "UpdatedBy", "UpdatedOn", "Version", "PaymentReceived", "PaymentReceivedBy", "PaymentReceivedOn"}
-		Dim lstTerms As New List(Of String)()
-
-		' If strOrderBy is Nothing, Split fails. GetDataTableSort calls this inside its Try, so
-		' every failure from here comes out as the wrapped ApplicationException.
-		For Each strTerm As String In strOrderBy.Split(","c)
-
-			Dim astrParts() As String = strTerm.Split(New Char() {" "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-
-			' An empty expression, a trailing or doubled comma, or a term with more than two words
-			' falls outside 1 to 2 parts and is rejected. Both "" and "Name," throw here.
-			If (astrParts.Length < 1 OrElse astrParts.Length > 2) Then Throw New System.ApplicationException("Invalid sort expression: " & strOrderBy)
-
-			Dim strColumn As String = astrParts(0).TrimStart("["c).TrimEnd("]"c)
-			' Names are matched ignoring case and brackets. The SQL gets the spelling from
-			' astrColumns, never the caller's text, so only listed names reach the query. For
-			' example, "invoicedate desc, [Name]" becomes "[InvoiceDate] DESC, [Name]".
-			Dim strMatch As String = Array.Find(astrColumns, Function(s As String) String.Equals(s, strColumn, StringComparison.OrdinalIgnoreCase))
-
-			If (strMatch Is Nothing) Then Throw New System.ApplicationException("Invalid sort column: " & astrParts(0))
-
-			Dim strDirection As String = ""
-
-			' The only second word allowed is ASC or DESC, in any case. With no second word, no
-			' direction is written and the server's ascending default applies.
-			If (astrParts.Length = 2) Then
-				If (String.Equals(astrParts(1), "ASC", StringComparison.OrdinalIgnoreCase)) Then
-					strDirection = " ASC"
-				ElseIf (String.Equals(astrParts(1), "DESC", StringComparison.OrdinalIgnoreCase)) Then
-					strDirection = " DESC"
-				Else
-					Throw New System.ApplicationException("Invalid sort direction: " & astrParts(1))
-				End If
-			End If
-
-			lstTerms.Add("[" & strMatch & "]" & strDirection)
-
-		Next
-
-		Return String.Join(", ", lstTerms.ToArray())
-
-	End Function
-
-	''' <summary>
 	''' Retrieves all records in the "SalesInvoice" table, using the specified filters.
 	''' </summary>
 	''' <param name="aspParams">An array of SqlClient.SqlParameters which is used to filter the records returned.</param>
 	''' <returns>A filled DataTable.</returns>
 	''' <remarks>The SqlParameter ParameterName property value should be the same as the table's column name but prefixed with "@"</remarks>
-	Friend Overloads Shared Function GetDataTable(ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTable(ByVal ParamArray aspParams() As SqlClient.SqlParameter) As clsDtSMSalesInvoice
 
 		Dim dtSMSalesInvoice As clsDtSMSalesInvoice
 

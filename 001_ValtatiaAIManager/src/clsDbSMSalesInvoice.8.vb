@@ -143,7 +143,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>Data Row containing data</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error retrieving data from table</exception>
-	Friend Overloads Shared Function GetDataRow(scConnection As SqlConnection, stTransaction As SqlTransaction) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRow(scConnection As SqlConnection, stTransaction As SqlTransaction) As clsDrSMSalesInvoice
 		' This stays Nothing when no row is found, so callers must test the result for Nothing.
 		Dim drDataRow As clsDrSMSalesInvoice = Nothing
 		Try
@@ -189,7 +189,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <remarks>
 	''' Supports non-unique indexing, returns first record found.
 	''' </remarks>
-	Friend Overloads Shared Function GetDataRow(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRow(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDrSMSalesInvoice
 		Dim drDataRow As clsDrSMSalesInvoice = Nothing
 		Try
 
@@ -247,7 +247,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <remarks>
 	''' Supports non-unique indexing, returns first record found.
 	''' </remarks>
-	Friend Overloads Shared Function GetDataRowLike(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRowLike(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDrSMSalesInvoice
 		Dim drDataRow As clsDrSMSalesInvoice = Nothing
 		Try
 
@@ -305,7 +305,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>Data Row containing data</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error retrieving data from table</exception>
-	Friend Overloads Shared Function GetDataRow(scConnection As SqlConnection, stTransaction As SqlTransaction, intSalesInvoiceID As Integer) As clsDrSMSalesInvoice
+	Friend Shared Function GetDataRow(scConnection As SqlConnection, stTransaction As SqlTransaction, intSalesInvoiceID As Integer) As clsDrSMSalesInvoice
 		Dim drDataRow As clsDrSMSalesInvoice = Nothing
 		Try
 
@@ -348,7 +348,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>DataTable containing records from storage</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error retrieving data from table</exception>
-	Friend Overloads Shared Function GetDataTable(scConnection As SqlConnection, stTransaction As SqlTransaction) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTable(scConnection As SqlConnection, stTransaction As SqlTransaction) As clsDtSMSalesInvoice
 		' This returns every invoice, unfiltered and unsorted. An empty table comes back as an
 		' empty table, not Nothing.
 		Try
@@ -382,7 +382,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>DataTable containing records from storage</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error retrieving data from table</exception>
-	Friend Overloads Shared Function GetDataTableSort(strOrderBy As String, scConnection As SqlConnection, stTransaction As SqlTransaction) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTableSort(strOrderBy As String, scConnection As SqlConnection, stTransaction As SqlTransaction) As clsDtSMSalesInvoice
 		' The sort text is spliced into the SQL because ORDER BY cannot take parameters. The
 		' pattern accepts letters, digits, underscore, whitespace, brackets, commas and periods.
 		' For example, "[InvoiceDate] DESC, [Name]" passes, but ';', quotes, parentheses or '-'
@@ -423,7 +423,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>DataTable containing records from storage</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error building database statement.  <seealso cref="ApplicationException.InnerException">Inspect InnerException for more details about data in <paramref name="aspParams" /></seealso></exception>
-	Friend Overloads Shared Function GetDataTable(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTable(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
 		Try
 
 			'Create the SQL Command
@@ -473,7 +473,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>DataTable containing records from storage</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error building database statement.  <seealso cref="ApplicationException.InnerException">Inspect InnerException for more details about data in <paramref name="aspParams" /></seealso></exception>
-	Friend Overloads Shared Function GetDataTableSort(strOrderBy As String, scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTableSort(strOrderBy As String, scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
 		' Here the sort text is checked after the WHERE is built but before anything runs. ORDER
 		' BY is appended last because SQL requires it after WHERE.
 		Try
@@ -529,7 +529,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>DataTable containing records from storage</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error building database statement.  <seealso cref="ApplicationException.InnerException">Inspect InnerException for more details about data in <paramref name="aspParams" /></seealso></exception>
-	Friend Overloads Shared Function GetDataTableLike(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTableLike(scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
 		Try
 
 			'Create the SQL Command
@@ -582,7 +582,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 	''' <returns>DataTable containing records from storage</returns>
 	''' <exception cref="System.Threading.ThreadAbortException">Thrown during application shutdown while the thread is aborting</exception>
 	''' <exception cref="ApplicationException">Error building database statement.  <seealso cref="ApplicationException.InnerException">Inspect InnerException for more details about data in <paramref name="aspParams" /></seealso></exception>
-	Friend Overloads Shared Function GetDataTableLikeSort(strOrderBy As String, scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
+	Friend Shared Function GetDataTableLikeSort(strOrderBy As String, scConnection As SqlConnection, stTransaction As SqlTransaction, ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoice
 		Try
 
 			'Create the SQL Command

@@ -12,7 +12,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
 #Region "  Select Commands "
 
     ' Get several rows into a DataTable
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
 
         ' Create and fill the datatable
         Try
@@ -84,7 +84,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' appends an ORDER BY built from strOrderBy. The sort check runs after the WHERE text is
     ''' built but before the command exists, so rejected text never reaches the database.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
 
         ' Create and fill the datatable
         Try
@@ -140,7 +140,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
 
     End Function
 
-    Friend Overloads Shared Function GetDataTableLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
+    Friend Shared Function GetDataTableLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
 
         ' Create and fill the datatable
         Try
@@ -202,7 +202,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' This combines the LIKE matching of GetDataTableLike with the sort check and ORDER BY of
     ''' GetDataTableSort.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
+    Friend Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDtSMSalesInvoiceItem
 
         ' Create and fill the datatable
         Try
@@ -261,7 +261,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     End Function
 
     ' Get one row into a databale
-    Friend Overloads Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal intSalesInvoiceItemID As Integer) As clsDtSMSalesInvoiceItem
+    Friend Shared Function GetDataTable(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal intSalesInvoiceItemID As Integer) As clsDtSMSalesInvoiceItem
 
         ' Create and fill the datatable
         Try
@@ -305,7 +305,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' This is the single-ID lookup with an ORDER BY appended. The sort text is checked before
     ''' any SQL is built.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal intSalesInvoiceItemID As Integer) As clsDtSMSalesInvoiceItem
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal intSalesInvoiceItemID As Integer) As clsDtSMSalesInvoiceItem
 
         ' Create and fill the datatable
         Try
@@ -348,7 +348,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     End Function
 
     ' Get all rows into a dataset
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsSMSalesInvoiceItem
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsSMSalesInvoiceItem
 
         ' Create and fill the dataset
         Try
@@ -390,7 +390,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' This returns every row into the typed dataset, sorted by strOrderBy. There is no filter,
     ''' so the whole table is read.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsSMSalesInvoiceItem
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction) As clsDsSMSalesInvoiceItem
 
         ' Create and fill the dataset
         Try
@@ -430,7 +430,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     End Function
 
     ' Get optional rows into a dataset
-    Friend Overloads Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsSMSalesInvoiceItem
+    Friend Shared Function GetDataSet(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsSMSalesInvoiceItem
 
         ' Create and fill the dataset
         Try
@@ -485,7 +485,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' This is the dataset form of GetDataTableSort with parameters: equality conditions joined
     ''' with AND, then the checked ORDER BY.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsSMSalesInvoiceItem
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsSMSalesInvoiceItem
 
         ' Create and fill the dataset
         Try
@@ -541,7 +541,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' This is the dataset form of GetDataTableLike. String values use LIKE, and all other
     ''' values use "=".
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsSMSalesInvoiceItem
+    Friend Shared Function GetDataSetLike(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal ParamArray aspParams() As SqlParameter) As clsDsSMSalesInvoiceItem
 
         ' Create and fill the dataset
         Try

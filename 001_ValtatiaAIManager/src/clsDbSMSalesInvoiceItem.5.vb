@@ -11,7 +11,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' committed or rolled back here. The affected-row count is not checked, so an id with no
     ''' matching row changes nothing and raises no error.
     ''' </summary>
-    Friend Overloads Shared Sub Update(ByVal scConnection As SqlConnection, _
+    Friend Shared Sub Update(ByVal scConnection As SqlConnection, _
                                         ByVal stTransaction As SqlTransaction, _
                                         ByVal intSalesInvoiceItemID As Int32, _
                                         ByVal intSalesInvoiceID As Int32, _
@@ -124,7 +124,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
 
     End Sub
 
-    Friend Overloads Shared Sub Update(ByVal scConnection As SqlConnection, _
+    Friend Shared Sub Update(ByVal scConnection As SqlConnection, _
                                 ByVal stTransaction As SqlTransaction, _
                                 ByVal intSalesInvoiceItemID As Int32, _
                                 ByVal ParamArray aspParams() As SqlParameter)
@@ -179,7 +179,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' Reads the whole table and keeps only the first row. With no ORDER BY, which row that is is
     ''' not defined. The result is Nothing when the table is empty.
     ''' </summary>
-    Friend Overloads Shared Function GetDataRow() As clsDrSMSalesInvoiceItem
+    Friend Shared Function GetDataRow() As clsDrSMSalesInvoiceItem
 
         Dim drReturn As clsDrSMSalesInvoiceItem = Nothing
 
@@ -215,7 +215,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
 
     End Function
 
-    Friend Overloads Shared Function GetDataRow(ByVal ParamArray aspParams() As SqlParameter) As clsDrSMSalesInvoiceItem
+    Friend Shared Function GetDataRow(ByVal ParamArray aspParams() As SqlParameter) As clsDrSMSalesInvoiceItem
 
         Dim drReturn As clsDrSMSalesInvoiceItem = Nothing
 
@@ -310,7 +310,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' <summary>
     ''' Lookup by primary key. The result is Nothing when no line has this id.
     ''' </summary>
-    Friend Overloads Shared Function GetDataRow(ByVal intSalesInvoiceItemID As Int32) As clsDrSMSalesInvoiceItem
+    Friend Shared Function GetDataRow(ByVal intSalesInvoiceItemID As Int32) As clsDrSMSalesInvoiceItem
 
         Dim drReturn As clsDrSMSalesInvoiceItem = Nothing
 

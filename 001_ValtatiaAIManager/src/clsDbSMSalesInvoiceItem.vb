@@ -43,7 +43,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' <returns>
     ''' Key value of the inserted record.
     ''' </returns>
-    Friend Overloads Shared Function Insert( _
+    Friend Shared Function Insert( _
       ByVal intSalesInvoiceID As Integer, _
       ByVal intSalesOrderItemID As Nullable(Of Integer), _
       ByVal intTransActionLineID As Nullable(Of Integer), _
@@ -296,7 +296,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
     ''' <param name="intContractMarkPhaseLotID">Parameter for column ContractMarkPhaseLotID of the table</param>
     ''' <param name="intMarkID">Parameter for column MarkID of the table</param>
     ''' <param name="intQSAnalysisCategoryID">Parameter for column QSAnalysisCategoryID of the table</param>
-    Friend Overloads Shared Sub Insert( _
+    Friend Shared Sub Insert( _
       ByVal intSalesInvoiceItemID As Integer, _
       ByVal intSalesInvoiceID As Integer, _
       ByVal intSalesOrderItemID As Nullable(Of Integer), _

@@ -11,7 +11,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Function GetDataTable( _
+	Friend Shared Function GetDataTable( _
 					 ByVal scConnection As SqlClient.SqlConnection, _
 					 ByVal stTransaction As SqlClient.SqlTransaction, _
 					 ByVal intSupplierID As Integer) _
@@ -69,7 +69,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Function GetDataTableSort( _
+	Friend Shared Function GetDataTableSort( _
 					 ByVal strOrderBy As String, _
 					 ByVal scConnection As SqlClient.SqlConnection, _
 					 ByVal stTransaction As SqlClient.SqlTransaction, _
@@ -130,7 +130,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' </summary>
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
-	Friend Overloads Shared Function GetDataSet( _
+	Friend Shared Function GetDataSet( _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction) _
 				As clsDsSMSupplier
@@ -176,7 +176,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="strOrderBy">A comma delimited string of column names to order the results by</param>
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
-	Friend Overloads Shared Function GetDataSetSort( _
+	Friend Shared Function GetDataSetSort( _
 			 ByVal strOrderBy As String, _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction) _
@@ -231,7 +231,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="aspParams">An array of SqlParameters used to match records to retrieve.</param>
-	Friend Overloads Shared Function GetDataSet( _
+	Friend Shared Function GetDataSet( _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction, _
 				ByVal ParamArray aspParams() As SqlClient.SqlParameter) _
@@ -297,7 +297,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="aspParams">An array of SqlParameters used to match records to retrieve.</param>
-	Friend Overloads Shared Function GetDataSetSort( _
+	Friend Shared Function GetDataSetSort( _
 				ByVal strOrderBy As String, _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction, _
@@ -355,7 +355,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="aspParams">An array of SqlParameters used to match records to retrieve.</param>
-	Friend Overloads Shared Function GetDataSetLike( _
+	Friend Shared Function GetDataSetLike( _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction, _
 				ByVal ParamArray aspParams() As SqlClient.SqlParameter) _
@@ -415,7 +415,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="aspParams">An array of SqlParameters used to match records to retrieve.</param>
-	Friend Overloads Shared Function GetDataSetLikeSort( _
+	Friend Shared Function GetDataSetLikeSort( _
 				ByVal strOrderBy As String, _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction, _
@@ -481,7 +481,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Function GetDataSet( _
+	Friend Shared Function GetDataSet( _
 					 ByVal scConnection As SqlClient.SqlConnection, _
 					 ByVal stTransaction As SqlClient.SqlTransaction, _
 					 ByVal intSupplierID As Integer) _
@@ -532,7 +532,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Function GetRecord( _
+	Friend Shared Function GetRecord( _
 					 ByVal scConnection As SqlClient.SqlConnection, _
 					 ByVal stTransaction As SqlClient.SqlTransaction, _
 					 ByVal intSupplierID As Integer) _
@@ -577,7 +577,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="aspParams">An array of SqlParameters used to match records to retrieve.</param>
-	Friend Overloads Shared Function GetRecord( _
+	Friend Shared Function GetRecord( _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction, _
 				ByVal ParamArray aspParams() As SqlClient.SqlParameter) _
@@ -631,7 +631,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="aspParams">An array of SqlParameters used to match records to retrieve.</param>
-	Friend Overloads Shared Function GetRecordLike( _
+	Friend Shared Function GetRecordLike( _
 				ByVal scConnection As SqlClient.SqlConnection, _
 				ByVal stTransaction As SqlClient.SqlTransaction, _
 				ByVal ParamArray aspParams() As SqlClient.SqlParameter) _
@@ -691,7 +691,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' Deletes a single record from the Supplier table
 	''' </summary>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Sub Delete( _
+	Friend Shared Sub Delete( _
 		ByVal intSupplierID As Integer)
 
 		Dim strSQL As String
@@ -731,7 +731,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' </summary>
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Sub Delete( _
+	Friend Shared Sub Delete( _
 		ByVal scConnection As SqlClient.SqlConnection, _
 		ByVal intSupplierID As Integer)
 
@@ -765,7 +765,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
 	''' <param name="scConnection">An open database connection to be used for this command</param>
 	''' <param name="stTransaction">The SqlTransaction that this query will be run under, null if not using transactions</param>
 	''' <param name="intSupplierID">Value to match</param>
-	Friend Overloads Shared Sub Delete( _
+	Friend Shared Sub Delete( _
 		ByVal scConnection As SqlClient.SqlConnection, _
 		ByVal stTransaction As SqlClient.SqlTransaction, _
 		ByVal intSupplierID As Integer)

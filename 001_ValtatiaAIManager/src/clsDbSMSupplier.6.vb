@@ -20,7 +20,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' Returns data as a clsDtSMSupplier data table. Column order is [SupplierID], [Name], [SupplierTypeID], [CurrencyID], [ExternalReference], [TaxCodeID], [CreatedBy], [CreatedOn], [UpdatedBy], [UpdatedOn], [System], [SystemKey], [Version], [PaymentTermsID], [IsMill], [IsTransport], [EDIFileFormat], [EDIReference], [EDIEMail], [EDISubjectHeaderSuffix], [RollRefReference], [RollRefEDIEmail], [RollReferenceInterface], [POEDIReference], [POEDIEmail], [POEDIInterfaceOut], [POEDIInterfaceIn], [POEDIReferenceReturn], [POEDIEmailReturn], [FacilityID], [IsEstimateSupplier]
     ''' </summary>
     ''' <returns>clsDtSMSupplier</returns>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDtSMSupplier
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDtSMSupplier
         ' Exact-match filter on every parameter, then sorted by strOrderBy. A null or empty
         ' strOrderBy throws.
         Try
@@ -76,7 +76,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' String values are matched with LIKE and other values with "=". No ORDER BY is added, so
     ''' row order is whatever the server returns.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTableLike(ByVal ParamArray aspParams As SqlParameter()) As clsDtSMSupplier
+    Friend Shared Function GetDataTableLike(ByVal ParamArray aspParams As SqlParameter()) As clsDtSMSupplier
         Try
             Dim strSQL As String
             Dim lstrWhere As New List(Of String)
@@ -118,7 +118,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' <summary>
     ''' Pattern filter as in GetDataTableLike, then sorted by strOrderBy.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDtSMSupplier
+    Friend Shared Function GetDataTableLikeSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDtSMSupplier
         Try
             Dim strSQL As String
             Dim lstrWhere As New List(Of String)
@@ -158,7 +158,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' Rows whose [SupplierID] equals intSupplierID. An ID that is not in the table gives an
     ''' empty table.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTable(ByVal intSupplierID As Int32) As clsDtSMSupplier
+    Friend Shared Function GetDataTable(ByVal intSupplierID As Int32) As clsDtSMSupplier
         Try
 
             Dim strSQL As String
@@ -188,7 +188,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' Same ID filter as GetDataTable, then sorted. The sort string is checked like in every
     ''' other Sort overload.
     ''' </summary>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal intSupplierID As Int32) As clsDtSMSupplier
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal intSupplierID As Int32) As clsDtSMSupplier
         Try
 
             Dim strSQL As String
@@ -224,7 +224,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' Returns a typed data set containing the selected data. Column order is [SupplierID], [Name], [SupplierTypeID], [CurrencyID], [ExternalReference], [TaxCodeID], [CreatedBy], [CreatedOn], [UpdatedBy], [UpdatedOn], [System], [SystemKey], [Version], [PaymentTermsID], [IsMill], [IsTransport], [EDIFileFormat], [EDIReference], [EDIEMail], [EDISubjectHeaderSuffix], [RollRefReference], [RollRefEDIEmail], [RollReferenceInterface], [POEDIReference], [POEDIEmail], [POEDIInterfaceOut], [POEDIInterfaceIn], [POEDIReferenceReturn], [POEDIEmailReturn], [FacilityID], [IsEstimateSupplier]
     ''' </summary>
     ''' <returns>Typed data set: clsDsSMSupplier</returns>
-    Friend Overloads Shared Function GetDataSet() As clsDsSMSupplier
+    Friend Shared Function GetDataSet() As clsDsSMSupplier
         ' Whole table with no filter and no ORDER BY.
         Try
             Dim strSQL As String
@@ -253,7 +253,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' <summary>
     ''' Whole table sorted by strOrderBy.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String) As clsDsSMSupplier
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String) As clsDsSMSupplier
         Try
             Dim strSQL As String
             strSQL = "SELECT [SupplierID], [Name], [SupplierTypeID], [CurrencyID], [ExternalReference], [TaxCodeID], [CreatedBy], [CreatedOn], [UpdatedBy], [UpdatedOn], [System], [SystemKey], [Version], [PaymentTermsID], [IsMill], [IsTransport], [EDIFileFormat], [EDIReference], [EDIEMail], [EDISubjectHeaderSuffix], [RollRefReference], [RollRefEDIEmail], [RollReferenceInterface], [POEDIReference], [POEDIEmail], [POEDIInterfaceOut], [POEDIInterfaceIn], [POEDIReferenceReturn], [POEDIEmailReturn], [FacilityID], [IsEstimateSupplier] FROM [Supplier] ORDER BY " & SupplierOrderBySql(strOrderBy)
@@ -279,7 +279,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' <summary>
     ''' Exact-match filter as in GetDataTableSort, loaded into the data set without ordering.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSet(ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
+    Friend Shared Function GetDataSet(ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
         Try
             Dim strSQL As String
             Dim lstrWhere As New List(Of String)
@@ -313,7 +313,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' <summary>
     ''' Exact-match filter, sorted by strOrderBy, loaded into the data set.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
+    Friend Shared Function GetDataSetSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
         Try
             Dim strSQL As String
             Dim lstrWhere As New List(Of String)
@@ -349,7 +349,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' String values are matched with LIKE and other values with "=". The result is unsorted
     ''' and loaded into the data set.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetLike(ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
+    Friend Shared Function GetDataSetLike(ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
         Try
             Dim strSQL As String
             Dim lstrWhere As New List(Of String)
@@ -387,7 +387,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' <summary>
     ''' Pattern filter as in GetDataSetLike, then sorted by strOrderBy.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSetLikeSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
+    Friend Shared Function GetDataSetLikeSort(ByVal strOrderBy As String, ByVal ParamArray aspParams As SqlParameter()) As clsDsSMSupplier
         Try
             Dim strSQL As String
             Dim lstrWhere As New List(Of String)
@@ -427,7 +427,7 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     ''' Rows whose [SupplierID] equals intSupplierID, loaded into the data set. An ID that is
     ''' not in the table gives an empty "Supplier" table.
     ''' </summary>
-    Friend Overloads Shared Function GetDataSet(ByVal intSupplierID As Int32) As clsDsSMSupplier
+    Friend Shared Function GetDataSet(ByVal intSupplierID As Int32) As clsDsSMSupplier
         Try
 
             Dim strSQL As String

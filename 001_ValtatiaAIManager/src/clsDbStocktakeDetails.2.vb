@@ -17,7 +17,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' <param name="blnIsUploaded">The IsUploaded of the record (Nullable, Bit( 1 )).</param>
     ''' <param name="dtDateCreated">The DateCreated of the record (Nullable, DateTime( 8 )).</param>
     ''' <param name="dtDateUploaded">The DateUploaded of the record (Nullable, DateTime( 8 )).</param>
-    Friend Overloads Shared Sub Update(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid, ByVal guidStocktakeID As System.Nullable(Of System.Guid), ByVal guidItemID As System.Nullable(Of System.Guid), ByVal strItemNumber As String, ByVal strItemName As String, ByVal decQty As System.Nullable(Of Decimal), ByVal blnIsUploaded As System.Nullable(Of Boolean), ByVal dtDateCreated As System.Nullable(Of Date), ByVal dtDateUploaded As System.Nullable(Of Date))
+    Friend Shared Sub Update(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid, ByVal guidStocktakeID As System.Nullable(Of System.Guid), ByVal guidItemID As System.Nullable(Of System.Guid), ByVal strItemNumber As String, ByVal strItemName As String, ByVal decQty As System.Nullable(Of Decimal), ByVal blnIsUploaded As System.Nullable(Of Boolean), ByVal dtDateCreated As System.Nullable(Of Date), ByVal dtDateUploaded As System.Nullable(Of Date))
         Try
             ' Every column is overwritten. An argument passed as Nothing or without a value clears
             ' that column to NULL rather than leaving it unchanged. The ParamArray overload
@@ -98,7 +98,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' <param name="scConnection">The SqlConnection object used to update the record.</param>
     ''' <param name="guidID">The ID of the record (Primary Key, UniqueIdentifier( 16 )).</param>
     ''' <param name="aspParams">Any number of SqlParameter objects containing values to update.</param>
-    Friend Overloads Shared Sub Update(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid, ByVal ParamArray aspParams() As SqlParameter)
+    Friend Shared Sub Update(ByVal scConnection As SqlConnection, ByVal guidID As System.Guid, ByVal ParamArray aspParams() As SqlParameter)
         Dim strSqlCmdString As String
         Dim aslParamsColumns As New Generic.List(Of String)
 
@@ -147,7 +147,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' <param name="blnIsUploaded">The IsUploaded of the record (Nullable, Bit( 1 )).</param>
     ''' <param name="dtDateCreated">The DateCreated of the record (Nullable, DateTime( 8 )).</param>
     ''' <param name="dtDateUploaded">The DateUploaded of the record (Nullable, DateTime( 8 )).</param>
-    Friend Overloads Shared Sub Update(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As System.Guid, ByVal guidStocktakeID As System.Nullable(Of System.Guid), ByVal guidItemID As System.Nullable(Of System.Guid), ByVal strItemNumber As String, ByVal strItemName As String, ByVal decQty As System.Nullable(Of Decimal), ByVal blnIsUploaded As System.Nullable(Of Boolean), ByVal dtDateCreated As System.Nullable(Of Date), ByVal dtDateUploaded As System.Nullable(Of Date))
+    Friend Shared Sub Update(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As System.Guid, ByVal guidStocktakeID As System.Nullable(Of System.Guid), ByVal guidItemID As System.Nullable(Of System.Guid), ByVal strItemNumber As String, ByVal strItemName As String, ByVal decQty As System.Nullable(Of Decimal), ByVal blnIsUploaded As System.Nullable(Of Boolean), ByVal dtDateCreated As System.Nullable(Of Date), ByVal dtDateUploaded As System.Nullable(Of Date))
         Try
             Const strSqlCmdString As String = "UPDATE [StocktakeDetails] SET [StocktakeID] = @StocktakeID, [ItemID] = @ItemID, [ItemNumber] = @ItemNumber, [ItemName] = @ItemName, [Qty] = @Qty, [IsUploaded] = @IsUploaded, [DateCreated] = @DateCreated, [DateUploaded] = @DateUploaded WHERE [ID] = @ID"
             ' While the connection has a pending local transaction, every command on it must be
@@ -211,7 +211,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' <param name="stTransaction">The SqlTransaction object the update takes part in.</param>
     ''' <param name="guidID">The ID of the record (Primary Key, UniqueIdentifier( 16 )).</param>
     ''' <param name="aspParams">Any number of SqlParameter objects containing values to update.</param>
-    Friend Overloads Shared Sub Update(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As System.Guid, ByVal ParamArray aspParams() As SqlParameter)
+    Friend Shared Sub Update(ByVal scConnection As SqlConnection, ByVal stTransaction As SqlTransaction, ByVal guidID As System.Guid, ByVal ParamArray aspParams() As SqlParameter)
         Dim strSqlCmdString As String
         Dim aslParamsColumns As New Generic.List(Of String)
 
@@ -244,7 +244,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' <summary>
     ''' Returns the first record of the table "StocktakeDetails".
     ''' </summary>
-    Friend Overloads Shared Function GetDataRow() As clsDrStocktakeDetails
+    Friend Shared Function GetDataRow() As clsDrStocktakeDetails
         Dim drResult As clsDrStocktakeDetails = Nothing
 
         Try
@@ -279,7 +279,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' Returns the first record of the table "StocktakeDetails" whose columns equal the given parameters.
     ''' </summary>
     ''' <param name="aspParams">Any number of SqlParameter objects containing values to filter by.</param>
-    Friend Overloads Shared Function GetDataRow(ByVal ParamArray aspParams() As SqlParameter) As clsDrStocktakeDetails
+    Friend Shared Function GetDataRow(ByVal ParamArray aspParams() As SqlParameter) As clsDrStocktakeDetails
         Dim drResult As clsDrStocktakeDetails = Nothing
 
         Try
@@ -372,7 +372,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' Returns the record of the table "StocktakeDetails" with the given ID.
     ''' </summary>
     ''' <param name="guidID">The ID of the record (Primary Key, UniqueIdentifier( 16 )).</param>
-    Friend Overloads Shared Function GetDataRow(ByVal guidID As System.Guid) As clsDrStocktakeDetails
+    Friend Shared Function GetDataRow(ByVal guidID As System.Guid) As clsDrStocktakeDetails
         Dim drResult As clsDrStocktakeDetails = Nothing
 
         Try
@@ -406,7 +406,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' <summary>
     ''' Returns all records of the table "StocktakeDetails".
     ''' </summary>
-    Friend Overloads Shared Function GetDataTable() As clsDtStocktakeDetails
+    Friend Shared Function GetDataTable() As clsDtStocktakeDetails
         Dim dtResult As clsDtStocktakeDetails
 
         Try
@@ -436,7 +436,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' Returns all records of the table "StocktakeDetails", sorted.
     ''' </summary>
     ''' <param name="strOrderBy">The ORDER BY clause of the query.</param>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String) As clsDtStocktakeDetails
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String) As clsDtStocktakeDetails
         Dim dtResult As clsDtStocktakeDetails
 
         Try
@@ -467,7 +467,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' Returns the records of the table "StocktakeDetails" whose columns equal the given parameters.
     ''' </summary>
     ''' <param name="aspParams">Any number of SqlParameter objects containing values to filter by.</param>
-    Friend Overloads Shared Function GetDataTable(ByVal ParamArray aspParams() As SqlParameter) As clsDtStocktakeDetails
+    Friend Shared Function GetDataTable(ByVal ParamArray aspParams() As SqlParameter) As clsDtStocktakeDetails
         Dim dtResult As clsDtStocktakeDetails
 
         Try
@@ -511,7 +511,7 @@ Partial Friend NotInheritable Class clsDbStocktakeDetails
     ''' </summary>
     ''' <param name="strOrderBy">The ORDER BY clause of the query.</param>
     ''' <param name="aspParams">Any number of SqlParameter objects containing values to filter by.</param>
-    Friend Overloads Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal ParamArray aspParams() As SqlParameter) As clsDtStocktakeDetails
+    Friend Shared Function GetDataTableSort(ByVal strOrderBy As String, ByVal ParamArray aspParams() As SqlParameter) As clsDtStocktakeDetails
         Dim dtResult As clsDtStocktakeDetails
 
         Try
