@@ -79,3 +79,48 @@ Public Class MyobAdvancedTests
         Assert.Contains("Invalid credentials", ex.Message)
     End Sub
 End Class
+
+''' <summary>
+''' Declares scanners to the POS for .NET stand-in (stubs/PointOfService) through POS_DEVICES_FILE:
+''' one with a feed file that scans are appended to, and one whose feed folder does not exist.
+''' </summary>
+Public Class ScannerTests
+    Implements IDisposable
+
+    Private ReadOnly m_strDir As String = Path.Combine(Path.GetTempPath(), "pos-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly m_strFeed As String
+
+    Public Sub New()
+        Directory.CreateDirectory(m_strDir)
+        m_strFeed = Path.Combine(m_strDir, "scans.txt")
+        Dim strDevices As String = Path.Combine(m_strDir, "devices.txt")
+        File.WriteAllLines(strDevices, {"Scanner|Test Scanner|" & m_strFeed, "Scanner|Unplugged Scanner|" & Path.Combine(m_strDir, "gone", "scans.txt")})
+        Environment.SetEnvironmentVariable("POS_DEVICES_FILE", strDevices)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("POS_DEVICES_FILE", Nothing)
+        Directory.Delete(m_strDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub ClaimsTheScannerAndRaisesCleanedBarcodes()
+        Dim scanner As New clsScannerOPOS("Test Scanner")
+        Dim scans As New System.Collections.Concurrent.BlockingCollection(Of String)
+        AddHandler scanner.BarcodeScanned, Sub(strData) scans.Add(strData)
+        Assert.Equal("", scanner.Load(1000))
+        Assert.True(scanner.IsClaim())
+        File.AppendAllText(m_strFeed, " " & ChrW(2) & "9300601234567" & ChrW(3) & " " & vbCrLf)
+        Dim strBarcode As String = Nothing
+        Assert.True(scans.TryTake(strBarcode, 5000))
+        Assert.Equal("9300601234567", strBarcode)
+        scanner.Unload()
+        Assert.False(scanner.IsClaim())
+    End Sub
+
+    <Fact>
+    Public Sub UnpluggedOrDisabledScannerIsReported()
+        Assert.Equal("The scanner is not connected to the system or is not powered on.", New clsScannerOPOS("Unplugged Scanner").Load(100))
+        Assert.Equal("No Scanner Detected", New clsScannerOPOS(" disabled ").Load(100))
+    End Sub
+End Class
