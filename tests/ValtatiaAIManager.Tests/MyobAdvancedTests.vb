@@ -42,8 +42,14 @@ Public Class MyobAdvancedStandIn
     End Sub
 End Class
 
+' The MYOB Advanced tests share one stand-in, and run one at a time (they share POS_DEVICES_FILE and the settings file).
+<CollectionDefinition("MYOB Advanced")>
+Public Class MyobAdvancedCollection
+    Implements ICollectionFixture(Of MyobAdvancedStandIn)
+End Class
+
+<Collection("MYOB Advanced")>
 Public Class MyobAdvancedTests
-    Implements IClassFixture(Of MyobAdvancedStandIn)
 
     Private ReadOnly m_standIn As MyobAdvancedStandIn
 
@@ -84,6 +90,7 @@ End Class
 ''' Declares scanners to the POS for .NET stand-in (stubs/PointOfService) through POS_DEVICES_FILE:
 ''' one with a feed file that scans are appended to, and one whose feed folder does not exist.
 ''' </summary>
+<Collection("MYOB Advanced")>
 Public Class ScannerTests
     Implements IDisposable
 
