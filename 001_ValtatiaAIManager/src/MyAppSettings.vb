@@ -48,6 +48,8 @@ Public Class clsSettings
     Public MYOBNeedAuthorized As Boolean = True
     Public MYOBUserID As String = "Administrator"
     Public MYOBPassword As String = ""
+    Public MYOBAuthUrl As String = "https://secure.myob.com/oauth2"
+    Public MYOBCloudApiUrl As String = "https://api.myob.com/accountright"
 
     Public NSApiUrl As String = "https://webservices.NETSUITE.com/services/NetSuitePort_2018_2"
     Public NSUseTBA As Boolean = True

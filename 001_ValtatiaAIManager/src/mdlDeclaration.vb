@@ -23,4 +23,8 @@ Module mdlDeclaration
     ''' How often clsNetSuite retries a call that NetSuite refused with "Only one request".
     ''' </summary>
     Friend g_intNetsuiteTranRetryLimited As Integer = 3
+    ''' <summary>
+    ''' The AccountRight API, set by clsMyobHelper.ConnectToMyob.
+    ''' </summary>
+    Friend g_maMyob As clsMyobAPI
 End Module
