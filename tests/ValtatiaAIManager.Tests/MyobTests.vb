@@ -1,0 +1,161 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Text
+Imports MYOB.AccountRight.SDK
+Imports MYOB.AccountRight.SDK.Contracts.Version2.Contact
+Imports MYOB.AccountRight.SDK.Contracts.Version2.Inventory
+Imports MYOB.AccountRight.SDK.Contracts.Version2.Sale
+Imports Valtatia.AI.Manager
+
+''' <summary>
+''' Runs the AccountRight stand-in (stubs/MyobAccountRight) on 127.0.0.1:14350 with two company files;
+''' the first holds 1001 active customers and items (two pages of 1000) and one inactive of each.
+''' </summary>
+Public Class MyobStandIn
+    Implements IDisposable
+    Public Const Port As Integer = 14350
+    Public Const CompanyFileId As String = "11111111-0000-0000-0000-000000000001"
+    Public Const OtherFileId As String = "11111111-0000-0000-0000-000000000002"
+    Public Shared ReadOnly Url As String = "http://127.0.0.1:" & Port & "/accountright"
+    Private ReadOnly m_process As Process
+
+    Public Shared Function CustomerUid(ByVal i As Integer) As Guid
+        Return New Guid("c0000000-0000-0000-0000-" & i.ToString("D12"))
+    End Function
+
+    Public Shared Function ItemUid(ByVal i As Integer) As Guid
+        Return New Guid("10000000-0000-0000-0000-" & i.ToString("D12"))
+    End Function
+
+    Public Sub New()
+        Dim sb As New StringBuilder("{""Developers"":[{""Key"":""key1"",""Secret"":""secret1""}],""CompanyFiles"":[")
+        sb.Append("{""Id"":""" & CompanyFileId & """,""Name"":""Clearwater"",""LibraryPath"":""Clearwater"",""Users"":[{""UserId"":""Administrator"",""Password"":""pw""}],""Customers"":[")
+        For i As Integer = 1 To 1002
+            sb.AppendFormat("{0}{{""UID"":""{1}"",""DisplayID"":""CUS{2}"",""IsActive"":{3},""IsIndividual"":false,""CompanyName"":""Company {2}"",""Addresses"":[{{""Street"":""{2} Quay St"",""City"":""Fremantle"",""State"":""WA"",""PostCode"":""6160"",""Country"":""Australia""}}]}}",
+                If(i > 1, ",", ""), CustomerUid(i), i, If(i = 1002, "false", "true"))
+        Next
+        sb.Append("],""Items"":[")
+        For i As Integer = 1 To 1002
+            Dim strNumber As String = If(i = 1, "O'Neil & Co", "ITEM" & i)
+            sb.AppendFormat("{0}{{""UID"":""{1}"",""Number"":""{2}"",""Name"":""Item {3}"",""IsActive"":{4},""IsInventoried"":true,""QuantityOnHand"":5,""SellingDetails"":{{""BaseSellingPrice"":2.5,""TaxCode"":{{""UID"":""{5}"",""Code"":""GST""}}}}}}",
+                If(i > 1, ",", ""), ItemUid(i), strNumber, i, If(i = 1002, "false", "true"), Guid.Empty)
+        Next
+        sb.Append("]},{""Id"":""" & OtherFileId & """,""Name"":""Second File"",""LibraryPath"":""Second"",""Users"":[]}]}")
+        Dim strData As String = Path.Combine(Path.GetTempPath(), "myob-standin-" & Guid.NewGuid().ToString("N") & ".json")
+        File.WriteAllText(strData, sb.ToString())
+
+        Dim strRoot As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(strRoot, "Valtatia.sln"))
+            strRoot = Path.GetDirectoryName(strRoot.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Dim strDll As String = Directory.GetFiles(Path.Combine(strRoot, "stubs", "MyobAccountRight", "bin"), "MyobAccountRight.dll", SearchOption.AllDirectories).First()
+        Dim psi As New ProcessStartInfo("dotnet", """" & strDll & """ " & Port & " """ & strData & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        m_process = Process.Start(psi)
+        m_process.StandardOutput.ReadLine() ' the "listening" line
+    End Sub
+
+    ''' <summary>The local API with the company file's user, as saved in Myob API.</summary>
+    Public Shared Sub UseLocalSettings()
+        g_AppSettings.MYOBUseCloud = False
+        g_AppSettings.MYOBLocalApiUrl = Url
+        g_AppSettings.MYOBCompanyFile = CompanyFileId
+        g_AppSettings.MYOBNeedAuthorized = True
+        g_AppSettings.MYOBUserID = "Administrator"
+        g_AppSettings.MYOBPassword = "pw"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not m_process.HasExited Then m_process.Kill()
+        m_process.Dispose()
+    End Sub
+End Class
+
+Public Class MyobTests
+    Implements IClassFixture(Of MyobStandIn)
+
+    Public Sub New(ByVal standIn As MyobStandIn)
+        MyobStandIn.UseLocalSettings()
+    End Sub
+
+    <Fact>
+    Public Sub CustomersAndItemsComeInPagesOfActiveOnes()
+        clsMyobHelper.ConnectToMyob(False)
+        clsMyobHelper.OpenCompanyFile()
+        Dim page1 = g_maMyob.GetContactCustomers("$top=1000&$skip=0&$filter=IsActive eq true")
+        Dim page2 = g_maMyob.GetContactCustomers("$top=1000&$skip=1000&$filter=IsActive eq true")
+        Assert.Equal(1001L, page1.Count.Value)
+        Assert.Equal(1000, page1.Items.Length)
+        Assert.Equal(MyobStandIn.CustomerUid(1001), page2.Items.Single().UID)
+        Assert.Equal("Fremantle", page2.Items(0).Addresses.First().City)
+
+        ' The forms double quotes and URL-encode a number before it goes into the filter.
+        Dim strNumber As String = WebUtility.UrlEncode("O'Neil & Co".Replace("'", "''"))
+        Dim items = g_maMyob.GetInventoryItems("$filter=IsActive eq true and Number eq '" & strNumber & "'")
+        Assert.Equal(MyobStandIn.ItemUid(1), items.Items.Single().UID)
+        Assert.Equal(2.5D, items.Items(0).SellingDetails.BaseSellingPrice)
+        Assert.Equal(1001L, g_maMyob.GetInventoryItems("$top=1000&$skip=0&$filter=IsActive eq true").Count.Value)
+    End Sub
+
+    <Fact>
+    Public Sub ItemInvoiceIsPostedAndOneWithAnUnknownItemIsRefused()
+        clsMyobHelper.ConnectToMyob(False)
+        clsMyobHelper.OpenCompanyFile()
+        g_maMyob.InsertSaleItemInvoice(Invoice(MyobStandIn.ItemUid(2)))
+        Using client As New WebClient()
+            client.Headers("x-myobapi-cftoken") = Convert.ToBase64String(Encoding.UTF8.GetBytes("Administrator:pw"))
+            Dim strStored As String = client.DownloadString(MyobStandIn.Url & "/" & MyobStandIn.CompanyFileId & "/Sale/Invoice/Item")
+            Assert.Contains(MyobStandIn.ItemUid(2).ToString(), strStored)
+            Assert.Contains("""Status"":""Open""", strStored)
+        End Using
+
+        Dim ex = Assert.Throws(Of ApiValidationException)(Sub() g_maMyob.InsertSaleItemInvoice(Invoice(Guid.NewGuid())))
+        Assert.Equal("The item could not be found", ex.Errors(0).Message)
+    End Sub
+
+    <Fact>
+    Public Sub WrongCompanyFilePasswordIsACommunicationError()
+        g_AppSettings.MYOBPassword = "wrong"
+        clsMyobHelper.ConnectToMyob(False)
+        clsMyobHelper.OpenCompanyFile()
+        Dim ex = Assert.Throws(Of ApiCommunicationException)(Sub() g_maMyob.GetContactCustomers("$top=1"))
+        Assert.Contains("401", ex.InnerException.Message)
+    End Sub
+
+    <Fact>
+    Public Sub GrantAccessSignsInAndTheCloudApiTakesTheToken()
+        g_AppSettings.MYOBUseCloud = True
+        g_AppSettings.MYOBCloudApiUrl = MyobStandIn.Url
+        g_AppSettings.MYOBAuthUrl = "http://127.0.0.1:" & MyobStandIn.Port & "/oauth2"
+        g_AppSettings.MYOBDeveloperKey = "key1"
+        g_AppSettings.MYOBDeveloperSecret = "wrong"
+        Assert.Contains("sign-in failed", Assert.ThrowsAny(Of Exception)(Sub() clsMyobHelper.ConnectToMyob(True)).Message)
+        g_AppSettings.MYOBDeveloperSecret = "secret1"
+        clsMyobHelper.ConnectToMyob(True)
+        ' Later connections take the saved token.
+        clsMyobHelper.ConnectToMyob(False)
+        clsMyobHelper.OpenCompanyFile()
+        Assert.Equal(1001L, g_maMyob.GetContactCustomers("$top=1&$filter=IsActive eq true").Count.Value)
+        File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
+        MyobStandIn.UseLocalSettings()
+    End Sub
+
+    <Fact>
+    Public Sub CompanyFileListReturnsThePick()
+        Using frm As New frmMyobCompanyList()
+            frm.Show()
+            Assert.Equal(2, frm.gvData.Rows.Count)
+            Assert.Equal("Clearwater", frm.gvData.CurrentRow.Cells("Name").Value)
+            frm.gvData.CurrentCell = frm.gvData.Rows(1).Cells("Name")
+            frm.btnOK.PerformClick()
+            Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
+            Assert.Equal(MyobStandIn.OtherFileId, frm.MyCompanyFile)
+            Assert.Equal("Second File", frm.MyCompanyName)
+        End Using
+    End Sub
+
+    Private Shared Function Invoice(ByVal gItem As Guid) As ItemInvoice
+        Dim line As New ItemInvoiceLine With {.Item = New ItemLink With {.UID = gItem}, .Description = "x", .ShipQuantity = 2, .UnitPrice = 2.5D}
+        Return New ItemInvoice With {.Status = SaleStatus.Open, .Customer = New CustomerLink With {.UID = MyobStandIn.CustomerUid(3)},
+            .[Date] = New Date(2024, 5, 1), .Lines = {line}}
+    End Function
+End Class
