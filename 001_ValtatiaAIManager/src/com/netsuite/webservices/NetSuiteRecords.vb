@@ -24,8 +24,6 @@ Namespace com.netsuite.webservices
         
         Private subsidiaryField As RecordRef
         
-        Private customFieldListField() As CustomFieldRef
-        
         Private internalIdField As String
         
         Private externalIdField As String
@@ -47,17 +45,6 @@ Namespace com.netsuite.webservices
             End Get
             Set
                 Me.subsidiaryField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("customField", [Namespace]:="urn:core_2018_2.platform.webservices.netsuite.com", IsNullable:=false)>  _
-        Public Property customFieldList() As CustomFieldRef()
-            Get
-                Return Me.customFieldListField
-            End Get
-            Set
-                Me.customFieldListField = value
             End Set
         End Property
         
@@ -85,7 +72,8 @@ Namespace com.netsuite.webservices
     End Class
     
     ''' <summary>
-    ''' A vendor record, read by GetVendorList for its companyName and internalId.
+    ''' A vendor record, read by GetVendorList for its companyName and internalId; subsidiary is the
+    ''' field its subsidiary criterion names.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.7.3062.0"),  _
      System.SerializableAttribute(),  _
@@ -98,8 +86,6 @@ Namespace com.netsuite.webservices
         Private companyNameField As String
         
         Private subsidiaryField As RecordRef
-        
-        Private customFieldListField() As CustomFieldRef
         
         Private internalIdField As String
         
@@ -122,17 +108,6 @@ Namespace com.netsuite.webservices
             End Get
             Set
                 Me.subsidiaryField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlArrayItemAttribute("customField", [Namespace]:="urn:core_2018_2.platform.webservices.netsuite.com", IsNullable:=false)>  _
-        Public Property customFieldList() As CustomFieldRef()
-            Get
-                Return Me.customFieldListField
-            End Get
-            Set
-                Me.customFieldListField = value
             End Set
         End Property
         
@@ -171,14 +146,6 @@ Namespace com.netsuite.webservices
     Partial Public Class Invoice
         Inherits Record
         
-        Private createdDateField As Date
-        
-        Private createdDateFieldSpecified As Boolean
-        
-        Private lastModifiedDateField As Date
-        
-        Private lastModifiedDateFieldSpecified As Boolean
-        
         Private entityField As RecordRef
         
         Private tranDateField As Date
@@ -212,48 +179,6 @@ Namespace com.netsuite.webservices
         Private internalIdField As String
         
         Private externalIdField As String
-        
-        '''<remarks/>
-        Public Property createdDate() As Date
-            Get
-                Return Me.createdDateField
-            End Get
-            Set
-                Me.createdDateField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property createdDateSpecified() As Boolean
-            Get
-                Return Me.createdDateFieldSpecified
-            End Get
-            Set
-                Me.createdDateFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property lastModifiedDate() As Date
-            Get
-                Return Me.lastModifiedDateField
-            End Get
-            Set
-                Me.lastModifiedDateField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property lastModifiedDateSpecified() As Boolean
-            Get
-                Return Me.lastModifiedDateFieldSpecified
-            End Get
-            Set
-                Me.lastModifiedDateFieldSpecified = value
-            End Set
-        End Property
         
         '''<remarks/>
         Public Property entity() As RecordRef
@@ -609,19 +534,11 @@ Namespace com.netsuite.webservices
         
         Private createdDateFieldSpecified As Boolean
         
-        Private lastModifiedDateField As Date
-        
-        Private lastModifiedDateFieldSpecified As Boolean
-        
         Private entityField As RecordRef
         
         Private subsidiaryField As RecordRef
         
         Private approvalStatusField As RecordRef
-        
-        Private tranDateField As Date
-        
-        Private tranDateFieldSpecified As Boolean
         
         Private tranIdField As String
         
@@ -675,27 +592,6 @@ Namespace com.netsuite.webservices
         End Property
         
         '''<remarks/>
-        Public Property lastModifiedDate() As Date
-            Get
-                Return Me.lastModifiedDateField
-            End Get
-            Set
-                Me.lastModifiedDateField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property lastModifiedDateSpecified() As Boolean
-            Get
-                Return Me.lastModifiedDateFieldSpecified
-            End Get
-            Set
-                Me.lastModifiedDateFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
         Public Property entity() As RecordRef
             Get
                 Return Me.entityField
@@ -722,27 +618,6 @@ Namespace com.netsuite.webservices
             End Get
             Set
                 Me.approvalStatusField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property tranDate() As Date
-            Get
-                Return Me.tranDateField
-            End Get
-            Set
-                Me.tranDateField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property tranDateSpecified() As Boolean
-            Get
-                Return Me.tranDateFieldSpecified
-            End Get
-            Set
-                Me.tranDateFieldSpecified = value
             End Set
         End Property
         
@@ -1235,12 +1110,6 @@ Namespace com.netsuite.webservices
         
         Private orderLineFieldSpecified As Boolean
         
-        Private lineField As Long
-        
-        Private lineFieldSpecified As Boolean
-        
-        Private descriptionField As String
-        
         Private quantityField As Double
         
         Private quantityFieldSpecified As Boolean
@@ -1296,37 +1165,6 @@ Namespace com.netsuite.webservices
             End Get
             Set
                 Me.orderLineFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property line() As Long
-            Get
-                Return Me.lineField
-            End Get
-            Set
-                Me.lineField = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        <System.Xml.Serialization.XmlIgnoreAttribute()>  _
-        Public Property lineSpecified() As Boolean
-            Get
-                Return Me.lineFieldSpecified
-            End Get
-            Set
-                Me.lineFieldSpecified = value
-            End Set
-        End Property
-        
-        '''<remarks/>
-        Public Property description() As String
-            Get
-                Return Me.descriptionField
-            End Get
-            Set
-                Me.descriptionField = value
             End Set
         End Property
         
