@@ -12,7 +12,12 @@ if [ "$(id -u)" -eq 0 ]; then store=/usr/share/.mono/new-certs/Trust; user=(); e
 bundle="$(mktemp)"
 trap 'rm -f "$bundle"' EXIT
 { [ -f /etc/ssl/certs/ca-certificates.crt ] && cat /etc/ssl/certs/ca-certificates.crt
-  for f in "$store"/*; do [ -f "$f" ] && { cat "$f"; echo; }; done
+  for f in "$store"/*; do
+    [ -f "$f" ] || continue
+    # An older stand-in certificate has the same subject, so the same file name: drop it, or it stays.
+    if openssl x509 -in "$f" -noout -subject 2>/dev/null | grep -q "MYOB Advanced stand-in"; then rm -f "$f"; continue; fi
+    cat "$f"; echo
+  done
   cat "$pem"; } > "$bundle"
 cert-sync --quiet "${user[@]}" "$bundle"
 echo "Mono trusts $pem"
