@@ -232,7 +232,7 @@ sealed class Session
                 {
                     r.Byte(); int len = r.Byte();
                     p.Type = new SqlColumnType { Name = "datetime" };
-                    if (len == 8) { int days = r.Int(); uint ticks = r.UInt(); p.Value = new DateTime(1900, 1, 1).AddDays(days).AddTicks((long)Math.Round(ticks * 10000 * 10 / 3.0)); }
+                    if (len == 8) { int days = r.Int(); uint ticks = r.UInt(); p.Value = new DateTime(1900, 1, 1).AddDays(days).AddTicks((long)Math.Round(ticks * 100000L / 3.0)); }
                     else if (len == 4) { int days = r.UShort(); int mins = r.UShort(); p.Value = new DateTime(1900, 1, 1).AddDays(days).AddMinutes(mins); }
                     break;
                 }

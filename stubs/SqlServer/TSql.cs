@@ -252,7 +252,7 @@ static class TSql
             var rest = p.Skip(k).ToList();
             if (rest.Any(t => t.Is("IDENTITY")))
             {
-                defs.Add(col + " INTEGER PRIMARY KEY AUTOINCREMENT NOT NULL");
+                defs.Add(col + " integer PRIMARY KEY AUTOINCREMENT NOT NULL"); // lower case: reported as int, not as a computed value
                 continue;
             }
             var sb = new StringBuilder(col).Append(' ').Append(StorageType(type));
