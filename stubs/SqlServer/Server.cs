@@ -64,10 +64,19 @@ sealed class Broker
     readonly Dictionary<string, Queue<BrokerMessage>> _queues = new(StringComparer.OrdinalIgnoreCase);
     int _nextId;
 
-    public void Subscribe(string database, IEnumerable<string> tables, string key, string options)
+    /// <summary>
+    /// A query ran with a notification request. As on SQL Server, a query that notifications cannot watch
+    /// (SELECT *, a table named without its schema) is answered at once with an "invalid" notification.
+    /// </summary>
+    public void Subscribe(string database, IEnumerable<string> tables, string key, string options, bool valid)
     {
         var service = System.Text.RegularExpressions.Regex.Match(options ?? "", @"service=""?([^;""]+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups[1].Value.Trim();
-        lock (this) _subs.Add(new Subscription(database, new HashSet<string>(tables, StringComparer.OrdinalIgnoreCase), key, service, ++_nextId));
+        var sub = new Subscription(database, new HashSet<string>(tables, StringComparer.OrdinalIgnoreCase), key, service, Interlocked.Increment(ref _nextId));
+        lock (this)
+        {
+            if (valid) _subs.Add(sub);
+            else Fire(sub, "subscribe", "statement", "invalid");
+        }
     }
 
     /// <summary>Rows of these tables changed (committed): fire every subscription over them, once.</summary>
@@ -79,13 +88,18 @@ sealed class Broker
             foreach (var s in hit)
             {
                 _subs.Remove(s);
-                var body = "<qn:QueryNotification xmlns:qn=\"http://schemas.microsoft.com/SQL/Notifications/QueryNotification\" id=\"" + s.Id +
-                           "\" type=\"change\" source=\"data\" info=\"" + info + "\" database_id=\"5\" sid=\"0x01\"><qn:Message>" +
-                           SecurityElement.Escape(s.Key) + "</qn:Message></qn:QueryNotification>";
-                Queue(s.Service).Enqueue(new BrokerMessage("http://schemas.microsoft.com/SQL/Notifications/QueryNotification", Guid.NewGuid(), body));
+                Fire(s, "change", "data", info);
             }
-            if (hit.Count > 0) Monitor.PulseAll(this);
         }
+    }
+
+    void Fire(Subscription s, string type, string source, string info)
+    {
+        var body = "<qn:QueryNotification xmlns:qn=\"http://schemas.microsoft.com/SQL/Notifications/QueryNotification\" id=\"" + s.Id +
+                   "\" type=\"" + type + "\" source=\"" + source + "\" info=\"" + info + "\" database_id=\"5\" sid=\"0x01\"><qn:Message>" +
+                   SecurityElement.Escape(s.Key) + "</qn:Message></qn:QueryNotification>";
+        Queue(s.Service).Enqueue(new BrokerMessage("http://schemas.microsoft.com/SQL/Notifications/QueryNotification", Guid.NewGuid(), body));
+        Monitor.PulseAll(this);
     }
 
     Queue<BrokerMessage> Queue(string name)

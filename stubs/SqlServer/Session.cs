@@ -47,7 +47,7 @@ sealed class Session
                 var msg = _tds.Read();
                 if (msg == null) break;
                 var w = new TdsWriter();
-                if ((msg.Status & 0x08) != 0) Reset(w);
+                if ((msg.Status & 0x18) != 0) Reset(w, keepTransaction: (msg.Status & 0x08) == 0);
                 bool close = false;
                 switch (msg.Type)
                 {
@@ -74,9 +74,9 @@ sealed class Session
     }
 
     /// <summary>A pooled connection is reused: an open transaction rolls back, as on SQL Server.</summary>
-    void Reset(TdsWriter w)
+    void Reset(TdsWriter w, bool keepTransaction)
     {
-        if (_inTransaction) { Exec("ROLLBACK"); _inTransaction = false; _pendingChanges.Clear(); }
+        if (_inTransaction && !keepTransaction) { Exec("ROLLBACK"); _inTransaction = false; _pendingChanges.Clear(); }
         _identity = DBNull.Value;
         w.EnvChange(18, Array.Empty<byte>(), Array.Empty<byte>());
     }
@@ -503,7 +503,7 @@ sealed class Session
             }
             WriteResult(w, cols, rows, doneToken, more);
             _rowCount = rows.Count;
-            if (_notifyKey != null) _server.Broker.Subscribe(_db.Name, st.Tables, _notifyKey, _notifyOptions);
+            if (_notifyKey != null) _server.Broker.Subscribe(_db.Name, st.Tables, _notifyKey, _notifyOptions, st.Notifiable);
             return;
         }
         int changed = cmd.ExecuteNonQuery();

@@ -22,6 +22,7 @@ sealed class Statement
     public string Target;                    // the table an INSERT/UPDATE/DELETE writes
     public HashSet<string> Tables = new(StringComparer.OrdinalIgnoreCase);
     public List<string> Params = new();      // @names used, without '@'
+    public bool Notifiable = true;           // a query SQL Server accepts for notification: two-part table names, no *
 }
 
 static class TSql
@@ -94,14 +95,28 @@ static class TSql
         return list;
     }
 
-    /// <summary>Splits tokens into statements at top-level semicolons.</summary>
+    /// <summary>
+    /// Splits tokens into statements at top-level semicolons, and where T-SQL starts a new statement without one
+    /// (INSERT ... VALUES (...) SELECT @@IDENTITY): at SELECT/INSERT/UPDATE/DELETE outside brackets, unless the
+    /// SELECT belongs to the statement (INSERT ... SELECT, UNION SELECT).
+    /// </summary>
     public static List<List<Token>> Split(List<Token> tokens)
     {
         var result = new List<List<Token>>();
         var cur = new List<Token>();
+        int depth = 0;
         foreach (var t in tokens)
         {
-            if (t.IsSym(";")) { if (cur.Count > 0) result.Add(cur); cur = new(); continue; }
+            if (t.IsSym(";") && depth == 0) { if (cur.Count > 0) result.Add(cur); cur = new(); continue; }
+            if (depth == 0 && cur.Count > 0 && (t.Is("SELECT") || t.Is("INSERT") || t.Is("UPDATE") || t.Is("DELETE")) && !cur[0].Is("CREATE") && !cur[0].Is("WITH"))
+            {
+                var prev = cur[^1];
+                bool partOfStatement = prev.Is("UNION") || prev.Is("ALL") || prev.Is("EXCEPT") || prev.Is("INTERSECT") || prev.Is("AS")
+                    || (t.Is("SELECT") && cur[0].Is("INSERT") && !cur.Any(x => x.Is("VALUES")));
+                if (!partOfStatement) { result.Add(cur); cur = new(); }
+            }
+            if (t.IsSym("(")) depth++;
+            if (t.IsSym(")")) depth--;
             cur.Add(t);
         }
         if (cur.Count > 0) result.Add(cur);
@@ -117,6 +132,11 @@ static class TSql
     public static Statement Translate(List<Token> toks, Func<string, bool> isTextColumn)
     {
         var st = new Statement();
+        for (int k = 0; k < toks.Count; k++)
+        {
+            if (toks[k].IsSym("*") && k > 0 && (toks[k - 1].Is("SELECT") || toks[k - 1].IsSym(",") || toks[k - 1].IsSym("."))) st.Notifiable = false;
+            if ((toks[k].Is("FROM") || toks[k].Is("JOIN")) && k + 2 < toks.Count && toks[k + 1].IsIdent && !toks[k + 2].IsSym(".")) st.Notifiable = false;
+        }
         toks = DropDboPrefixes(toks);
         if (toks.Count > 0 && toks[0].Kind == Tok.Word) st.Verb = toks[0].Text.ToUpperInvariant();
         // tables read or written

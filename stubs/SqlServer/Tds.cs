@@ -206,11 +206,14 @@ sealed class SqlColumnType
                 case double: if (name != "nvarchar") name = "float"; break;
                 case byte[]: name = "varbinary"; break;
                 case decimal: return new SqlColumnType { Name = "decimal", Precision = 38, Scale = 0 };
+                case string str when name is null or "datetime" && DateText.IsMatch(str): name = "datetime"; break;
                 default: name = "nvarchar"; break;
             }
         }
         return new SqlColumnType { Name = name ?? "nvarchar" };
     }
+
+    static readonly System.Text.RegularExpressions.Regex DateText = new(@"^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d(\.\d+)?$");
 
     public void WriteTypeInfo(TdsWriter w)
     {
