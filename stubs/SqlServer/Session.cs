@@ -49,15 +49,26 @@ sealed class Session
                 var w = new TdsWriter();
                 if ((msg.Status & 0x18) != 0) Reset(w, keepTransaction: (msg.Status & 0x08) == 0);
                 bool close = false;
-                switch (msg.Type)
+                try
                 {
-                    case TdsStream.PreLogin: _tds.Write(TdsStream.TabularResult, PreLoginResponse()); continue;
-                    case TdsStream.Login7: close = !Login(msg.Data, w); break;
-                    case TdsStream.SqlBatch: Batch(msg.Data, w); break;
-                    case TdsStream.Rpc: Rpc(msg.Data, w); break;
-                    case TdsStream.TransactionManager: TransactionRequest(msg.Data, w); break;
-                    case TdsStream.Attention: w.Done(0xFD, TdsWriter.DoneAttention, 0, 0); break;
-                    default: w.Message(true, 50000, 1, 16, "Unsupported request type " + msg.Type); w.Done(0xFD, TdsWriter.DoneError, 0, 0); break;
+                    switch (msg.Type)
+                    {
+                        case TdsStream.PreLogin: _tds.Write(TdsStream.TabularResult, PreLoginResponse()); continue;
+                        case TdsStream.Login7: close = !Login(msg.Data, w); break;
+                        case TdsStream.SqlBatch: Batch(msg.Data, w); break;
+                        case TdsStream.Rpc: Rpc(msg.Data, w); break;
+                        case TdsStream.TransactionManager: TransactionRequest(msg.Data, w); break;
+                        case TdsStream.Attention: w.Done(0xFD, TdsWriter.DoneAttention, 0, 0); break;
+                        default: throw new SqlError(50000, "Unsupported request type " + msg.Type);
+                    }
+                }
+                catch (Exception ex) when (ex is not IOException and not SocketException)
+                {
+                    // a request the stand-in cannot read or run still gets an answer the client can raise
+                    w = new TdsWriter();
+                    var (number, text) = ex switch { SqlError e => (e.Number, e.Message), SqliteException e => MapError(e), _ => (50000, ex.Message) };
+                    w.Message(true, number, 1, 16, text);
+                    w.Done(0xFD, TdsWriter.DoneError, 0, 0);
                 }
                 _tds.Write(TdsStream.TabularResult, w.ToArray());
                 if (close) break;
@@ -374,12 +385,7 @@ sealed class Session
         }
         catch (Exception ex)
         {
-            var (number, message) = ex switch
-            {
-                SqlError e => (e.Number, e.Message),
-                SqliteException e => MapError(e),
-                _ => (50000, ex.Message),
-            };
+            var (number, message) = ex switch { SqlError e => (e.Number, e.Message), SqliteException e => MapError(e), _ => (50000, ex.Message) };
             w.Message(true, number, 1, 16, message);
             w.Done(rpc ? (byte)0xFE : (byte)0xFD, TdsWriter.DoneError, 0, 0);
             return;
