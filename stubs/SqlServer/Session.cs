@@ -47,17 +47,28 @@ sealed class Session
                 var msg = _tds.Read();
                 if (msg == null) break;
                 var w = new TdsWriter();
-                if ((msg.Status & 0x08) != 0) Reset(w);
+                if ((msg.Status & 0x18) != 0) Reset(w, keepTransaction: (msg.Status & 0x08) == 0);
                 bool close = false;
-                switch (msg.Type)
+                try
                 {
-                    case TdsStream.PreLogin: _tds.Write(TdsStream.TabularResult, PreLoginResponse()); continue;
-                    case TdsStream.Login7: close = !Login(msg.Data, w); break;
-                    case TdsStream.SqlBatch: Batch(msg.Data, w); break;
-                    case TdsStream.Rpc: Rpc(msg.Data, w); break;
-                    case TdsStream.TransactionManager: TransactionRequest(msg.Data, w); break;
-                    case TdsStream.Attention: w.Done(0xFD, TdsWriter.DoneAttention, 0, 0); break;
-                    default: w.Message(true, 50000, 1, 16, "Unsupported request type " + msg.Type); w.Done(0xFD, TdsWriter.DoneError, 0, 0); break;
+                    switch (msg.Type)
+                    {
+                        case TdsStream.PreLogin: _tds.Write(TdsStream.TabularResult, PreLoginResponse()); continue;
+                        case TdsStream.Login7: close = !Login(msg.Data, w); break;
+                        case TdsStream.SqlBatch: Batch(msg.Data, w); break;
+                        case TdsStream.Rpc: Rpc(msg.Data, w); break;
+                        case TdsStream.TransactionManager: TransactionRequest(msg.Data, w); break;
+                        case TdsStream.Attention: w.Done(0xFD, TdsWriter.DoneAttention, 0, 0); break;
+                        default: throw new SqlError(50000, "Unsupported request type " + msg.Type);
+                    }
+                }
+                catch (Exception ex) when (ex is not IOException and not SocketException)
+                {
+                    // a request the stand-in cannot read or run still gets an answer the client can raise
+                    w = new TdsWriter();
+                    var (number, text) = ex switch { SqlError e => (e.Number, e.Message), SqliteException e => MapError(e), _ => (50000, ex.Message) };
+                    w.Message(true, number, 1, 16, text);
+                    w.Done(0xFD, TdsWriter.DoneError, 0, 0);
                 }
                 _tds.Write(TdsStream.TabularResult, w.ToArray());
                 if (close) break;
@@ -74,9 +85,9 @@ sealed class Session
     }
 
     /// <summary>A pooled connection is reused: an open transaction rolls back, as on SQL Server.</summary>
-    void Reset(TdsWriter w)
+    void Reset(TdsWriter w, bool keepTransaction)
     {
-        if (_inTransaction) { Exec("ROLLBACK"); _inTransaction = false; _pendingChanges.Clear(); }
+        if (_inTransaction && !keepTransaction) { Exec("ROLLBACK"); _inTransaction = false; _pendingChanges.Clear(); }
         _identity = DBNull.Value;
         w.EnvChange(18, Array.Empty<byte>(), Array.Empty<byte>());
     }
@@ -232,7 +243,7 @@ sealed class Session
                 {
                     r.Byte(); int len = r.Byte();
                     p.Type = new SqlColumnType { Name = "datetime" };
-                    if (len == 8) { int days = r.Int(); uint ticks = r.UInt(); p.Value = new DateTime(1900, 1, 1).AddDays(days).AddTicks((long)Math.Round(ticks * 10000 * 10 / 3.0)); }
+                    if (len == 8) { int days = r.Int(); uint ticks = r.UInt(); p.Value = new DateTime(1900, 1, 1).AddDays(days).AddTicks((long)Math.Round(ticks * 100000L / 3.0)); }
                     else if (len == 4) { int days = r.UShort(); int mins = r.UShort(); p.Value = new DateTime(1900, 1, 1).AddDays(days).AddMinutes(mins); }
                     break;
                 }
@@ -374,12 +385,7 @@ sealed class Session
         }
         catch (Exception ex)
         {
-            var (number, message) = ex switch
-            {
-                SqlError e => (e.Number, e.Message),
-                SqliteException e => MapError(e),
-                _ => (50000, ex.Message),
-            };
+            var (number, message) = ex switch { SqlError e => (e.Number, e.Message), SqliteException e => MapError(e), _ => (50000, ex.Message) };
             w.Message(true, number, 1, 16, message);
             w.Done(rpc ? (byte)0xFE : (byte)0xFD, TdsWriter.DoneError, 0, 0);
             return;
@@ -503,7 +509,7 @@ sealed class Session
             }
             WriteResult(w, cols, rows, doneToken, more);
             _rowCount = rows.Count;
-            if (_notifyKey != null) _server.Broker.Subscribe(_db.Name, st.Tables, _notifyKey, _notifyOptions);
+            if (_notifyKey != null) _server.Broker.Subscribe(_db.Name, st.Tables, _notifyKey, _notifyOptions, st.Notifiable);
             return;
         }
         int changed = cmd.ExecuteNonQuery();
