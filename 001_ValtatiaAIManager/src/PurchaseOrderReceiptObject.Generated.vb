@@ -4,9 +4,7 @@ Option Explicit On
 '''<summary>
 '''Typed DataSet of the PurchaseOrderReceiptObject XML message (<PurchaseOrderReceiptObject><PurchaseOrderReceipt>...): the parts its Designer pieces leave out.
 '''</summary>
-<Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
- Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "15.0.0.0"),  _
- Global.System.Serializable(),  _
+<Global.System.Serializable(),  _
  Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
  Global.System.ComponentModel.ToolboxItem(true),  _
  Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
