@@ -3,6 +3,7 @@
 // tabs share the MDI client's area side by side (or one above the other), each with a strip of tabs over its
 // forms. A right click on a tab opens 005's tab menu.
 using System;
+using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
@@ -99,13 +100,15 @@ namespace Infragistics.Win.UltraWinTabbedMdi
         private Size imageSize = new Size(16, 16);
         private Orientation orientation = Orientation.Vertical;
         private Dictionary<string, int> pendingLayout;
+        private bool positioning;
+        private readonly List<Form> hiddenByMaximize = new List<Form>();
 
         private readonly EventHandler MenuItemClickHandler;
         private readonly SubObjectDisposedEventHandler MenuItemDisposedHandler;
         private readonly MdiTabGroupsCollection tabGroups = new MdiTabGroupsCollection();
         private readonly List<MdiTab> hiddenTabs = new List<MdiTab>();
-        private readonly Dictionary<MdiTabGroup, MdiTabGroupControl> tabGroupControls = new Dictionary<MdiTabGroup, MdiTabGroupControl>();
-        private readonly Dictionary<MdiTabGroup, SplitterBarControl> splitterControls = new Dictionary<MdiTabGroup, SplitterBarControl>();
+        private readonly Hashtable tabGroupControls = new Hashtable();
+        private readonly Hashtable splitterControls = new Hashtable();
         private readonly TabGroupManager tabGroupManager;
         private readonly TabGroupSettings tabGroupSettings = new TabGroupSettings();
         private readonly MdiTabSettings tabSettings = new MdiTabSettings();
@@ -175,8 +178,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
         /// <summary>The strip showing group's tabs, or null.</summary>
         public MdiTabGroupControl GetTabGroupControl(MdiTabGroup group)
         {
-            MdiTabGroupControl c;
-            return this.tabGroupControls.TryGetValue(group, out c) ? c : null;
+            return (MdiTabGroupControl)this.tabGroupControls[group];
         }
 
         #endregion
@@ -187,8 +189,11 @@ namespace Infragistics.Win.UltraWinTabbedMdi
         internal bool HasTabGroups { get { return this.tabGroups.Count > 0; } }
         internal bool HasNestedTabGroups { get { return this.tabGroups.Count > 1; } }
         internal TabGroupManager TabGroupManager { get { return this.tabGroupManager; } }
-        internal Dictionary<MdiTabGroup, MdiTabGroupControl> TabGroupControls { get { return this.tabGroupControls; } }
-        internal Dictionary<MdiTabGroup, SplitterBarControl> SplitterControls { get { return this.splitterControls; } }
+        /// <summary>The strip of each group (null for a group that has none).</summary>
+        internal Hashtable TabGroupControls { get { return this.tabGroupControls; } }
+
+        /// <summary>The splitter after each group (null for a group that has none).</summary>
+        internal Hashtable SplitterControls { get { return this.splitterControls; } }
         internal UIElementBorderStyle SplitterBorderStyleResolved { get { return UIElementBorderStyle.Solid; } }
         internal ViewStyle ViewStyleResolved { get { return this.viewStyle == ViewStyle.Default ? ViewStyle.Standard : this.viewStyle; } }
         internal Image NewHorizontalGroupImage { get { return null; } }
@@ -342,7 +347,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
             form.VisibleChanged += (s, e) => this.OnFormVisibleChanged(tab);
             form.TextChanged += (s, e) => this.DirtyTabGroups(MdiTabGroup.TabManagerChangeType.TabSize);
             this.InvokeEvent(TabbedMdiEventIds.InitializeTab, new MdiTabEventArgs(tab));
-            if (!form.Visible && form.IsHandleCreated) { this.hiddenTabs.Add(tab); return; }
+            if (!form.Visible) { this.hiddenTabs.Add(tab); return; }
             this.PlaceTab(tab);
         }
 
@@ -374,7 +379,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
 
         private void OnFormVisibleChanged(MdiTab tab)
         {
-            if (tab.Form.IsDisposed) return;
+            if (tab.Form.IsDisposed || this.positioning) return;
             if (!tab.Form.Visible && tab.TabGroup != null)
             {
                 this.TakeOutOfGroup(tab);
@@ -480,10 +485,10 @@ namespace Infragistics.Win.UltraWinTabbedMdi
                 this.tabGroupControls[g] = c;
                 this.mdiParent.Controls.Add(c);
             }
-            foreach (MdiTabGroup g in new List<MdiTabGroup>(this.tabGroupControls.Keys))
+            foreach (MdiTabGroup g in new ArrayList(this.tabGroupControls.Keys))
             {
                 if (this.tabGroups.IndexOf(g) >= 0) continue;
-                MdiTabGroupControl c = this.tabGroupControls[g];
+                MdiTabGroupControl c = (MdiTabGroupControl)this.tabGroupControls[g];
                 this.tabGroupControls.Remove(g);
                 c.Dispose();
             }
@@ -498,10 +503,10 @@ namespace Infragistics.Win.UltraWinTabbedMdi
         private void CreateSplitterControls()
         {
             if (this.mdiParent == null) return;
-            foreach (MdiTabGroup g in new List<MdiTabGroup>(this.splitterControls.Keys))
+            foreach (MdiTabGroup g in new ArrayList(this.splitterControls.Keys))
             {
                 if (this.tabGroups.IndexOf(g) >= 0 && this.tabGroupManager.NeedsSplitter(g)) continue;
-                this.splitterControls[g].Dispose();
+                ((SplitterBarControl)this.splitterControls[g]).Dispose();
                 this.splitterControls.Remove(g);
             }
             foreach (MdiTabGroup g in this.tabGroups)
@@ -527,17 +532,35 @@ namespace Infragistics.Win.UltraWinTabbedMdi
         /// <summary>Places each group's strip and forms in its part of the MDI client.</summary>
         internal void PositionAndSizeTabGroups()
         {
-            if (this.mdiClient == null || !this.Enabled || this.IsInitializing) return;
-            Dictionary<MdiTabGroup, Rectangle> areas = this.tabGroupManager.Arrange(this.mdiClient.Bounds);
-            foreach (KeyValuePair<MdiTabGroup, MdiTabGroupControl> pair in this.tabGroupControls)
+            if (this.mdiClient == null || !this.Enabled || this.IsInitializing || this.positioning) return;
+            this.positioning = true;
+            try { this.PlaceGroups(); }
+            finally { this.positioning = false; }
+            this.RefreshSplitterIntersections();
+        }
+
+        /// <summary>Shows the groups that have room (all but the active one are hidden while it is maximized).</summary>
+        private void PlaceGroups()
+        {
+            Rectangle clientArea = this.mdiClient.IsHandleCreated
+                ? this.mdiParent.RectangleToClient(this.mdiClient.RectangleToScreen(this.mdiClient.ClientRectangle))
+                : this.mdiClient.Bounds;
+            Dictionary<MdiTabGroup, Rectangle> areas = this.tabGroupManager.Arrange(clientArea);
+            foreach (DictionaryEntry pair in this.tabGroupControls)
             {
+                MdiTabGroup group = (MdiTabGroup)pair.Key;
                 Rectangle area;
-                bool shown = areas.TryGetValue(pair.Key, out area);
-                MdiTabGroupControl strip = pair.Value;
+                bool shown = areas.TryGetValue(group, out area);
+                MdiTabGroupControl strip = (MdiTabGroupControl)pair.Value;
                 strip.Visible = shown;
                 if (!shown)
                 {
-                    foreach (MdiTab t in pair.Key.Tabs) if (!t.Form.IsDisposed) t.Form.Visible = false;
+                    foreach (MdiTab t in group.Tabs)
+                    {
+                        if (t.Form.IsDisposed || !t.Form.Visible) continue;
+                        this.hiddenByMaximize.Add(t.Form);
+                        t.Form.Visible = false;
+                    }
                     continue;
                 }
                 strip.Bounds = new Rectangle(area.X, area.Y, area.Width, strip.Height);
@@ -545,23 +568,24 @@ namespace Infragistics.Win.UltraWinTabbedMdi
                 Point origin = this.mdiClient.PointToClient(this.mdiParent.PointToScreen(new Point(area.X, area.Y + strip.Height)));
                 if (!this.mdiClient.IsHandleCreated) origin = new Point(area.X - this.mdiClient.Left, area.Y - this.mdiClient.Top + strip.Height);
                 Rectangle formRect = new Rectangle(origin, new Size(area.Width, Math.Max(0, area.Height - strip.Height)));
-                MdiTab selected = pair.Key.SelectedTab;
-                foreach (MdiTab t in pair.Key.Tabs)
+                MdiTab selected = group.SelectedTab;
+                foreach (MdiTab t in group.Tabs)
                 {
                     if (t.Form.IsDisposed) continue;
                     if (t.Form.WindowState != FormWindowState.Normal) t.Form.WindowState = FormWindowState.Normal;
                     t.Form.Bounds = formRect;
+                    if (this.hiddenByMaximize.Remove(t.Form)) t.Form.Visible = true;
                 }
                 if (selected != null && !selected.Form.IsDisposed) selected.Form.BringToFront();
                 strip.Invalidate();
             }
-            foreach (KeyValuePair<MdiTabGroup, SplitterBarControl> pair in this.splitterControls)
+            foreach (DictionaryEntry pair in this.splitterControls)
             {
-                pair.Value.Orientation = this.orientation;
-                pair.Value.Bounds = this.tabGroupManager.GetSplitterControlRectangle(pair.Key);
-                pair.Value.BringToFront();
+                SplitterBarControl splitter = (SplitterBarControl)pair.Value;
+                splitter.Orientation = this.orientation;
+                splitter.Bounds = this.tabGroupManager.GetSplitterControlRectangle((MdiTabGroup)pair.Key);
+                splitter.BringToFront();
             }
-            this.RefreshSplitterIntersections();
         }
 
         #endregion
