@@ -1,6 +1,7 @@
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
+using Infragistics.Win;
 using Infragistics.Win.UltraWinTabbedMdi;
 using Infragistics.Win.UltraWinTabs;
 using Xunit;
@@ -10,10 +11,13 @@ namespace Infragistics.Tests
     /// <summary>Part 005's tab menu in an MDI window set up as the program's main window sets up its manager.</summary>
     public class TabbedMdiMenuTests
     {
-        private static UltraTabbedMdiManager OpenMdiWindow(Form parent)
+        private static UltraTabbedMdiManager OpenMdiWindow(Form parent, string settingsKey = null, SaveSettingsFormat format = SaveSettingsFormat.Binary)
         {
             UltraTabbedMdiManager manager = new UltraTabbedMdiManager(new Container());
             ((ISupportInitialize)manager).BeginInit();
+            manager.SaveSettings = settingsKey != null;
+            manager.SettingsKey = settingsKey;
+            manager.SaveSettingsFormat = format;
             parent.IsMdiContainer = true;
             parent.ClientSize = new Size(800, 600);
             manager.MdiParent = parent;
@@ -91,6 +95,33 @@ namespace Infragistics.Tests
                 Assert.Same(manager.TabGroups[1], manager.TabFromForm(items).TabGroup);
                 Assert.True(items.Left > customers.Left);
                 Assert.Equal(new[] { "Close", "-", "Move to Previous Tab Group" }, Window.Entries(RightClickTab(manager, items)));
+            }
+        }
+    
+        [Fact]
+        public void SavedLayoutPutsReopenedFormsBackInTheirGroups()
+        {
+            string key = "Infragistics.Tests." + System.Guid.NewGuid().ToString("N");
+            using (Form parent = new Form())
+            {
+                UltraTabbedMdiManager manager = OpenMdiWindow(parent, key);
+                OpenChild(parent, "Customers");
+                Form items = OpenChild(parent, "Items");
+                Window.Entry(RightClickTab(manager, items), "New Horizontal Tab Group").PerformClick();
+                manager.SaveComponentSettings();
+            }
+
+            using (Form parent = new Form())
+            {
+                // Xml holds nothing under this key, so loading falls back to the binary data saved above.
+                UltraTabbedMdiManager manager = OpenMdiWindow(parent, key, SaveSettingsFormat.Xml);
+                Form items = OpenChild(parent, "Items");
+                Form customers = OpenChild(parent, "Customers");
+                Assert.Equal(2, manager.TabGroups.Count);
+                Assert.Same(manager.TabGroups[0], manager.TabFromForm(customers).TabGroup);
+                Assert.Same(manager.TabGroups[1], manager.TabFromForm(items).TabGroup);
+                Assert.True(items.Top > customers.Top);
+                manager.ResetComponentSettings();
             }
         }
     }

@@ -120,17 +120,9 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGridColumn this[int index] { get { return this.list[index]; } }
 
         /// <summary>The column of that key; an unknown key throws.</summary>
-        public UltraGridColumn this[string key]
-        {
-            get
-            {
-                UltraGridColumn c = this.list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
-                if (c == null) throw new ArgumentException(Infragistics.Shared.SR.GetString("LE_UnknownKey", key), "key");
-                return c;
-            }
-        }
+        public UltraGridColumn this[string key] { get { return Infragistics.Shared.KeyedLookup.Get(this.list, c => c.Key, key); } }
 
-        public bool Exists(string key) { return this.list.Exists(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase)); }
+        public bool Exists(string key) { return Infragistics.Shared.KeyedLookup.Find(this.list, c => c.Key, key) != null; }
         internal void Add(UltraGridColumn column) { this.list.Add(column); }
         public IEnumerator<UltraGridColumn> GetEnumerator() { return this.list.GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return this.list.GetEnumerator(); }

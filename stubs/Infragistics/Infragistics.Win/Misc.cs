@@ -98,15 +98,7 @@ namespace Infragistics.Win.UltraWinTabControl
         public UltraTab this[int index] { get { return this.list[index]; } }
 
         /// <summary>The tab of that key; an unknown key throws.</summary>
-        public UltraTab this[string key]
-        {
-            get
-            {
-                UltraTab t = this.list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
-                if (t == null) throw new ArgumentException(Infragistics.Shared.SR.GetString("LE_UnknownKey", key), "key");
-                return t;
-            }
-        }
+        public UltraTab this[string key] { get { return Infragistics.Shared.KeyedLookup.Get(this.list, t => t.Key, key); } }
 
         public int IndexOf(UltraTab tab) { return this.list.IndexOf(tab); }
 
@@ -140,7 +132,7 @@ namespace Infragistics.Win.UltraWinTabControl
 
     public delegate void SelectedTabChangedEventHandler(object sender, SelectedTabChangedEventArgs e);
 
-    /// <summary>Tabs shown as a row of buttons over the selected tab's page; the shared page stays under every tab.</summary>
+    /// <summary>Tabs shown as a row of buttons over the selected tab's page (the shared controls page is kept hidden).</summary>
     public class UltraTabControl : Control, ISupportInitialize
     {
         private readonly UltraTabsCollection tabs;

@@ -2,6 +2,7 @@
 // interface (no key is made: components leave their licence unset), sub-objects that announce disposal,
 // and the localized attributes the parts put on their members. Written from the callers in 001, 003 and 005.
 using System;
+using System.Collections.Generic;
 using System.ComponentModel;
 using System.Globalization;
 using System.Resources;
@@ -37,6 +38,25 @@ namespace Infragistics.Shared
         public static string GetString(string name) { return table.GetString(name); }
 
         public static string GetString(string name, params object[] args) { return table.GetString(name, args); }
+    }
+
+    /// <summary>Finds a collection's member by key (ignoring case), as every keyed collection of the suite does.</summary>
+    public static class KeyedLookup
+    {
+        public static T Find<T>(IEnumerable<T> items, Func<T, string> keyOf, string key) where T : class
+        {
+            foreach (T item in items)
+                if (string.Equals(keyOf(item), key, StringComparison.OrdinalIgnoreCase)) return item;
+            return null;
+        }
+
+        /// <summary>The member of that key; an unknown key throws.</summary>
+        public static T Get<T>(IEnumerable<T> items, Func<T, string> keyOf, string key) where T : class
+        {
+            T item = Find(items, keyOf, key);
+            if (item == null) throw new ArgumentException(SR.GetString("LE_UnknownKey", key), "key");
+            return item;
+        }
     }
 
     /// <summary>A licence a component holds; the stand-in issues none.</summary>

@@ -8,6 +8,7 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
+using Infragistics.Shared;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
@@ -83,22 +84,9 @@ namespace Infragistics.Win.UltraWinToolbars
         public ToolBase this[int index] { get { return this.list[index]; } }
 
         /// <summary>The tool of that key; an unknown key throws.</summary>
-        public ToolBase this[string key]
-        {
-            get
-            {
-                foreach (ToolBase t in this.list)
-                    if (string.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase)) return t;
-                throw new ArgumentException(Infragistics.Shared.SR.GetString("LE_UnknownKey", key), "key");
-            }
-        }
+        public ToolBase this[string key] { get { return KeyedLookup.Get(this.list, t => t.Key, key); } }
 
-        public bool Exists(string key)
-        {
-            foreach (ToolBase t in this.list)
-                if (string.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase)) return true;
-            return false;
-        }
+        public bool Exists(string key) { return KeyedLookup.Find(this.list, t => t.Key, key) != null; }
 
         public void Add(ToolBase tool) { this.list.Add(tool); }
         public void AddRange(ToolBase[] tools) { this.list.AddRange(tools); }

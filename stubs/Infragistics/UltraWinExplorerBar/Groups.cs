@@ -5,6 +5,7 @@ using System.Collections;
 using System.Collections.Generic;
 using System.Drawing;
 using System.Windows.Forms;
+using Infragistics.Shared;
 
 namespace Infragistics.Win.UltraWinExplorerBar
 {
@@ -19,17 +20,9 @@ namespace Infragistics.Win.UltraWinExplorerBar
         public UltraExplorerBarGroup this[int index] { get { return this.list[index]; } }
 
         /// <summary>The group of that key; an unknown key throws.</summary>
-        public UltraExplorerBarGroup this[string key]
-        {
-            get
-            {
-                UltraExplorerBarGroup g = this.list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
-                if (g == null) throw new ArgumentException(Infragistics.Shared.SR.GetString("LE_UnknownKey", key), "key");
-                return g;
-            }
-        }
+        public UltraExplorerBarGroup this[string key] { get { return KeyedLookup.Get(this.list, g => g.Key, key); } }
 
-        public bool Exists(string key) { return this.list.Exists(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase)); }
+        public bool Exists(string key) { return KeyedLookup.Find(this.list, g => g.Key, key) != null; }
 
         public int IndexOf(UltraExplorerBarGroup group) { return this.list.IndexOf(group); }
 
@@ -85,17 +78,9 @@ namespace Infragistics.Win.UltraWinExplorerBar
         public UltraExplorerBarItem this[int index] { get { return this.list[index]; } }
 
         /// <summary>The item of that key; an unknown key throws.</summary>
-        public UltraExplorerBarItem this[string key]
-        {
-            get
-            {
-                UltraExplorerBarItem i = this.list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
-                if (i == null) throw new ArgumentException(Infragistics.Shared.SR.GetString("LE_UnknownKey", key), "key");
-                return i;
-            }
-        }
+        public UltraExplorerBarItem this[string key] { get { return KeyedLookup.Get(this.list, i => i.Key, key); } }
 
-        public bool Exists(string key) { return this.list.Exists(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase)); }
+        public bool Exists(string key) { return KeyedLookup.Find(this.list, i => i.Key, key) != null; }
 
         public int IndexOf(UltraExplorerBarItem item) { return this.list.IndexOf(item); }
 
