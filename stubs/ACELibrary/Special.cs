@@ -230,7 +230,7 @@ namespace ACELibrary.Suppliers
         public PurchaseOrderReceipt(string userName, string connectionString) : base(userName, connectionString) { }
         protected override int SystemObjectID => 53;
         protected override string KeyColumn => "TransactionID";
-        protected override ChildTable[] Children => new[] { new ChildTable("PurchaseOrderReceiptItem", "PurchaseOrderReceiptItemID", "TransactionID") };
+        protected override ChildTable[] Children => new[] { new ChildTable("PurchaseOrderReceiptItem", "TransActionLineID", "TransactionID") };
 
         /// <summary>One receipt line per order line still to receive, for the quantity outstanding.</summary>
         public DataSet PrefillReceipt(int purchaseOrderID, int transactionID)
