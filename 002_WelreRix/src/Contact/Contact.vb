@@ -24,7 +24,7 @@ Namespace Contact
         ''' <summary>
         ''' Returns -1 when the string does not parse as XML. The exception is dropped.
         ''' </summary>
-        Public Overloads Function Insert(ByVal xmlString As String) As Integer
+        Public Overrides Function Insert(ByVal xmlString As String) As Integer
             Dim xmlDoc As New Xml.XmlDocument
             Try
                 xmlDoc.LoadXml(xmlString)
@@ -39,7 +39,7 @@ Namespace Contact
         ''' Returns -1 when validation fails. Otherwise it returns the value the business object's
         ''' Insert gives.
         ''' </summary>
-        Public Overloads Function Insert(ByVal xmlDocument As Xml.XmlDocument) As Integer
+        Public Overrides Function Insert(ByVal xmlDocument As Xml.XmlDocument) As Integer
 
             Dim businessObjectDataSet As New DataSet
             Dim FirstName As System.Xml.XmlNode = xmlDocument.SelectSingleNode("/ContactObject/Contact/FirstName")
@@ -82,7 +82,7 @@ Namespace Contact
         ''' Returns silently when the string does not parse, so the caller cannot tell that nothing
         ''' was updated.
         ''' </summary>
-        Public Overloads Sub Update(ByVal xmlString As String)
+        Public Overrides Sub Update(ByVal xmlString As String)
             Dim xmlDoc As New System.Xml.XmlDocument
             Try
                 xmlDoc.LoadXml(xmlString)
@@ -94,7 +94,7 @@ Namespace Contact
 
         End Sub
 
-        Public Overloads Sub Update(ByVal xmlDocument As Xml.XmlDocument)
+        Public Overrides Sub Update(ByVal xmlDocument As Xml.XmlDocument)
 
             Dim businessObjectDataSet As New DataSet
 

@@ -34,7 +34,7 @@ Namespace ContractManagement
         ''' If the XML does not parse, ContractID is missing or bad, or the stored contract cannot
         ''' be read, the update is dropped silently.
         ''' </summary>
-        Public Overloads Sub Update(ByVal xmlString As String)
+        Public Overrides Sub Update(ByVal xmlString As String)
             Dim xmlDoc As New Xml.XmlDocument
             Try
                 xmlDoc.LoadXml(xmlString)
@@ -61,7 +61,7 @@ Namespace ContractManagement
         ''' <summary>
         ''' Unlike the string overload, conversion and lookup errors propagate to the caller here.
         ''' </summary>
-        Public Overloads Sub Update(ByVal xmlDocument As Xml.XmlDocument)
+        Public Overrides Sub Update(ByVal xmlDocument As Xml.XmlDocument)
 
             Dim businessObjectDataSet As New DataSet
 

@@ -24,7 +24,7 @@ Namespace SystemSettings
         ''' Fetches the record by ID and hands the loaded DataSet to the library Delete, so the ID
         ''' must match an existing conversion.
         ''' </summary>
-        Public Overloads Sub Delete(ByVal BusinessObjectID As Integer)
+        Public Overrides Sub Delete(ByVal BusinessObjectID As Integer)
 
             With DirectCast(mBusinessObject, ACELibrary.SystemSettings.CurrencyConversion)
                 .Delete(.GetByID(BusinessObjectID, False, ""))
