@@ -190,6 +190,9 @@ static class Program
             new XAttribute(XNamespace.Xmlns + "xsi", Xsi),
             new XElement(Soap + "Body", body)));
         ctx.Response.StatusCode = status;
+        // One request per connection: Mono's WCF client can leave a connection of a finished call
+        // unread, and with its limit of two per host a third call would wait for one.
+        ctx.Response.Headers.Connection = "close";
         ctx.Response.ContentType = "text/xml; charset=utf-8";
         await ctx.Response.WriteAsync(doc.ToString(SaveOptions.DisableFormatting));
     }

@@ -1,5 +1,3 @@
-Imports System.ServiceModel
-Imports System.Threading
 Imports Valtatia.AI.Manager
 
 ''' <summary>
@@ -30,9 +28,10 @@ Public Class MyobAdvancedStandIn
             Path.Combine(strRoot, "stubs", "MyobAdvanced", "bin", "Debug", "net10.0", "MyobAdvanced.dll"), Port, m_strDataFile))
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
+        info.RedirectStandardError = True
         m_process = Process.Start(info)
         Dim strLine As String = m_process.StandardOutput.ReadLine()
-        If strLine Is Nothing OrElse Not strLine.StartsWith("listening") Then Throw New InvalidOperationException("MYOB Advanced stand-in did not start: " & strLine)
+        If strLine Is Nothing OrElse Not strLine.StartsWith("listening") Then Throw New InvalidOperationException("MYOB Advanced stand-in did not start: " & strLine & m_process.StandardError.ReadToEnd())
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -48,41 +47,88 @@ Public Class MyobAdvancedCollection
     Implements ICollectionFixture(Of MyobAdvancedStandIn)
 End Class
 
+''' <summary>
+''' Runs an action while a timer closes each message box it shows, and answers them as "caption: text".
+''' </summary>
+Friend Module MessageBoxes
+    Friend Function Recorded(action As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
+                        ' Mono's message box form keeps its text in this field.
+                        Dim field = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        If field IsNot Nothing Then
+                            shown.Add(frm.Text & ": " & CStr(field.GetValue(frm)))
+                            frm.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+End Module
+
 <Collection("MYOB Advanced")>
 Public Class MyobAdvancedTests
+    Implements IDisposable
 
-    Private ReadOnly m_standIn As MyobAdvancedStandIn
+    Private ReadOnly m_strSavedSettings As String
 
     Public Sub New(standIn As MyobAdvancedStandIn)
-        m_standIn = standIn
+        ' Test API saves the settings file; keep the machine's own.
+        m_strSavedSettings = If(File.Exists(clsSettings.SettingsFile), File.ReadAllText(clsSettings.SettingsFile), Nothing)
+        g_AppSettings.MyobAdvWSEndpointURL = standIn.Url
+        g_AppSettings.MyobAdvAPIUsername = "admin"
+        g_AppSettings.MyobAdvAPIPass = "s3cret"
+        g_AppSettings.MyobAdvCompanyName = "Demo"
+        g_AppSettings.MyobAdvBranchName = "WA"
     End Sub
 
-    Private Function NewClient() As MyOBElsaNo.DefaultSoapClient
-        Dim binding As New BasicHttpBinding()
-        binding.AllowCookies = True
-        binding.Security.Mode = BasicHttpSecurityMode.Transport
-        Return New MyOBElsaNo.DefaultSoapClient(binding, New EndpointAddress(m_standIn.Url))
-    End Function
-
-    <Fact>
-    Public Sub ClientLogsInListsAndLogsOut()
-        Dim client = NewClient()
-        client.Login("admin", "s3cret", "Demo", "WA", "")
-        Dim orders = client.GetList(New MyOBElsaNo.ProductionOrder())
-        Assert.Equal(2, orders.Length)
-        Dim po = DirectCast(orders(1), MyOBElsaNo.ProductionOrder)
-        Assert.Equal("AM000102", po.ProductionNbr.Value)
-        Assert.Equal(4.5D, po.QtytoProduce.Value)
-        Dim sales = client.GetList(New MyOBElsaNo.SaleOrder())
-        Assert.Equal("SO004711", DirectCast(sales(0), MyOBElsaNo.SaleOrder).OrderNbr.Value)
-        client.Logout()
-        Assert.Throws(Of FaultException)(Sub() client.GetList(New MyOBElsaNo.ProductionOrder()))
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If m_strSavedSettings Is Nothing Then
+            File.Delete(clsSettings.SettingsFile)
+        Else
+            File.WriteAllText(clsSettings.SettingsFile, m_strSavedSettings)
+        End If
     End Sub
 
     <Fact>
-    Public Sub WrongPasswordFaults()
-        Dim ex = Assert.Throws(Of FaultException)(Sub() NewClient().Login("admin", "wrong", "Demo", "WA", ""))
-        Assert.Contains("Invalid credentials", ex.Message)
+    Public Sub TestApiLogsInAndOutAndShowsAWrongPassword()
+        Using frm As New frmMyOBAdvAPI()
+            frm.Show()
+            Assert.Equal({": Tested Sucessfully!"}, Recorded(Sub() frm.btnMyOBAdvTestAPI.PerformClick()))
+            frm.txtMyOBAdvUserPass.Text = "wrong"
+            Dim shown = Recorded(Sub() frm.btnMyOBAdvTestAPI.PerformClick())
+            Assert.Equal(1, shown.Count)
+            Assert.StartsWith("Error: ", shown(0))
+            Assert.Contains("Invalid credentials", shown(0))
+            Assert.Equal("wrong", g_AppSettings.MyobAdvAPIPass)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ProductionOrdersFormListsTheOrders()
+        Using frm As New frmMyOBAdvProdOrder()
+            Assert.Empty(Recorded(Sub() frm.Show()))
+            Dim t = DirectCast(frm.gvData.DataSource, DataTable)
+            Assert.Equal({"AM000101", "AM000102"}, t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ProductionNbr"))))
+            Assert.Equal(4.5D, CDec(t.Rows(1)("QtytoProduce")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaleOrdersFormListsTheOrders()
+        Using frm As New frmMyOBAdvSaleOrder()
+            Assert.Empty(Recorded(Sub() frm.Show()))
+            Dim t = DirectCast(frm.gvData.DataSource, DataTable)
+            Assert.Equal(1, t.Rows.Count)
+            Assert.Equal("SO004711", CStr(t.Rows(0)("OrderNbr")))
+            Assert.Equal(New Date(2026, 12, 1), CDate(t.Rows(0)("Date")))
+        End Using
     End Sub
 End Class
 
@@ -96,18 +142,30 @@ Public Class ScannerTests
 
     Private ReadOnly m_strDir As String = Path.Combine(Path.GetTempPath(), "pos-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly m_strFeed As String
+    Private ReadOnly m_strDevices As String
 
     Public Sub New()
         Directory.CreateDirectory(m_strDir)
         m_strFeed = Path.Combine(m_strDir, "scans.txt")
-        Dim strDevices As String = Path.Combine(m_strDir, "devices.txt")
-        File.WriteAllLines(strDevices, {"Scanner|Test Scanner|" & m_strFeed, "Scanner|Unplugged Scanner|" & Path.Combine(m_strDir, "gone", "scans.txt")})
-        Environment.SetEnvironmentVariable("POS_DEVICES_FILE", strDevices)
+        m_strDevices = Path.Combine(m_strDir, "devices.txt")
+        File.WriteAllText(m_strDevices, "Scanner|Test Scanner|" & m_strFeed & vbLf & "Scanner|Unplugged Scanner|" & Path.Combine(m_strDir, "gone", "scans.txt") & vbLf)
+        Environment.SetEnvironmentVariable("POS_DEVICES_FILE", m_strDevices)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Environment.SetEnvironmentVariable("POS_DEVICES_FILE", Nothing)
         Directory.Delete(m_strDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub RefreshScannerListsTheDeclaredScanners()
+        Using frm As New frmMyOBAdvAPI()
+            frm.Show()
+            Assert.Equal({"Disabled", "Test Scanner", "Unplugged Scanner"}, frm.cboScanner.Items.Cast(Of String)())
+            File.AppendAllText(m_strDevices, "Scanner|Counter Scanner|" & m_strFeed & vbLf)
+            frm.btnRefreshScanner.PerformClick()
+            Assert.Equal({"Disabled", "Test Scanner", "Unplugged Scanner", "Counter Scanner"}, frm.cboScanner.Items.Cast(Of String)())
+        End Using
     End Sub
 
     <Fact>
