@@ -532,8 +532,9 @@ sealed class Session
         w.Done(doneToken, (ushort)(more | TdsWriter.DoneCount), (ushort)(st.Verb switch { "INSERT" => 0xC3, "UPDATE" => 0xC5, "DELETE" => 0xC4, _ => 0 }), changed);
     }
 
-    static void WriteResult(TdsWriter w, IList<(string name, SqlColumnType type)> cols, List<object[]> rows, byte doneToken, ushort more)
+    static void WriteResult(TdsWriter response, IList<(string name, SqlColumnType type)> cols, List<object[]> rows, byte doneToken, ushort more)
     {
+        var w = new TdsWriter(); // whole or not at all: a value that does not convert leaves only the error
         w.Byte(0x81); w.UShort(cols.Count);
         foreach (var (name, type) in cols)
         {
@@ -545,6 +546,7 @@ sealed class Session
             for (int i = 0; i < cols.Count; i++) cols[i].type.WriteValue(w, row[i]);
         }
         w.Done(doneToken, (ushort)(more | TdsWriter.DoneCount), 0xC1, rows.Count);
+        response.Bytes(w.ToArray());
     }
 
     static (int, string) MapError(SqliteException e)
