@@ -1,6 +1,7 @@
 // SQL Server stand-in: a TDS server on 127.0.0.1 that keeps each database in a SQLite file (Microsoft.Data.Sqlite).
-// Usage: SqlServerStandIn PORT DATAFOLDER [--schema DBNAME=script.sql]...
+// Usage: SqlServerStandIn PORT DATAFOLDER [--schema DBNAME=script.sql]... [--exit-with PID]
 // Each --schema runs its T-SQL script on the named database (creating it) when that database does not exist yet.
+// --exit-with stops the stand-in when that process (a test host) ends.
 namespace SqlServerStandIn;
 
 static class Program
@@ -11,12 +12,18 @@ static class Program
     {
         if (args.Length < 2 || !int.TryParse(args[0], out var port))
         {
-            Console.Error.WriteLine("usage: SqlServerStandIn PORT DATAFOLDER [--schema DBNAME=script.sql]...");
+            Console.Error.WriteLine("usage: SqlServerStandIn PORT DATAFOLDER [--schema DBNAME=script.sql]... [--exit-with PID]");
             return 2;
         }
         var server = new Server(Path.GetFullPath(args[1]));
         for (int i = 2; i < args.Length; i++)
         {
+            if (args[i] == "--exit-with" && i + 1 < args.Length)
+            {
+                var parent = System.Diagnostics.Process.GetProcessById(int.Parse(args[++i]));
+                new Thread(() => { parent.WaitForExit(); Environment.Exit(0); }) { IsBackground = true }.Start();
+                continue;
+            }
             if (args[i] != "--schema" || i + 1 >= args.Length) { Console.Error.WriteLine("unknown argument " + args[i]); return 2; }
             var spec = args[++i];
             int eq = spec.IndexOf('=');

@@ -1,6 +1,5 @@
 Imports System.Data.SqlClient
 Imports System.Diagnostics
-Imports System.Net.Sockets
 
 ''' <summary>
 ''' Starts the SQL Server stand-in (stubs/SqlServer, built with the solution) for a test on 127.0.0.1 with a
@@ -49,26 +48,35 @@ Public NotInheritable Class SqlServerStandIn
                                 Where File.Exists(strPath)
                                 Order By File.GetLastWriteTimeUtc(strPath) Descending
                                 Select strPath).First()
-        Dim strArgs As String = """" & strDll & """ " & intPort & " """ & DataFolder & """"
+        Dim strArgs As String = """" & strDll & """ " & intPort & " """ & DataFolder & """ --exit-with " & Process.GetCurrentProcess().Id
         For Each strSchema As String In astrSchemas
             strArgs &= " --schema """ & strSchema & """"
         Next
         Dim psi As New ProcessStartInfo("dotnet", strArgs) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
-        m_prcServer = Process.Start(psi)
+        Dim sbOutput As New Text.StringBuilder()
+        Dim mreListening As New Threading.ManualResetEvent(False)
+        m_prcServer = New Process With {.StartInfo = psi}
+        AddHandler m_prcServer.OutputDataReceived, Sub(sender, e)
+                                                       If e.Data Is Nothing Then Return
+                                                       SyncLock sbOutput
+                                                           sbOutput.AppendLine(e.Data)
+                                                       End SyncLock
+                                                       If e.Data.Contains("listening") Then mreListening.Set()
+                                                   End Sub
+        AddHandler m_prcServer.ErrorDataReceived, Sub(sender, e)
+                                                      SyncLock sbOutput
+                                                          sbOutput.AppendLine(e.Data)
+                                                      End SyncLock
+                                                  End Sub
+        m_prcServer.Start()
         m_prcServer.BeginOutputReadLine()
         m_prcServer.BeginErrorReadLine()
+        ' It listens once the databases exist; a server that stops before (port taken, bad script) is reported.
         Dim dtUntil As Date = Date.UtcNow.AddSeconds(60)
-        Do
-            Try
-                Using tcp As New TcpClient("127.0.0.1", intPort)
-                    Exit Do
-                End Using
-            Catch ex As SocketException
-                If m_prcServer.HasExited OrElse Date.UtcNow > dtUntil Then
-                    Throw New InvalidOperationException("The SQL Server stand-in did not start on port " & intPort, ex)
-                End If
-                Threading.Thread.Sleep(100)
-            End Try
+        Do Until mreListening.WaitOne(100)
+            If m_prcServer.HasExited OrElse Date.UtcNow > dtUntil Then
+                Throw New InvalidOperationException("The SQL Server stand-in did not start on port " & intPort & ": " & sbOutput.ToString())
+            End If
         Loop
     End Sub
 
