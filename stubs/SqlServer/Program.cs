@@ -1,6 +1,7 @@
 // SQL Server stand-in: a TDS server on 127.0.0.1 that keeps each database in a SQLite file (Microsoft.Data.Sqlite).
 // Usage: SqlServerStandIn PORT DATAFOLDER [--schema DBNAME=script.sql]... [--exit-with PID]
-// Each --schema runs its T-SQL script on the named database (creating it) when that database does not exist yet.
+// Each --schema runs its T-SQL script on the named database (creating it) when that database does not exist yet;
+// several scripts for one database run in order.
 // --exit-with stops the stand-in when that process (a test host) ends.
 namespace SqlServerStandIn;
 
@@ -16,6 +17,7 @@ static class Program
             return 2;
         }
         var server = new Server(Path.GetFullPath(args[1]));
+        var created = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         for (int i = 2; i < args.Length; i++)
         {
             if (args[i] == "--exit-with" && i + 1 < args.Length)
@@ -28,7 +30,8 @@ static class Program
             var spec = args[++i];
             int eq = spec.IndexOf('=');
             string db = spec[..eq], script = spec[(eq + 1)..];
-            if (server.Get(db) != null) continue; // kept from an earlier run
+            if (!created.Contains(db) && server.Get(db) != null) continue; // kept from an earlier run
+            created.Add(db); // more scripts for the same database run after it
             server.RunScript(db, File.ReadAllText(script));
             Console.WriteLine($"created database {db} from {script}");
         }

@@ -100,7 +100,8 @@ Public NotInheritable Class SqlServerStandIn
 End Class
 
 ''' <summary>
-''' One stand-in with the interface database ("Interface") and the ERP database ("Erp") for every test class in the
+''' One stand-in with the interface database ("Interface") and the ERP database ("Erp", with the ERP library
+''' stand-in's tables) for every test class in the
 ''' "SQL Server stand-in" collection; the program's connection strings point at it. The collection's tests run
 ''' one after another, so they can share those global settings.
 ''' </summary>
@@ -108,7 +109,8 @@ Public NotInheritable Class SqlServerFixture
     Implements IDisposable
 
     Public ReadOnly Property Server As SqlServerStandIn = SqlServerStandIn.Start(14330,
-        "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & SqlServerStandIn.ErpSchema)
+        "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & SqlServerStandIn.ErpSchema,
+        "Erp=" & SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql"))
 
     Public Sub New()
         Valtatia.AI.Manager.g_strConnectionString = Server.ConnectionString("Interface")
