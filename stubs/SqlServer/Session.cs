@@ -473,7 +473,7 @@ sealed class Session
             w.Done(doneToken, more, 0, 0);
             return;
         }
-        var st = TSql.Translate(toks, _db.TextColumns.Contains);
+        var st = TSql.Translate(toks, _db.TextColumns.Contains, name => ps.TryGetValue(name, out var tp) && tp.Type.Name is "nvarchar" or "xml");
         using var cmd = _cn.CreateCommand();
         cmd.CommandText = st.Sql;
         foreach (var name in st.Params.Distinct(StringComparer.OrdinalIgnoreCase))

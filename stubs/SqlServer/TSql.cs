@@ -129,7 +129,7 @@ static class TSql
     const string UtcNow = "strftime('%Y-%m-%d %H:%M:%f','now')";
 
     /// <summary>Translates one DML statement (SELECT/INSERT/UPDATE/DELETE...) to SQLite.</summary>
-    public static Statement Translate(List<Token> toks, Func<string, bool> isTextColumn)
+    public static Statement Translate(List<Token> toks, Func<string, bool> isTextColumn, Func<string, bool> isTextParam = null)
     {
         var st = new Statement();
         for (int k = 0; k < toks.Count; k++)
@@ -199,7 +199,7 @@ static class TSql
                         depth--;
                     }
                     piece = t.Text;
-                    if (t.IsSym("+") && k > 0 && (IsText(toks[k - 1], isTextColumn) || IsText(Next(), isTextColumn))) piece = "||";
+                    if (t.IsSym("+") && k > 0 && (IsText(toks[k - 1], isTextColumn, isTextParam) || IsText(Next(), isTextColumn, isTextParam))) piece = "||";
                     break;
             }
             if (sb.Length > 0) sb.Append(' ');
@@ -210,8 +210,9 @@ static class TSql
         return st;
     }
 
-    static bool IsText(Token t, Func<string, bool> isTextColumn) =>
-        t != null && (t.Kind == Tok.Str || (t.IsIdent && isTextColumn(t.Text)));
+    /// <summary>Whether T-SQL's + next to this token joins text: a string, a text column, a text parameter.</summary>
+    static bool IsText(Token t, Func<string, bool> isTextColumn, Func<string, bool> isTextParam) =>
+        t != null && (t.Kind == Tok.Str || (t.IsIdent && isTextColumn(t.Text)) || (t.Kind == Tok.Param && isTextParam != null && isTextParam(t.Text[1..])));
 
     static List<Token> DropDboPrefixes(List<Token> toks)
     {
