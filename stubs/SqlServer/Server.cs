@@ -20,7 +20,45 @@ sealed class Database
         cn.Open();
         using (var c = cn.CreateCommand()) { c.CommandText = "PRAGMA journal_mode=WAL; PRAGMA busy_timeout=15000;"; c.ExecuteNonQuery(); }
         cn.CreateFunction("NEWID", () => Guid.NewGuid().ToString("D").ToUpperInvariant(), isDeterministic: false);
+        // SQL Server's default collation: case-insensitive, accent-sensitive, trailing spaces ignored
+        cn.CreateCollation("CI_AS", (a, b) => Compare.Compare(a.TrimEnd(' '), b.TrimEnd(' '), System.Globalization.CompareOptions.IgnoreCase));
+        // T-SQL's LIKE: % _ [set] [^set], case-insensitive
+        cn.CreateFunction("like", (string pattern, object value) => Like(pattern, value), isDeterministic: true);
+        cn.CreateFunction("like", (string pattern, object value, string escape) => Like(pattern, value, escape), isDeterministic: true);
         return cn;
+    }
+
+    static readonly System.Globalization.CompareInfo Compare = System.Globalization.CultureInfo.InvariantCulture.CompareInfo;
+    static readonly System.Collections.Concurrent.ConcurrentDictionary<(string, string), System.Text.RegularExpressions.Regex> LikeCache = new();
+
+    static bool? Like(string pattern, object value, string escape = null)
+    {
+        if (pattern == null || value == null || value is DBNull) return null;
+        var regex = LikeCache.GetOrAdd((pattern, escape), key =>
+        {
+            var (p, esc) = key;
+            var sb = new System.Text.StringBuilder("^");
+            for (int i = 0; i < p.Length; i++)
+            {
+                char c = p[i];
+                if (esc != null && esc.Length == 1 && c == esc[0] && i + 1 < p.Length) { sb.Append(System.Text.RegularExpressions.Regex.Escape(p[++i].ToString())); continue; }
+                if (c == '%') sb.Append(".*");
+                else if (c == '_') sb.Append('.');
+                else if (c == '[' && p.IndexOf(']', i + 1) > i + 1)
+                {
+                    int end = p.IndexOf(']', i + 1);
+                    var set = p.Substring(i + 1, end - i - 1);
+                    bool not = set.StartsWith("^");
+                    if (not) set = set[1..];
+                    sb.Append('[').Append(not ? "^" : "").Append(set.Replace("\\", "\\\\").Replace("[", "\\[")).Append(']');
+                    i = end;
+                }
+                else sb.Append(System.Text.RegularExpressions.Regex.Escape(c.ToString()));
+            }
+            return new System.Text.RegularExpressions.Regex(sb.Append("$").ToString(),
+                System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.CultureInvariant | System.Text.RegularExpressions.RegexOptions.Singleline);
+        });
+        return regex.IsMatch(Values.ToText(value));
     }
 
     /// <summary>Reads the tables' identity columns and text columns after the schema changed.</summary>

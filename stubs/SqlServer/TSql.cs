@@ -234,7 +234,8 @@ static class TSql
 
     /// <summary>
     /// Translates a CREATE TABLE statement: keeps the T-SQL column types (so results carry them), makes an
-    /// IDENTITY column SQLite's INTEGER PRIMARY KEY AUTOINCREMENT, and compares text case-insensitively.
+    /// IDENTITY column SQLite's INTEGER PRIMARY KEY AUTOINCREMENT, and compares text as SQL Server's default
+    /// collation does (CI_AS, see Database.Open).
     /// </summary>
     public static string TranslateCreateTable(List<Token> toks)
     {
@@ -287,7 +288,7 @@ static class TSql
                 sb.Append(' ').Append(Render(t));
             }
             var baseType = Regex.Match(type, @"^\w+").Value;
-            if (TextTypes.Contains(baseType)) sb.Append(" COLLATE NOCASE");
+            if (TextTypes.Contains(baseType)) sb.Append(" COLLATE CI_AS");
             defs.Add(sb.ToString());
         }
         return head + " (" + string.Join(", ", defs) + ")";
