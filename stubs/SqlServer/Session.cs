@@ -371,7 +371,7 @@ sealed class Session
         if (Program.Trace) Console.WriteLine($"[{_db?.Name}] {(rpc ? "rpc" : "batch")}{(_notifyKey != null ? " notify=" + _notifyKey + " " + _notifyOptions : "")}: {text}");
         try
         {
-            if (Broker(text, ps, w, doneToken)) { }
+            if (BrokerRequest(text, ps, w, doneToken)) { }
             else
             {
                 var statements = TSql.Split(TSql.Tokenize(text));
@@ -405,7 +405,7 @@ sealed class Session
     }
 
     /// <summary>What SqlDependency.Start and its listener send: the broker check, queue/service setup, WAITFOR(RECEIVE).</summary>
-    bool Broker(string text, Dictionary<string, Param> ps, TdsWriter w, byte doneToken)
+    bool BrokerRequest(string text, Dictionary<string, Param> ps, TdsWriter w, byte doneToken)
     {
         if (text.Contains("is_broker_enabled", StringComparison.OrdinalIgnoreCase))
         {

@@ -27,7 +27,6 @@ sealed class Statement
 
 static class TSql
 {
-    static readonly string[] ThreeSyms = { };
     static readonly string[] TwoSyms = { "<>", ">=", "<=", "!=", "!<", "!>", "||" };
 
     public static List<Token> Tokenize(string sql)
