@@ -1,10 +1,11 @@
 // Stand-in for the NetSuite SuiteTalk web service (SOAP 1.1, 2018_2 namespaces) that the program's proxy
 // (com.netsuite.webservices.NetSuiteService) calls. Its own process, http on 127.0.0.1:
-//   dotnet NetSuiteStub.dll --port 14340 [--data records.xml] [--account 1234567] [--fail-next N]
+//   dotnet stubs/NetSuite/bin/Debug/net10.0/NetSuite.dll --port 14340 [--data records.xml] [--account 1234567] [--fail-next N]
 // Answers getDataCenterUrls with its own address, login, search, searchMoreWithId, get, add, update,
 // delete and initialize on the records it keeps (see RecordStore). With --account, calls must carry a
 // passport or tokenPassport for that account. GET /stub/fail-next?count=N (or --fail-next N) makes the
 // next N record calls answer "Only one request may be made against a session at a time".
+// Prints one line on stdout when listening; logs each call on stderr.
 using System.Net;
 using System.Text;
 using System.Xml.Linq;
@@ -14,7 +15,7 @@ var opts = new Dictionary<string, string>();
 for (int i = 0; i + 1 < args.Length; i += 2) opts[args[i].TrimStart('-')] = args[i + 1];
 if (!opts.TryGetValue("port", out var port))
 {
-    Console.Error.WriteLine("usage: NetSuiteStub --port N [--data records.xml] [--account ID] [--fail-next N]");
+    Console.Error.WriteLine("usage: NetSuite --port N [--data records.xml] [--account ID] [--fail-next N]");
     return 2;
 }
 var store = new RecordStore();
@@ -60,7 +61,7 @@ while (true)
     var header = envelope.Element(Ns.Soap + "Header");
     var body = envelope.Element(Ns.Soap + "Body").Elements().First();
     var op = body.Local();
-    Console.WriteLine(op);
+    Console.Error.WriteLine(op);
     XElement Header(string name) => header?.Kid(name);
 
     // Who is calling: the passport (login's argument or header) or the token passport.
@@ -122,7 +123,7 @@ while (true)
     }
     catch (NsError e)
     {
-        Console.WriteLine($"  {e.Code}: {e.Message}");
+        Console.Error.WriteLine($"  {e.Code}: {e.Message}");
         return (200, Envelope(Failed(e.Code, e.Message)));
     }
 }
