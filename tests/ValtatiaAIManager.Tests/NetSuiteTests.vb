@@ -93,6 +93,8 @@ Public Class NetSuiteTests
         Dim customers = client.GetCustomerList()
         Assert.Equal({"Customer 1", "Customer 2", "Customer 3", "Customer 4", "Customer 5", "Customer 6"}, customers.Select(Function(c) c.companyName))
         Assert.Equal({"Customer 2", "Customer 4", "Customer 6"}, client.GetCustomerList("2").Select(Function(c) c.companyName))
+        ' The secondary subsidiary goes to the service as the subsidiary join.
+        Assert.Equal({"Customer 1", "Customer 3", "Customer 5"}, client.GetCustomerList("-1", "1").Select(Function(c) c.companyName))
         Assert.Equal(6, client.GetVendorList().Count)
         Assert.Equal({"Vendor 1", "Vendor 3", "Vendor 5"}, client.GetVendorList("1").Select(Function(v) v.companyName))
     End Sub
