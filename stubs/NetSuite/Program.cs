@@ -1,9 +1,11 @@
 // Stand-in for the NetSuite SuiteTalk web service (SOAP 1.1, 2018_2 namespaces) that the program's proxy
 // (com.netsuite.webservices.NetSuiteService) calls. Its own process, http on 127.0.0.1:
-//   dotnet stubs/NetSuite/bin/Debug/net10.0/NetSuite.dll --port 14340 [--data records.xml] [--account 1234567] [--fail-next N]
+//   dotnet stubs/NetSuite/bin/Debug/net10.0/NetSuite.dll --port 14340 [--data records.xml] [--account 1234567]
+//       [--consumer-secret S --token-secret T] [--fail-next N]
 // Answers getDataCenterUrls with its own address, login, search, searchMoreWithId, get, add, update,
 // delete and initialize on the records it keeps (see RecordStore). With --account, calls must carry a
-// passport or tokenPassport for that account. GET /stub/fail-next?count=N (or --fail-next N) makes the
+// passport or tokenPassport for that account; with --consumer-secret and --token-secret a tokenPassport's
+// HMAC-SHA1 signature must check out. GET /stub/fail-next?count=N (or --fail-next N) makes the
 // next N record calls answer "Only one request may be made against a session at a time".
 // Prints one line on stdout when listening; logs each call on stderr.
 using System.Net;
@@ -22,6 +24,7 @@ var store = new RecordStore();
 if (opts.TryGetValue("data", out var data)) store.Load(data);
 var search = new Search(store);
 opts.TryGetValue("account", out var account);
+var signingKey = opts.TryGetValue("consumer-secret", out var cs) && opts.TryGetValue("token-secret", out var ts) ? cs + "&" + ts : null;
 int failNext = opts.TryGetValue("fail-next", out var f) ? int.Parse(f) : 0;
 const string Busy = "Only one request may be made against a session at a time";
 
@@ -71,6 +74,8 @@ while (true)
     else if (caller == null) return (500, Envelope(Fault("soapenv:Server.userException", "Ambiguous authentication: send a passport or a tokenPassport.")));
     if (account != null && caller != account)
         return (500, Envelope(Fault("soapenv:Server.userException", $"Invalid login attempt: account {caller} is unknown.")));
+    if (signingKey != null && Header("tokenPassport") is XElement token && !SignatureFits(token, signingKey))
+        return (500, Envelope(Fault("soapenv:Server.userException", "Invalid login attempt: the token signature does not match.")));
 
     XName result = op switch
     {
@@ -126,6 +131,18 @@ while (true)
         Console.Error.WriteLine($"  {e.Code}: {e.Message}");
         return (200, Envelope(Failed(e.Code, e.Message)));
     }
+}
+
+// The signature is over account&consumerKey&token&nonce&timestamp, keyed by consumerSecret&tokenSecret.
+static bool SignatureFits(XElement token, string key)
+{
+    string F(string name) => token.Kid(name)?.Value;
+    var signature = token.Kid("signature");
+    using System.Security.Cryptography.HMAC mac = (string)signature?.Attribute("algorithm") == "HMAC-SHA256"
+        ? new System.Security.Cryptography.HMACSHA256(Encoding.ASCII.GetBytes(key))
+        : new System.Security.Cryptography.HMACSHA1(Encoding.ASCII.GetBytes(key));
+    var text = string.Join("&", F("account"), F("consumerKey"), F("token"), F("nonce"), F("timestamp"));
+    return signature?.Value == Convert.ToBase64String(mac.ComputeHash(Encoding.ASCII.GetBytes(text)));
 }
 
 static XElement Status(string code, string message) =>

@@ -5,7 +5,7 @@ Imports Valtatia.AI.Manager.com.netsuite.webservices
 
 ''' <summary>
 ''' Starts the NetSuite stand-in (stubs/NetSuite) on 127.0.0.1 with 6 active customers and 6 active vendors
-''' (and one inactive of each), points the proxy's web service address at it, and stops it at the end.
+''' (and one inactive of each), checking the token signature of the client below, points the proxy's web service address at it, and stops it at the end.
 ''' </summary>
 Public Class NetSuiteStandIn
     Implements IDisposable
@@ -27,7 +27,7 @@ Public Class NetSuiteStandIn
         Next
         m_strDataFile = Path.Combine(Path.GetTempPath(), "netsuite-" & Guid.NewGuid().ToString("N") & ".xml")
         File.WriteAllText(m_strDataFile, sb.Append("</records>").ToString())
-        m_standIn = New StandInProcess("NetSuite", String.Format("--port {0} --account {1} --data ""{2}""", Port, Account, m_strDataFile))
+        m_standIn = New StandInProcess("NetSuite", String.Format("--port {0} --account {1} --consumer-secret cs --token-secret ts --data ""{2}""", Port, Account, m_strDataFile))
         If m_standIn.FirstLine Is Nothing OrElse Not m_standIn.FirstLine.StartsWith("NetSuite stand-in") Then Throw New InvalidOperationException("NetSuite stand-in did not start: " & m_standIn.FirstLine)
         Global.Valtatia.AI.Manager.My.MySettings.Default("Valtatia_AI_Manager_com_netsuite_webservices_NetSuiteService") = Url
     End Sub
