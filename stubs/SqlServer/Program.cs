@@ -2,7 +2,7 @@
 // Usage: SqlServerStandIn PORT DATAFOLDER [--schema DBNAME=script.sql]... [--exit-with PID]
 // Each --schema runs its T-SQL script on the named database (creating it) when that database does not exist yet;
 // several scripts for one database run in order.
-// --exit-with stops the stand-in when that process (a test host) ends.
+// --exit-with stops the stand-in when that process (a test host) ends. SQLSTANDIN_TRACE=1 prints each request.
 namespace SqlServerStandIn;
 
 static class Program
