@@ -1,6 +1,9 @@
+Imports System.Data.SqlClient
 Imports System.Diagnostics
 Imports System.Net
+Imports System.Reflection
 Imports System.Text
+Imports System.Windows.Forms
 Imports MYOB.AccountRight.SDK
 Imports MYOB.AccountRight.SDK.Contracts.Version2.Contact
 Imports MYOB.AccountRight.SDK.Contracts.Version2.Inventory
@@ -70,12 +73,164 @@ Public Class MyobStandIn
     End Sub
 End Class
 
+''' <summary>
+''' Answers, from another thread, each message box shown while it lives (Yes to a question, OK
+''' otherwise) as a user clicking through would, keeping its text; other modal dialogs go to OnDialog.
+''' </summary>
+Public NotInheritable Class DialogAnswerer
+    Implements IDisposable
+    Public ReadOnly Texts As New List(Of String)
+    Public OnDialog As Action(Of Form)
+    Private ReadOnly m_seen As New HashSet(Of Form)
+    Private ReadOnly m_timer As Threading.Timer
+
+    Public Sub New()
+        m_timer = New Threading.Timer(AddressOf Answer, Nothing, 100, 100)
+    End Sub
+
+    Private Sub Answer(ByVal state As Object)
+        Dim aForms As Form()
+        Try
+            aForms = Application.OpenForms.Cast(Of Form).ToArray()
+        Catch ex As InvalidOperationException
+            Exit Sub
+        End Try
+        For Each frm As Form In aForms
+            If Not frm.Visible OrElse Not frm.IsHandleCreated Then Continue For
+            Dim blnMessageBox As Boolean = frm.GetType().Name = "MessageBoxForm"
+            If Not blnMessageBox AndAlso (OnDialog Is Nothing OrElse Not frm.Modal OrElse TypeOf frm Is frmWaitingStatus) Then Continue For
+            SyncLock m_seen
+                If Not m_seen.Add(frm) Then Continue For
+                If blnMessageBox Then
+                    Texts.Add(String.Join("|", frm.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                        Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(frm)))))
+                End If
+            End SyncLock
+            If blnMessageBox Then
+                Dim answer As DialogResult = If(frm.Controls.OfType(Of Button).Any(Function(b) b.Text = "Yes"), DialogResult.Yes, DialogResult.OK)
+                frm.BeginInvoke(New Action(Sub() frm.DialogResult = answer))
+            Else
+                frm.BeginInvoke(New Action(Sub() OnDialog(frm)))
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_timer.Dispose()
+    End Sub
+End Class
+
+<Collection("SQL Server stand-in")>
 Public Class MyobTests
     Implements IClassFixture(Of MyobStandIn)
 
     Public Sub New(ByVal standIn As MyobStandIn)
         MyobStandIn.UseLocalSettings()
+        ' As in the window: worker events come back on the thread that owns the forms.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
+
+    Private Shared Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
+        frm.Controls.Find("Ribbon", True).OfType(Of ToolStrip).First().Items(strKey).PerformClick()
+    End Sub
+
+    Private Shared Sub Execute(ByVal strSql As String, ByVal ParamArray aobjValues() As Object)
+        Using cn As New SqlConnection(g_strConnectionString)
+            cn.Open()
+            Using cmd As New SqlCommand(strSql, cn)
+                For i As Integer = 0 To aobjValues.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, aobjValues(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MyobApiGrantsAccessAndSavesThePickedCompanyFile()
+        Dim strSettings As String = clsSettings.SettingsFile
+        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        g_AppSettings.MYOBCompanyFile = ""
+        g_AppSettings.MYOBCloudApiUrl = MyobStandIn.Url
+        g_AppSettings.MYOBAuthUrl = "http://127.0.0.1:" & MyobStandIn.Port & "/oauth2"
+        Using answerer As New DialogAnswerer(), frm As New frmMyobAPI()
+            answerer.OnDialog = Sub(dlg)
+                                    Dim list As frmMyobCompanyList = DirectCast(dlg, frmMyobCompanyList)
+                                    list.gvData.CurrentCell = list.gvData.Rows(0).Cells("Name")
+                                    list.btnOK.PerformClick()
+                                End Sub
+            frm.Show()
+            frm.rdbUseMyobCloud.Checked = True
+            frm.txtMyobDeveloperKey.Text = "key1"
+            frm.txtMyobDeveloperSecret.Text = "secret1"
+            frm.btnGrantAccessToMyOB.PerformClick()
+            frm.btnMyobCompanyFile.PerformClick()
+            Assert.Equal(MyobStandIn.CompanyFileId, frm.txtMyobCompanyFile.Text)
+            Assert.Equal("Clearwater", frm.lblCompanyName.Text)
+            ClickTool(frm, "Save")
+            Assert.Contains(answerer.Texts, Function(t) t.Contains("Save Successfully!"))
+        End Using
+        Dim saved As clsSettings = clsSettings.LoadSettings()
+        Assert.Equal(MyobStandIn.CompanyFileId, saved.MYOBCompanyFile)
+        Assert.True(saved.MYOBUseCloud)
+        File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
+        If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+        MyobStandIn.UseLocalSettings()
+    End Sub
+
+    <Fact>
+    Public Sub SaleOrderUploadsAsAnItemInvoiceAndIsMarkedUploaded()
+        Dim gOrder As Guid = NewOrder(MyobStandIn.CustomerUid(4), "ITEM7")
+        Dim gUnknown As Guid = NewOrder(MyobStandIn.CustomerUid(4), "NOSUCH")
+        Dim gNoCustomer As Guid = NewOrder(Guid.NewGuid(), "ITEM8")
+        Using answerer As New DialogAnswerer()
+            Assert.Equal(DialogResult.OK, Upload(gOrder))
+            Assert.NotEqual(DialogResult.OK, Upload(gUnknown))
+            Assert.Contains(answerer.Texts, Function(t) t.Contains("Item Number 'NOSUCH' does not exist in Myob."))
+            Assert.NotEqual(DialogResult.OK, Upload(gNoCustomer))
+            Assert.Contains(answerer.Texts, Function(t) t.Contains("The customer could not be found"))
+        End Using
+        Dim dtOrders As DataTable = clsDbOrders.GetOrderList(False)
+        Assert.True(CBool(dtOrders.Select("ID='" & gOrder.ToString & "'")(0)("IsUploaded")))
+        Assert.False(CBool(dtOrders.Select("ID='" & gUnknown.ToString & "'")(0)("IsUploaded")))
+        Using client As New WebClient()
+            client.Headers("x-myobapi-cftoken") = Convert.ToBase64String(Encoding.UTF8.GetBytes("Administrator:pw"))
+            Assert.Contains(MyobStandIn.ItemUid(7).ToString(), client.DownloadString(MyobStandIn.Url & "/" & MyobStandIn.CompanyFileId & "/Sale/Invoice/Item"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StocktakeDetailShowsCountedMinusOnHand()
+        Dim gStocktake As Guid = Guid.NewGuid(), gItem As Guid = Guid.NewGuid()
+        Execute("INSERT INTO [Stocktakes] ([ID], [Reference], [DateCreated]) VALUES (@p0, @p1, @p2)", gStocktake, "ST-1", New Date(2024, 6, 1))
+        Execute("INSERT INTO [Items] ([ID], [ItemNumber], [ItemName], [QtyOnHand]) VALUES (@p0, 'W1', 'Widget', 10.5)", gItem)
+        Execute("INSERT INTO [StocktakeDetails] ([ID], [StocktakeID], [ItemID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'W1', 'Widget', 8)", Guid.NewGuid(), gStocktake, gItem)
+        Dim row As DataRow = clsDbStocktakes.GetStocktakeList(True).Select("ID='" & gStocktake.ToString & "'")(0)
+        Using frm As New frmStocktakeDetail(row)
+            frm.Show()
+            Assert.Equal("ST-1", frm.lblReference.Text)
+            Assert.Equal(-2.5D, CDec(DirectCast(frm.gvData.DataSource, DataTable).Rows(0)("Difference")))
+            ClickTool(frm, "OK")
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+    End Sub
+
+    Private Shared Function NewOrder(ByVal gCustomer As Guid, ByVal strItemNumber As String) As Guid
+        Dim gOrder As Guid = Guid.NewGuid()
+        Execute("INSERT INTO [Orders] ([ID], [CustomerID], [CustomerName], [IsUploaded], [DateCreated]) VALUES (@p0, @p1, 'Company 4', 0, @p2)", gOrder, gCustomer, New Date(2024, 5, 2))
+        Execute("INSERT INTO [OrderDetails] ([ID], [OrderID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'x', 1)", Guid.NewGuid(), gOrder, strItemNumber)
+        Return gOrder
+    End Function
+
+    ''' <summary>Opens the order as frmMYOBSaleOrder does and clicks Upload Sale Order; gives how the form closed.</summary>
+    Private Shared Function Upload(ByVal gOrder As Guid) As DialogResult
+        Dim row As DataRow = clsDbOrders.GetOrderList(True).Select("ID='" & gOrder.ToString & "'")(0)
+        Using frm As New frmSaleOrderDetail(row)
+            frm.Show()
+            ClickTool(frm, "UploadSaleOrder")
+            Return frm.DialogResult
+        End Using
+    End Function
 
     <Fact>
     Public Sub CustomersAndItemsComeInPagesOfActiveOnes()
