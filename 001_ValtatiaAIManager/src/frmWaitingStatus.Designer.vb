@@ -6,6 +6,10 @@ Partial Class frmWaitingStatus
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
+            ' Callers dispose this form while ShowDialog still shows it: closing it first ends
+            ' ShowDialog as Close does, so the owner gets its input back (Mono skips that on a
+            ' dispose alone).
+            If disposing AndAlso Me.Modal Then Me.Close()
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If

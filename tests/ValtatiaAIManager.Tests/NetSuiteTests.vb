@@ -57,6 +57,7 @@ Public Class NetSuiteStandIn
     End Sub
 End Class
 
+<Collection("SQL Server stand-in")>
 Public Class NetSuiteTests
     Implements IClassFixture(Of NetSuiteStandIn)
 
@@ -81,6 +82,27 @@ Public Class NetSuiteTests
             .customFieldList = New CustomFieldRef() {New StringCustomFieldRef With {.internalId = BrivoRixIdField, .value = "ITEM" & (i + 1)}}}).ToArray()}
         Return po
     End Function
+
+    <Fact>
+    Public Sub TestNetSuiteButtonSavesAndReportsAWrongAccount()
+        Dim strSettings As String = clsSettings.SettingsFile
+        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        Threading.SynchronizationContext.SetSynchronizationContext(New Windows.Forms.WindowsFormsSynchronizationContext())
+        Using answerer As New DialogAnswerer(), frm As New frmNetSuiteAPI()
+            frm.Show()
+            frm.rdbUseNSTBA.Checked = True
+            frm.txtNSAPIURL.Text = m_standIn.Url
+            frm.txtNSAccountID.Text = NetSuiteStandIn.Account
+            frm.txtNSConsumerKey.Text = "ck" : frm.txtNSConsumerSecret.Text = "cs" : frm.txtNSTokenID.Text = "tk" : frm.txtNSTokenSecret.Text = "ts"
+            frm.btnTestNetSuite.PerformClick()
+            Assert.DoesNotContain(answerer.Texts, Function(t) t.Contains("Tested Failed!"))
+            frm.txtNSAccountID.Text = "WRONG1"
+            frm.btnTestNetSuite.PerformClick()
+            Assert.Contains(answerer.Texts, Function(t) t.Contains("Tested Failed!") AndAlso t.Contains("Invalid login"))
+        End Using
+        Assert.Equal("WRONG1", clsSettings.LoadSettings().NSAccountID)
+        If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+    End Sub
 
     <Fact>
     Public Sub CustomerCountCountsActiveCustomers()
