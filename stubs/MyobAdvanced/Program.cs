@@ -6,7 +6,8 @@
 // by the field values the entity carries.
 //
 //   dotnet MyobAdvanced.dll --port 14360 --user admin --password secret --company Demo --branch WA --data orders.xml
-//   dotnet MyobAdvanced.dll --make-cert      (writes the certificate and prints the PEM path; trust-cert.sh uses it)
+//   dotnet MyobAdvanced.dll --make-cert      (makes the certificate once, in ~/.config/Valtatia/MyobAdvancedStandIn
+//                                             or --cert-dir, and prints its PEM path; trust-cert.sh uses it)
 //
 // The data file: <Records><ProductionOrder OrderType="RO" ProductionNbr="AM0001" .../><SaleOrder .../></Records>;
 // each attribute becomes a field element with its Value (fields answered in name order, as the schema has them).
@@ -36,7 +37,8 @@ static class Program
             string key = args[i][2..];
             opts[key] = i + 1 < args.Length && !args[i + 1].StartsWith("--") ? args[++i] : "";
         }
-        string certDir = Opt("cert-dir", Path.Combine(AppContext.BaseDirectory, "cert"));
+        // One certificate per user and machine, shared by every checkout, so that the one Mono trusts is the one served.
+        string certDir = Opt("cert-dir", Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Valtatia", "MyobAdvancedStandIn"));
         X509Certificate2 cert = EnsureCertificate(certDir, out string pem);
         if (opts.ContainsKey("make-cert"))
         {
@@ -206,7 +208,9 @@ static class Program
         {
             Directory.CreateDirectory(certDir);
             using RSA key = RSA.Create(2048);
-            var req = new CertificateRequest("CN=127.0.0.1, O=MYOB Advanced stand-in", key, HashAlgorithmName.SHA256, RSASignaturePadding.Pkcs1);
+            // A subject of its own: Mono's store files certificates by subject hash, one per hash.
+            string subject = "CN=127.0.0.1, OU=" + Convert.ToHexString(RandomNumberGenerator.GetBytes(4)) + ", O=MYOB Advanced stand-in";
+            var req = new CertificateRequest(subject, key, HashAlgorithmName.SHA256, RSASignaturePadding.Pkcs1);
             var san = new SubjectAlternativeNameBuilder();
             san.AddIpAddress(IPAddress.Loopback);
             san.AddDnsName("localhost");
@@ -216,8 +220,11 @@ static class Program
             req.CertificateExtensions.Add(new X509KeyUsageExtension(X509KeyUsageFlags.DigitalSignature | X509KeyUsageFlags.KeyEncipherment | X509KeyUsageFlags.KeyCertSign, false));
             req.CertificateExtensions.Add(new X509EnhancedKeyUsageExtension(new OidCollection { new Oid("1.3.6.1.5.5.7.3.1") }, false));
             using X509Certificate2 made = req.CreateSelfSigned(DateTimeOffset.UtcNow.AddDays(-1), DateTimeOffset.UtcNow.AddYears(5));
-            File.WriteAllBytes(pfxPath, made.Export(X509ContentType.Pfx));
-            File.WriteAllText(pemPath, made.ExportCertificatePem() + "\n");
+            string tmp = Path.Combine(certDir, Guid.NewGuid().ToString("N"));
+            File.WriteAllBytes(tmp + ".pfx", made.Export(X509ContentType.Pfx));
+            File.WriteAllText(tmp + ".pem", made.ExportCertificatePem() + "\n");
+            File.Move(tmp + ".pfx", pfxPath, true);
+            File.Move(tmp + ".pem", pemPath, true);
         }
         return X509CertificateLoader.LoadPkcs12FromFile(pfxPath, null);
     }

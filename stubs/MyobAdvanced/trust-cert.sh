@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Makes Mono trust the MYOB Advanced stand-in's self-signed certificate. The stand-in makes it once (in
-# cert/ beside its dll); cert-sync then loads it into Mono's trust store (the machine's as root, else the
+# ~/.config/Valtatia/MyobAdvancedStandIn); cert-sync then loads it into Mono's trust store (the machine's as root, else the
 # user's). cert-sync drops every certificate missing from the bundle it is given, so the bundle also holds
 # the system's CA certificates and whatever Mono's store already trusts.
 set -euo pipefail

@@ -9,14 +9,10 @@ Public Class MyobAdvancedStandIn
 
     Public Const Port As Integer = 14361
     Public ReadOnly Url As String = "https://127.0.0.1:" & Port & "/entity/Manufacturing/18.100.001"
-    Private ReadOnly m_process As Process
+    Private ReadOnly m_standIn As StandInProcess
     Private ReadOnly m_strDataFile As String
 
     Public Sub New()
-        Dim strRoot As String = AppContext.BaseDirectory
-        Do Until File.Exists(Path.Combine(strRoot, "Valtatia.sln"))
-            strRoot = Path.GetDirectoryName(strRoot.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
         m_strDataFile = Path.Combine(Path.GetTempPath(), "myobadv-" & Guid.NewGuid().ToString("N") & ".xml")
         File.WriteAllText(m_strDataFile,
             "<Records>" &
@@ -24,19 +20,12 @@ Public Class MyobAdvancedStandIn
             "<ProductionOrder OrderType=""RO"" ProductionNbr=""AM000102"" InventoryID=""WIDGET-B"" QtytoProduce=""4.5"" Status=""Planned""/>" &
             "<SaleOrder OrderType=""SO"" OrderNbr=""SO004711"" Status=""Open"" Date=""2026-12-01T00:00:00"" CustomerID=""C-ACME"" OrderTotal=""1250.40""/>" &
             "</Records>")
-        Dim info As New ProcessStartInfo("dotnet", String.Format("""{0}"" --port {1} --user admin --password s3cret --company Demo --branch WA --data ""{2}""",
-            Path.Combine(strRoot, "stubs", "MyobAdvanced", "bin", "Debug", "net10.0", "MyobAdvanced.dll"), Port, m_strDataFile))
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        info.RedirectStandardError = True
-        m_process = Process.Start(info)
-        Dim strLine As String = m_process.StandardOutput.ReadLine()
-        If strLine Is Nothing OrElse Not strLine.StartsWith("listening") Then Throw New InvalidOperationException("MYOB Advanced stand-in did not start: " & strLine & m_process.StandardError.ReadToEnd())
+        m_standIn = New StandInProcess("MyobAdvanced", String.Format("--port {0} --user admin --password s3cret --company Demo --branch WA --data ""{1}""", Port, m_strDataFile))
+        If m_standIn.FirstLine Is Nothing OrElse Not m_standIn.FirstLine.StartsWith("listening") Then Throw New InvalidOperationException("MYOB Advanced stand-in did not start: " & m_standIn.FirstLine)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not m_process.HasExited Then m_process.Kill()
-        m_process.WaitForExit(5000)
+        m_standIn.Dispose()
         File.Delete(m_strDataFile)
     End Sub
 End Class
@@ -46,31 +35,6 @@ End Class
 Public Class MyobAdvancedCollection
     Implements ICollectionFixture(Of MyobAdvancedStandIn)
 End Class
-
-''' <summary>
-''' Runs an action while a timer closes each message box it shows, and answers them as "caption: text".
-''' </summary>
-Friend Module MessageBoxes
-    Friend Function Recorded(action As Action) As List(Of String)
-        Dim shown As New List(Of String)
-        Using timer As New System.Windows.Forms.Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each frm As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form)().ToList()
-                        ' Mono's message box form keeps its text in this field.
-                        Dim field = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        If field IsNot Nothing Then
-                            shown.Add(frm.Text & ": " & CStr(field.GetValue(frm)))
-                            frm.Close()
-                        End If
-                    Next
-                End Sub
-            timer.Start()
-            action()
-        End Using
-        Return shown
-    End Function
-End Module
 
 <Collection("MYOB Advanced")>
 Public Class MyobAdvancedTests
@@ -100,20 +64,24 @@ Public Class MyobAdvancedTests
     Public Sub TestApiLogsInAndOutAndShowsAWrongPassword()
         Using frm As New frmMyOBAdvAPI()
             frm.Show()
-            Assert.Equal({": Tested Sucessfully!"}, Recorded(Sub() frm.btnMyOBAdvTestAPI.PerformClick()))
+            Using answerer As New DialogAnswerer()
+                frm.btnMyOBAdvTestAPI.PerformClick()
+                Assert.StartsWith("Tested Sucessfully!|", Assert.Single(answerer.Texts))
+            End Using
             frm.txtMyOBAdvUserPass.Text = "wrong"
-            Dim shown = Recorded(Sub() frm.btnMyOBAdvTestAPI.PerformClick())
-            Assert.Equal(1, shown.Count)
-            Assert.StartsWith("Error: ", shown(0))
-            Assert.Contains("Invalid credentials", shown(0))
+            Using answerer As New DialogAnswerer()
+                frm.btnMyOBAdvTestAPI.PerformClick()
+                Assert.StartsWith("PX.Data.PXException: Invalid credentials", Assert.Single(answerer.Texts))
+            End Using
             Assert.Equal("wrong", g_AppSettings.MyobAdvAPIPass)
         End Using
     End Sub
 
     <Fact>
     Public Sub ProductionOrdersFormListsTheOrders()
-        Using frm As New frmMyOBAdvProdOrder()
-            Assert.Empty(Recorded(Sub() frm.Show()))
+        Using answerer As New DialogAnswerer(), frm As New frmMyOBAdvProdOrder()
+            frm.Show()
+            Assert.Empty(answerer.Texts)
             Dim t = DirectCast(frm.gvData.DataSource, DataTable)
             Assert.Equal({"AM000101", "AM000102"}, t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ProductionNbr"))))
             Assert.Equal(4.5D, CDec(t.Rows(1)("QtytoProduce")))
@@ -122,8 +90,9 @@ Public Class MyobAdvancedTests
 
     <Fact>
     Public Sub SaleOrdersFormListsTheOrders()
-        Using frm As New frmMyOBAdvSaleOrder()
-            Assert.Empty(Recorded(Sub() frm.Show()))
+        Using answerer As New DialogAnswerer(), frm As New frmMyOBAdvSaleOrder()
+            frm.Show()
+            Assert.Empty(answerer.Texts)
             Dim t = DirectCast(frm.gvData.DataSource, DataTable)
             Assert.Equal(1, t.Rows.Count)
             Assert.Equal("SO004711", CStr(t.Rows(0)("OrderNbr")))
