@@ -78,6 +78,17 @@ Public Class MyobAdvancedTests
     End Sub
 
     <Fact>
+    Public Sub SaveKeepsWhatIsOnScreen()
+        Using answerer As New DialogAnswerer(), frm As New frmMyOBAdvAPI()
+            frm.Show()
+            frm.txtMyOBAdvBranchName.Text = " NT "
+            frm.Controls.Find("Ribbon", True).OfType(Of System.Windows.Forms.ToolStrip)().First().Items("Save").PerformClick()
+            Assert.StartsWith("Save Successfully!|", Assert.Single(answerer.Texts))
+            Assert.Equal("NT", clsSettings.LoadSettings(clsSettings.SettingsFile).MyobAdvBranchName)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ProductionOrdersFormListsTheOrders()
         Using answerer As New DialogAnswerer(), frm As New frmMyOBAdvProdOrder()
             frm.Show()
