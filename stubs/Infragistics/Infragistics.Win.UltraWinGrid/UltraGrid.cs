@@ -459,7 +459,8 @@ namespace Infragistics.Win.UltraWinGrid
             this.view.MultiSelect = false;
             this.view.Name = "Rows";
             this.Controls.Add(this.view);
-            this.view.CellMouseEnter += this.OnViewCellMouseEnter;
+            this.view.MouseMove += (s, e) => this.TrackElement(e.Location);
+            this.view.MouseDown += (s, e) => this.TrackElement(e.Location);
             this.view.CellMouseDown += this.OnViewCellMouseDown;
             this.view.CellDoubleClick += this.OnViewCellDoubleClick;
             this.view.MouseClick += (s, e) => this.OnMouseClick(e);
@@ -599,15 +600,17 @@ namespace Infragistics.Win.UltraWinGrid
             return rv == null ? null : new UltraGridRow(this.layout.Bands[0], rv);
         }
 
-        private void OnViewCellMouseEnter(object sender, DataGridViewCellEventArgs e)
+        /// <summary>Keeps the element under point (a column header, a cell in its row, or the grid) as LastElementEntered.</summary>
+        private void TrackElement(Point point)
         {
+            DataGridView.HitTestInfo hit = this.view.HitTest(point.X, point.Y);
             UIElement element = this.layout.UIElement;
-            UltraGridColumn column = this.ColumnOf(e.ColumnIndex);
-            if (e.RowIndex < 0 && column != null)
+            UltraGridColumn column = this.ColumnOf(hit.ColumnIndex);
+            if (hit.Type == DataGridViewHitTestType.ColumnHeader && column != null)
                 element = new HeaderUIElement(this.layout.UIElement, column.Header);
-            else if (e.RowIndex >= 0)
+            else if (hit.Type == DataGridViewHitTestType.Cell || hit.Type == DataGridViewHitTestType.RowHeader)
             {
-                UltraGridRow row = this.RowOf(e.RowIndex);
+                UltraGridRow row = this.RowOf(hit.RowIndex);
                 if (row != null)
                 {
                     element = new RowUIElement(this.layout.UIElement, row);
