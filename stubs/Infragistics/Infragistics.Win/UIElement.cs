@@ -209,9 +209,12 @@ namespace Infragistics.Win
             return new UIElementBorderWidths(w, w, w, w);
         }
 
+        private static readonly Bitmap measureSurface = new Bitmap(1, 1);
+
+        /// <summary>A graphics to measure with: the control's when it has a window, else one over a 1x1 bitmap.</summary>
         public static Graphics GetCachedGraphics(Control control)
         {
-            return control != null && control.IsHandleCreated ? control.CreateGraphics() : Graphics.FromImage(new Bitmap(1, 1));
+            return control != null && control.IsHandleCreated ? control.CreateGraphics() : Graphics.FromImage(measureSurface);
         }
 
         public static void ReleaseCachedGraphics(Graphics g) { if (g != null) g.Dispose(); }

@@ -336,6 +336,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
             tab.TabGroup.SelectedTab = tab;
             this.ActiveTab = tab;
             this.DirtyTabGroups(MdiTabGroup.TabManagerChangeType.None);
+            this.PositionAndSizeTabGroups();
         }
 
         /// <summary>Gives form a tab (in the group a loaded layout names, or the active tab's group).</summary>
