@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports System.Windows.Forms
 Imports System.Xml
@@ -17,26 +16,14 @@ Public Class WelreRixErpDatabase
     Public ReadOnly Server As SqlServerStandIn
 
     Public Sub New()
-        Server = SqlServerStandIn.Start(14370, "BrivoRix=" & SqlServerStandIn.ErpSchema)
+        ' The library stand-in keeps its own tables in its own script, run after the stand-in's ERP schema.
+        Server = SqlServerStandIn.Start(14370, "BrivoRix=" & SqlServerStandIn.ErpSchema, "BrivoRix=" & SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql"))
         WelreRix.Connection.ServerName = "127.0.0.1,14370"
         WelreRix.Connection.DatabaseName = "BrivoRix"
         WelreRix.Connection.IntegratedSecurity = False
         WelreRix.Connection.SQLUserName = "sa"
         WelreRix.Connection.SQLPassword = "StandIn1"
         WelreRix.Connection.BrivoRixUserName = "Admin"
-        ' The library stand-in keeps its own tables in its own script, run here statement by statement.
-        Dim strScript As String = File.ReadAllText(SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql"))
-        strScript = Regex.Replace(strScript, "^--.*$", "", RegexOptions.Multiline)
-        Using cn As New SqlConnection(WelreRix.Connection.ConnectionString)
-            cn.Open()
-            For Each strStatement As String In strScript.Split(";"c)
-                If strStatement.Trim.Length > 0 Then
-                    Using cmd As New SqlCommand(strStatement, cn)
-                        cmd.ExecuteNonQuery()
-                    End Using
-                End If
-            Next
-        End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
