@@ -27,7 +27,6 @@ sealed class Statement
 
 static class TSql
 {
-    static readonly string[] ThreeSyms = { };
     static readonly string[] TwoSyms = { "<>", ">=", "<=", "!=", "!<", "!>", "||" };
 
     public static List<Token> Tokenize(string sql)
@@ -129,7 +128,7 @@ static class TSql
     const string UtcNow = "strftime('%Y-%m-%d %H:%M:%f','now')";
 
     /// <summary>Translates one DML statement (SELECT/INSERT/UPDATE/DELETE...) to SQLite.</summary>
-    public static Statement Translate(List<Token> toks, Func<string, bool> isTextColumn)
+    public static Statement Translate(List<Token> toks, Func<string, bool> isTextColumn, Func<string, bool> isTextParam = null)
     {
         var st = new Statement();
         for (int k = 0; k < toks.Count; k++)
@@ -199,7 +198,7 @@ static class TSql
                         depth--;
                     }
                     piece = t.Text;
-                    if (t.IsSym("+") && k > 0 && (IsText(toks[k - 1], isTextColumn) || IsText(Next(), isTextColumn))) piece = "||";
+                    if (t.IsSym("+") && k > 0 && (IsText(toks[k - 1], isTextColumn, isTextParam) || IsText(Next(), isTextColumn, isTextParam))) piece = "||";
                     break;
             }
             if (sb.Length > 0) sb.Append(' ');
@@ -210,8 +209,9 @@ static class TSql
         return st;
     }
 
-    static bool IsText(Token t, Func<string, bool> isTextColumn) =>
-        t != null && (t.Kind == Tok.Str || (t.IsIdent && isTextColumn(t.Text)));
+    /// <summary>Whether T-SQL's + next to this token joins text: a string, a text column, a text parameter.</summary>
+    static bool IsText(Token t, Func<string, bool> isTextColumn, Func<string, bool> isTextParam) =>
+        t != null && (t.Kind == Tok.Str || (t.IsIdent && isTextColumn(t.Text)) || (t.Kind == Tok.Param && isTextParam != null && isTextParam(t.Text[1..])));
 
     static List<Token> DropDboPrefixes(List<Token> toks)
     {
@@ -233,7 +233,8 @@ static class TSql
 
     /// <summary>
     /// Translates a CREATE TABLE statement: keeps the T-SQL column types (so results carry them), makes an
-    /// IDENTITY column SQLite's INTEGER PRIMARY KEY AUTOINCREMENT, and compares text case-insensitively.
+    /// IDENTITY column SQLite's INTEGER PRIMARY KEY AUTOINCREMENT, and compares text as SQL Server's default
+    /// collation does (CI_AS, see Database.Open).
     /// </summary>
     public static string TranslateCreateTable(List<Token> toks)
     {
@@ -286,7 +287,7 @@ static class TSql
                 sb.Append(' ').Append(Render(t));
             }
             var baseType = Regex.Match(type, @"^\w+").Value;
-            if (TextTypes.Contains(baseType)) sb.Append(" COLLATE NOCASE");
+            if (TextTypes.Contains(baseType)) sb.Append(" COLLATE CI_AS");
             defs.Add(sb.ToString());
         }
         return head + " (" + string.Join(", ", defs) + ")";
