@@ -466,6 +466,7 @@ Public Class ValtatiaAIService
             If objNetSuitePO Is Nothing Then
                 objNetSuitePO = New PurchaseOrder
                 objNetSuitePO.createdDate = dtmNSStartDate
+                objNetSuitePO.createdDateSpecified = True
                 blnIsNewTransaction = True
             End If
 
@@ -795,6 +796,7 @@ Public Class ValtatiaAIService
                     blnIsNewTransaction = True
                     objNetSuiteSI = New Invoice
                     objNetSuiteSI.tranDate = dtmInvoiceDate
+                    objNetSuiteSI.tranDateSpecified = True
                     Dim objEntity As New RecordRef
                     objEntity.[type] = RecordType.customer
                     objEntity.typeSpecified = True

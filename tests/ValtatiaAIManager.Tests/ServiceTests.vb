@@ -1,0 +1,177 @@
+Imports System.Data.SqlClient
+Imports System.Threading
+Imports System.Xml
+Imports Valtatia.AI.Manager
+Imports WelreRix.Integration
+
+''' <summary>
+''' The service's parts against the stand-ins: the SQL Server stand-in (port 14392: "Interface", and "Erp" with the
+''' ERP library stand-in's tables) and the NetSuite stand-in (port 14393) holding one customer and one vendor of
+''' subsidiary 2 that the ERP already knows (101, 201) and one of each that it doesn't (102, 202).
+''' </summary>
+Public NotInheritable Class ServiceStandIns
+    Implements IDisposable
+
+    Public ReadOnly Sql As SqlServerStandIn
+    Public ReadOnly NetSuite As StandInProcess
+    Public ReadOnly Service As New ValtatiaAIService
+    Private ReadOnly m_strFiles() As String = {Path.GetTempFileName(), Path.GetTempFileName()}
+
+    Public Sub New()
+        File.WriteAllText(m_strFiles(0), File.ReadAllText(SqlServerStandIn.ErpSchema) & vbLf & File.ReadAllText(SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql")))
+        Sql = SqlServerStandIn.Start(14392, "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & m_strFiles(0))
+        Dim strRecords As String = ""
+        For Each rec In {"Customer 101 Harbour Joinery Ltd", "Customer 102 Northgate Builders", "Customer 103 Changed Co", "Vendor 201 Timber Supplies Co", "Vendor 202 Quarry Stone", "Vendor 203 Changed Co"}
+            Dim a() As String = rec.Split(" "c)
+            strRecords &= String.Format("<record xsi:type=""r:{0}"" internalId=""{1}""><r:companyName>{2}</r:companyName><r:subsidiary internalId=""2""/><r:isInactive>false</r:isInactive></record>", a(0), a(1), String.Join(" ", a.Skip(2)))
+        Next
+        File.WriteAllText(m_strFiles(1), "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"">" & strRecords & "</records>")
+        NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strFiles(1) & """")
+
+        g_strConnectionString = Sql.ConnectionString("Interface")
+        g_strConnectionStringBrivoRix = Sql.ConnectionString("Erp")
+        With g_AppSettings
+            .SQLServerNameBrivoRix = "127.0.0.1,14392" : .SQLDBNameBrivoRix = "Erp" : .SQLUseWindowAuthBrivoRix = False
+            .SQLUserNameBrivoRix = "sa" : .SQLUserPassBrivoRix = "StandIn1" : .SMUserName = "Admin"
+            .NSApiUrl = "http://127.0.0.1:14393/services/NetSuitePort_2018_2" : .NSUseTBA = True : .NSAccountID = "TSTDRV1"
+            .NSConsumerKey = "ck" : .NSConsumerSecret = "cs" : .NSTokenID = "tk" : .NSTokenSecret = "ts"
+        End With
+        Global.Valtatia.AI.Manager.My.MySettings.Default("Valtatia_AI_Manager_com_netsuite_webservices_NetSuiteService") = g_AppSettings.NSApiUrl
+
+        For Each opt In {"NSSubsidiarySecondaryID=2", "NSPOJobRefFieldID=889", "NSBrivoRixIDFieldID=890", "NSBrivoRixInvoiceNoFieldID=891", "NSSaleNoOfPieceFieldID=892", "NSPOTypeFieldID=887", "NSPOTypeID=3"}
+            clsDbConfigOptions.Insert(opt.Split("="c)(0), opt.Split("="c)(1), Nothing)
+        Next
+        Execute(g_strConnectionString, "INSERT INTO [InterfaceMappings] ([ID], [InterfaceID], [MappingTypeID], [SourceValue], [DestinationValue]) VALUES (NEWID(), 1, 1, '7', '55')")
+        Execute(g_strConnectionString, "INSERT INTO [InterfaceMappings] ([ID], [InterfaceID], [MappingTypeID], [SourceValue], [DestinationValue]) VALUES (NEWID(), 1, 2, '7', '66')")
+        Execute(g_strConnectionStringBrivoRix, "INSERT INTO [Customer] ([Name], [CurrencyID], [Version], [ExternalReference]) VALUES ('Harbour Joinery Ltd', 1, 1, '101'), ('Changed Co', 1, 1, 'old')")
+        Execute(g_strConnectionStringBrivoRix, "INSERT INTO [Supplier] ([Name], [CurrencyID], [Version], [ExternalReference]) VALUES ('Timber Supplies Co', 1, 1, '201'), ('Gone Timber', 1, 1, '999'), ('Changed Co', 1, 1, 'old')")
+        Execute(g_strConnectionStringBrivoRix, "INSERT INTO [SalesInvoiceItem] ([SalesInvoiceID], [Description], [InvoicedQuantity], [Value], [TaxValue], [CostCodeID], [LineTypeID], [Length], [Width], [Weight], [Area], [DeliveredInFull], [UnitID], " &
+                "[OriginalUnitPrice], [UnitPrice], [OriginalDiscountValue], [DiscountValue], [TaxPercent], [OriginalTaxValue], [OriginalValue]) VALUES (5, 'Oak beam', 2, 100, 20, 7, 1, 0, 0, 0, 0, 1, 1, 50, 50, 0, 0, 20, 20, 100)")
+
+        Service.LoadLocalVariables()
+        Service.IniBrivoRixNetSuiteVariables()
+    End Sub
+
+    Public Shared Function Execute(ByVal strConnection As String, ByVal strSQL As String, ByVal ParamArray values() As Object) As Object
+        Using cn As New SqlConnection(strConnection), cmd As New SqlCommand(strSQL, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        NetSuite.Dispose()
+        Sql.Dispose()
+        For Each strFile In m_strFiles
+            File.Delete(strFile)
+        Next
+    End Sub
+End Class
+
+Public Class ServiceTests
+    Implements IClassFixture(Of ServiceStandIns)
+
+    Private ReadOnly m_fx As ServiceStandIns
+
+    Public Sub New(ByVal fx As ServiceStandIns)
+        m_fx = fx
+    End Sub
+
+    Private Shared Function Sync(ByVal strKey As String) As DataRow
+        Return clsDbDataSyncs.GetDataTable(New SqlParameter("@ObjectDataKey", strKey)).Rows.Cast(Of DataRow).SingleOrDefault()
+    End Function
+
+    ' Queues a notification as the listener hands it on, as cls3rdPartyInterface takes it.
+    Private Shared Sub Queue(ByVal objType As SystemObject, ByVal strXml As String)
+        Dim doc As New XmlDocument
+        doc.LoadXml(strXml)
+        Assert.True(New cls3rdPartyInterface(Nothing).ProcessObject(NotificationEventType.Insert, objType, doc, ""))
+    End Sub
+
+    Private Shared Function PurchaseOrderXml(ByVal strName As String, ByVal intSupplierID As Integer) As String
+        Return "<PurchaseOrderObject><PurchaseOrder><Name>" & strName & "</Name><SupplierID>" & intSupplierID & "</SupplierID><OrderDate>2024-03-01T00:00:00</OrderDate><StatusID>2</StatusID></PurchaseOrder>" &
+            "<PurchaseOrderItem><PurchaseOrderItemID>11</PurchaseOrderItemID><Description>Oak beam</Description><OrderQuantity>4</OrderQuantity><Value>100</Value><TaxValue>10</TaxValue><TotalValueIncTaxSystem>110</TotalValueIncTaxSystem><CostCodeID>7</CostCodeID></PurchaseOrderItem></PurchaseOrderObject>"
+    End Function
+
+    <Fact>
+    Public Sub NotificationMessagesBecomeOneDataSyncRow()
+        Dim logger As New clsLogging(Path.GetTempPath(), "service-tests")
+        Dim brivoRix As New clsBrivoRixInterface(logger, "Erp", "127.0.0.1,14392", False, "sa", "StandIn1", 15, "Admin")
+        brivoRix.Start()
+        Try
+            Dim post = Function(intStatus As Integer, strDesc As String) CInt(ServiceStandIns.Execute(g_strConnectionStringBrivoRix,
+                "INSERT INTO [SystemNotificationMessage] ([SourceSystemObjectID], [SystemObjectKey], [EventType], [XML]) VALUES (37, 9, 1, @p0); SELECT SCOPE_IDENTITY()",
+                "<PurchaseOrderObject><PurchaseOrder><Name>PO-S2</Name><Description>" & strDesc & "</Description><StatusID>" & intStatus & "</StatusID></PurchaseOrder></PurchaseOrderObject>"))
+            Dim processed = Function(intID As Integer) As Boolean
+                                Dim dtUntil As Date = Date.Now.AddSeconds(20)
+                                Do Until CBool(ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [Processed] FROM [SystemNotificationMessage] WHERE [MessageID] = @p0", intID)) OrElse Date.Now > dtUntil
+                                    Thread.Sleep(100)
+                                Loop
+                                Return CBool(ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [Processed] FROM [SystemNotificationMessage] WHERE [MessageID] = @p0", intID))
+                            End Function
+            ' Not approved: the message is closed, nothing is queued.
+            Assert.True(processed(post(1, "draft")))
+            Assert.Null(Sync("PO-S2"))
+            Assert.True(processed(post(2, "first")))
+            Assert.Equal(clsIntegration.ObjectDataType.PurchaseOrder, CType(Sync("PO-S2")("ObjectDataType"), clsIntegration.ObjectDataType))
+            ' A second one refreshes the pending row.
+            Assert.True(processed(post(2, "second")))
+            Assert.Contains("second", CStr(Sync("PO-S2")("XmlData")))
+        Finally
+            brivoRix.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PendingPurchaseOrderReceiptAndInvoiceReachNetSuite()
+        Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-1", 1))
+        Queue(SystemObject.PurchaseOrderReceipt, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-1</Name><Date>2024-03-05T00:00:00</Date><Complete>1</Complete><ExternalReference/></PurchaseOrderReceipt>" &
+              "<PurchaseOrderReceiptItem><PurchaseOrderItemID>11</PurchaseOrderItemID><Order>PO-1</Order><Quantity>3</Quantity></PurchaseOrderReceiptItem></PurchaseOrderReceiptObject>")
+        Queue(SystemObject.SalesInvoice, "<SalesInvoiceObject><SalesInvoice><SalesInvoiceID>5</SalesInvoiceID><Name>INV-1</Name><InvoiceDate>2024-03-07T00:00:00</InvoiceDate><CustomerID>1</CustomerID><StatusID>2</StatusID></SalesInvoice></SalesInvoiceObject>")
+        m_fx.Service.ProcessDataSync()
+
+        For Each strKey In {"PO-1", "GRN-1", "INV-1"}
+            Assert.Equal(True, Sync(strKey)("IsProcessed"))
+        Next
+        Dim client As New clsNetSuite(New clsNetSuiteAPIConfiguration With {.NSApiUrl = g_AppSettings.NSApiUrl, .NSUseTBA = True, .NSAccountID = "TSTDRV1"})
+        client.SetServicePreferences(False, 5)
+        Dim po As com.netsuite.webservices.PurchaseOrder = client.GetPurchaseOrderByJobRef("PO-1", "889")
+        Assert.Equal("201", po.entity.internalId)
+        Assert.Equal(New Date(2024, 3, 1), po.createdDate.Date)
+        Assert.Equal(3D, po.itemList.item(0).quantityReceived)
+        Assert.StartsWith("IR", CStr(Sync("GRN-1")("SyncedRefID")))
+        Dim inv As com.netsuite.webservices.Invoice = client.GetSaleInvoiceByBrivoRixInvNo("INV-1", "891")
+        Assert.Equal("101", inv.entity.internalId)
+        Assert.Equal(New Date(2024, 3, 7), inv.tranDate.Date)
+        Assert.Equal(120D, inv.itemList.item(0).grossAmt)
+    End Sub
+
+    <Fact>
+    Public Sub ARefusedPurchaseOrderCountsItsFailuresUpToTheLimit()
+        ' Supplier 2's reference names no NetSuite vendor, so NetSuite refuses the order.
+        Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-BAD", 2))
+        For i = 1 To 4
+            m_fx.Service.ProcessDataSync()
+        Next
+        Dim row As DataRow = Sync("PO-BAD")
+        Assert.Equal(3, row("NoOfFailed"))
+        Assert.Equal(True, row("IsFailed"))
+        Dim logs As DataTable = clsDbDataSyncLogs.GetDataTable(New SqlParameter("@DataSyncID", row("ID")))
+        Assert.Equal(3, logs.Rows.Count)
+        Assert.Contains("999", CStr(logs.Rows(0)("Message")))
+    End Sub
+
+    <Fact>
+    Public Sub CustomerAndSupplierDownloadInsertsNewAndUpdatesChanged()
+        m_fx.Service.DownloadCustomer()
+        m_fx.Service.DownloadSupplier()
+        For Each strTable In {"Customer", "Supplier"}
+            Dim strNew As String = If(strTable = "Customer", "Northgate Builders", "Quarry Stone")
+            Assert.Equal(If(strTable = "Customer", "102", "202"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = @p0", strNew))
+            Assert.Equal(If(strTable = "Customer", "103", "203"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = 'Changed Co'"))
+        Next
+    End Sub
+End Class
