@@ -175,3 +175,47 @@ Public Class ServiceTests
         Next
     End Sub
 End Class
+
+''' <summary>
+''' The service host under mono-service, started with its stand-ins by ServiceHost/run.sh (ports 14394, 14395),
+''' with the daily download scheduled for this minute; run.sh stop sends SIGTERM and puts settings.xml back.
+''' </summary>
+Public Class ServiceHostTests
+
+    Private Shared Sub RunScript(ByVal strArgs As String, ByVal strRun As String, Optional ByVal strSchedule As String = "")
+        Dim info As New ProcessStartInfo("bash", """" & SqlServerStandIn.RepoPath("001_ValtatiaAIManager/ServiceHost/run.sh") & """ " & strArgs) With {.UseShellExecute = False}
+        info.EnvironmentVariables("RUN") = strRun
+        info.EnvironmentVariables("SCHEDULE") = strSchedule
+        Using prc As Process = Process.Start(info)
+            Assert.True(prc.WaitForExit(90000))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ServiceStartsDownloadsOnScheduleAndStopsOnSigterm()
+        Dim strLog As String = Path.Combine(g_strLoggingFolder, "Valtatia_AIService_Log_" & Date.Now.ToString("yyyyMMdd") & ".txt")
+        Dim lngFrom As Long = If(File.Exists(strLog), New FileInfo(strLog).Length, 0)
+        Dim strRun As String = Path.Combine(Path.GetTempPath(), "service-host-" & Guid.NewGuid().ToString("N"))
+        If Date.Now.Second > 40 Then Thread.Sleep((61 - Date.Now.Second) * 1000)
+        Dim newLines = Function() As String
+                           Using fs As New FileStream(strLog, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), sr As New StreamReader(fs)
+                               fs.Seek(lngFrom, SeekOrigin.Begin)
+                               Return sr.ReadToEnd()
+                           End Using
+                       End Function
+        RunScript("14394 14395", strRun, Date.Now.ToString("hh:mm tt"))
+        Try
+            Dim dtUntil As Date = Date.Now.AddSeconds(40)
+            Do Until (File.Exists(strLog) AndAlso newLines().Contains("Finished Downloading Customer and Suppliers Data")) OrElse Date.Now > dtUntil
+                Thread.Sleep(250)
+            Loop
+            Assert.Contains("Valtatia - Accounting Interface Service has been started.", newLines())
+            Assert.Contains("Finished Downloading Customer and Suppliers Data", newLines())
+            Assert.StartsWith(Date.Now.ToString("dd/MM/yyyy"), clsSettings.LoadSettings().LastSyncedCustomerSupplier)
+        Finally
+            RunScript("stop", strRun)
+            Directory.Delete(strRun, True)
+        End Try
+        Assert.Contains("Valtatia - Accounting Interface Service has been stopped.", newLines())
+    End Sub
+End Class
