@@ -371,7 +371,7 @@ sealed class Session
         if (Program.Trace) Console.WriteLine($"[{_db?.Name}] {(rpc ? "rpc" : "batch")}{(_notifyKey != null ? " notify=" + _notifyKey + " " + _notifyOptions : "")}: {text}");
         try
         {
-            if (Broker(text, ps, w, doneToken)) { }
+            if (BrokerRequest(text, ps, w, doneToken)) { }
             else
             {
                 var statements = TSql.Split(TSql.Tokenize(text));
@@ -405,7 +405,7 @@ sealed class Session
     }
 
     /// <summary>What SqlDependency.Start and its listener send: the broker check, queue/service setup, WAITFOR(RECEIVE).</summary>
-    bool Broker(string text, Dictionary<string, Param> ps, TdsWriter w, byte doneToken)
+    bool BrokerRequest(string text, Dictionary<string, Param> ps, TdsWriter w, byte doneToken)
     {
         if (text.Contains("is_broker_enabled", StringComparison.OrdinalIgnoreCase))
         {
@@ -473,7 +473,7 @@ sealed class Session
             w.Done(doneToken, more, 0, 0);
             return;
         }
-        var st = TSql.Translate(toks, _db.TextColumns.Contains);
+        var st = TSql.Translate(toks, _db.TextColumns.Contains, name => ps.TryGetValue(name, out var tp) && tp.Type.Name is "nvarchar" or "xml");
         using var cmd = _cn.CreateCommand();
         cmd.CommandText = st.Sql;
         foreach (var name in st.Params.Distinct(StringComparer.OrdinalIgnoreCase))
@@ -532,8 +532,9 @@ sealed class Session
         w.Done(doneToken, (ushort)(more | TdsWriter.DoneCount), (ushort)(st.Verb switch { "INSERT" => 0xC3, "UPDATE" => 0xC5, "DELETE" => 0xC4, _ => 0 }), changed);
     }
 
-    static void WriteResult(TdsWriter w, IList<(string name, SqlColumnType type)> cols, List<object[]> rows, byte doneToken, ushort more)
+    static void WriteResult(TdsWriter response, IList<(string name, SqlColumnType type)> cols, List<object[]> rows, byte doneToken, ushort more)
     {
+        var w = new TdsWriter(); // whole or not at all: a value that does not convert leaves only the error
         w.Byte(0x81); w.UShort(cols.Count);
         foreach (var (name, type) in cols)
         {
@@ -545,6 +546,7 @@ sealed class Session
             for (int i = 0; i < cols.Count; i++) cols[i].type.WriteValue(w, row[i]);
         }
         w.Done(doneToken, (ushort)(more | TdsWriter.DoneCount), 0xC1, rows.Count);
+        response.Bytes(w.ToArray());
     }
 
     static (int, string) MapError(SqliteException e)
