@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Threading
+Imports System.Windows.Forms
 Imports System.Xml
 Imports Valtatia.AI.Manager
 Imports WelreRix.Integration
@@ -32,7 +33,8 @@ Public NotInheritable Class ServiceStandIns
         g_strConnectionStringBrivoRix = Sql.ConnectionString("Erp")
         With g_AppSettings
             .SQLServerNameBrivoRix = "127.0.0.1,14392" : .SQLDBNameBrivoRix = "Erp" : .SQLUseWindowAuthBrivoRix = False
-            .SQLUserNameBrivoRix = "sa" : .SQLUserPassBrivoRix = "StandIn1" : .SMUserName = "Admin"
+            .SQLUserNameBrivoRix = "sa" : .SQLUserPassBrivoRix = "StandIn1" : .SQLConnectionTimeOutBrivoRix = "15"
+            .SMUserName = "Admin" : .SMDefaultCurrencyID = "1" : .SMCustomerTypeID = "1" : .SMSupplierTypeID = "1" : .ScheduleTimeCustomerSupplier = "11:00 PM"
             .NSApiUrl = "http://127.0.0.1:14393/services/NetSuitePort_2018_2" : .NSUseTBA = True : .NSAccountID = "TSTDRV1"
             .NSConsumerKey = "ck" : .NSConsumerSecret = "cs" : .NSTokenID = "tk" : .NSTokenSecret = "ts"
         End With
@@ -164,15 +166,77 @@ Public Class ServiceTests
         Assert.Contains("999", CStr(logs.Rows(0)("Message")))
     End Sub
 
+    ' The download's new records (102, 202) are not in the ERP yet, and its changed ones (103, 203) have an old reference.
+    Private Shared Sub ResetDownloadedRecords()
+        For Each strTable In {"Customer", "Supplier"}
+            ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "DELETE FROM [" & strTable & "] WHERE [Name] IN ('Northgate Builders', 'Quarry Stone')")
+            ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "UPDATE [" & strTable & "] SET [ExternalReference] = 'old' WHERE [Name] = 'Changed Co'")
+        Next
+    End Sub
+
+    Private Shared Sub AssertDownloaded(ByVal strTable As String)
+        Dim strNew As String = If(strTable = "Customer", "Northgate Builders", "Quarry Stone")
+        Assert.Equal(If(strTable = "Customer", "102", "202"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = @p0", strNew))
+        Assert.Equal(If(strTable = "Customer", "103", "203"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = 'Changed Co'"))
+    End Sub
+
     <Fact>
     Public Sub CustomerAndSupplierDownloadInsertsNewAndUpdatesChanged()
+        ResetDownloadedRecords()
         m_fx.Service.DownloadCustomer()
         m_fx.Service.DownloadSupplier()
-        For Each strTable In {"Customer", "Supplier"}
-            Dim strNew As String = If(strTable = "Customer", "Northgate Builders", "Quarry Stone")
-            Assert.Equal(If(strTable = "Customer", "102", "202"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = @p0", strNew))
-            Assert.Equal(If(strTable = "Customer", "103", "203"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = 'Changed Co'"))
-        Next
+        AssertDownloaded("Customer")
+        AssertDownloaded("Supplier")
+    End Sub
+
+    Private Shared Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
+        frm.Controls.Find("Ribbon", True).OfType(Of ToolStrip).First().Items(strKey).PerformClick()
+    End Sub
+
+    ' As a user would, tries to close each wait form while it is shown.
+    Private Shared Sub TryToCloseWaitForms(ByVal state As Object)
+        Try
+            For Each frmWait In Application.OpenForms.OfType(Of frmWaitingStatus).Where(Function(f) f.Visible AndAlso f.IsHandleCreated).ToArray()
+                frmWait.BeginInvoke(New Action(AddressOf frmWait.Close))
+            Next
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BrivoRixApiTestsSavesAndDownloadsBehindItsWaitForm()
+        Dim strSettings As String = clsSettings.SettingsFile
+        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        ResetDownloadedRecords()
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Try
+            Using tmrCloser As New Threading.Timer(AddressOf TryToCloseWaitForms, Nothing, 500, 500), answerer As New DialogAnswerer(), frm As New frmBrivoRixAPI()
+                frm.Show()
+                frm.btnTestDBConnection.PerformClick()
+                ClickTool(frm, "Save")
+                Assert.Equal(2, answerer.Texts.Count)
+                Assert.Contains("Database Connection Successful!", answerer.Texts(0))
+                Assert.Contains("Save Successfully!", answerer.Texts(1))
+                frm.btnDownloadCustomersFromNS.PerformClick()
+                AssertDownloaded("Customer")
+                frm.btnDownloadSuppliersFromNS.PerformClick()
+                AssertDownloaded("Supplier")
+            End Using
+            Assert.Equal("Erp", clsSettings.LoadSettings().SQLDBNameBrivoRix)
+        Finally
+            If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OptionEditedInTheGridIsSavedAndReadBack()
+        Using answerer As New DialogAnswerer(), frm As New frmOption()
+            frm.Show()
+            Dim row = frm.gvData.Rows.First(Function(r) r.Cells("ConfigKey").Text = "NSDepartmentID")
+            row.Cells("ConfigValue").Value = "14"
+            ClickTool(frm, "Save")
+        End Using
+        Assert.Equal("14", clsDbConfigOptions.GetConfigValue(clsDbConfigOptions.GetDataTable(), "NSDepartmentID"))
     End Sub
 End Class
 
