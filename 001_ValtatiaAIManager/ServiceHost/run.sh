@@ -23,10 +23,9 @@ fi
 SQLPORT=${1:-14390}
 NSPORT=${2:-14391}
 mkdir -p "$RUN" "$(dirname "$SETTINGS")"
-# The ERP database takes the SQL stand-in's tables and the ERP library stand-in's tables.
-cat "$ROOT/stubs/SqlServer/ErpDatabase.sql" "$ROOT/stubs/ACELibrary/ErpTables.sql" > "$RUN/Erp.sql"
 dotnet "$ROOT/stubs/SqlServer/bin/Debug/net10.0/SqlServerStandIn.dll" "$SQLPORT" "$RUN/data" \
-    --schema "Interface=$ROOT/001_ValtatiaAIManager/src/Database/InterfaceDatabase.sql" --schema "Erp=$RUN/Erp.sql" > "$RUN/sql.log" 2>&1 &
+    --schema "Interface=$ROOT/001_ValtatiaAIManager/src/Database/InterfaceDatabase.sql" \
+    --schema "Erp=$ROOT/stubs/SqlServer/ErpDatabase.sql" --schema "Erp=$ROOT/stubs/ACELibrary/ErpTables.sql" > "$RUN/sql.log" 2>&1 &
 echo $! > "$RUN/sql.pid"
 dotnet "$ROOT/stubs/NetSuite/bin/Debug/net10.0/NetSuite.dll" --port "$NSPORT" --data "$ROOT/stubs/NetSuite/sample-data.xml" > "$RUN/netsuite.log" 2>&1 &
 echo $! > "$RUN/netsuite.pid"

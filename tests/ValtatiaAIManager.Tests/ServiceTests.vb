@@ -16,18 +16,17 @@ Public NotInheritable Class ServiceStandIns
     Public ReadOnly Sql As SqlServerStandIn
     Public ReadOnly NetSuite As StandInProcess
     Public ReadOnly Service As New ValtatiaAIService
-    Private ReadOnly m_strFiles() As String = {Path.GetTempFileName(), Path.GetTempFileName()}
+    Private ReadOnly m_strDataFile As String = Path.GetTempFileName()
 
     Public Sub New()
-        File.WriteAllText(m_strFiles(0), File.ReadAllText(SqlServerStandIn.ErpSchema) & vbLf & File.ReadAllText(SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql")))
-        Sql = SqlServerStandIn.Start(14392, "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & m_strFiles(0))
+        Sql = SqlServerStandIn.Start(14392, "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & SqlServerStandIn.ErpSchema, "Erp=" & SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql"))
         Dim strRecords As String = ""
         For Each rec In {"Customer 101 Harbour Joinery Ltd", "Customer 102 Northgate Builders", "Customer 103 Changed Co", "Vendor 201 Timber Supplies Co", "Vendor 202 Quarry Stone", "Vendor 203 Changed Co"}
             Dim a() As String = rec.Split(" "c)
             strRecords &= String.Format("<record xsi:type=""r:{0}"" internalId=""{1}""><r:companyName>{2}</r:companyName><r:subsidiary internalId=""2""/><r:isInactive>false</r:isInactive></record>", a(0), a(1), String.Join(" ", a.Skip(2)))
         Next
-        File.WriteAllText(m_strFiles(1), "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"">" & strRecords & "</records>")
-        NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strFiles(1) & """")
+        File.WriteAllText(m_strDataFile, "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"">" & strRecords & "</records>")
+        NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strDataFile & """")
 
         g_strConnectionString = Sql.ConnectionString("Interface")
         g_strConnectionStringBrivoRix = Sql.ConnectionString("Erp")
@@ -67,9 +66,7 @@ Public NotInheritable Class ServiceStandIns
     Public Sub Dispose() Implements IDisposable.Dispose
         NetSuite.Dispose()
         Sql.Dispose()
-        For Each strFile In m_strFiles
-            File.Delete(strFile)
-        Next
+        File.Delete(m_strDataFile)
     End Sub
 End Class
 
