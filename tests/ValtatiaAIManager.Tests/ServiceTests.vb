@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Threading
+Imports System.Windows.Forms
 Imports System.Xml
 Imports Valtatia.AI.Manager
 Imports WelreRix.Integration
@@ -15,24 +16,24 @@ Public NotInheritable Class ServiceStandIns
     Public ReadOnly Sql As SqlServerStandIn
     Public ReadOnly NetSuite As StandInProcess
     Public ReadOnly Service As New ValtatiaAIService
-    Private ReadOnly m_strFiles() As String = {Path.GetTempFileName(), Path.GetTempFileName()}
+    Private ReadOnly m_strDataFile As String = Path.GetTempFileName()
 
     Public Sub New()
-        File.WriteAllText(m_strFiles(0), File.ReadAllText(SqlServerStandIn.ErpSchema) & vbLf & File.ReadAllText(SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql")))
-        Sql = SqlServerStandIn.Start(14392, "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & m_strFiles(0))
+        Sql = SqlServerStandIn.Start(14392, "Interface=" & SqlServerStandIn.InterfaceSchema, "Erp=" & SqlServerStandIn.ErpSchema, "Erp=" & SqlServerStandIn.RepoPath("stubs/ACELibrary/ErpTables.sql"))
         Dim strRecords As String = ""
         For Each rec In {"Customer 101 Harbour Joinery Ltd", "Customer 102 Northgate Builders", "Customer 103 Changed Co", "Vendor 201 Timber Supplies Co", "Vendor 202 Quarry Stone", "Vendor 203 Changed Co"}
             Dim a() As String = rec.Split(" "c)
             strRecords &= String.Format("<record xsi:type=""r:{0}"" internalId=""{1}""><r:companyName>{2}</r:companyName><r:subsidiary internalId=""2""/><r:isInactive>false</r:isInactive></record>", a(0), a(1), String.Join(" ", a.Skip(2)))
         Next
-        File.WriteAllText(m_strFiles(1), "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"">" & strRecords & "</records>")
-        NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strFiles(1) & """")
+        File.WriteAllText(m_strDataFile, "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"">" & strRecords & "</records>")
+        NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strDataFile & """")
 
         g_strConnectionString = Sql.ConnectionString("Interface")
         g_strConnectionStringBrivoRix = Sql.ConnectionString("Erp")
         With g_AppSettings
             .SQLServerNameBrivoRix = "127.0.0.1,14392" : .SQLDBNameBrivoRix = "Erp" : .SQLUseWindowAuthBrivoRix = False
-            .SQLUserNameBrivoRix = "sa" : .SQLUserPassBrivoRix = "StandIn1" : .SMUserName = "Admin"
+            .SQLUserNameBrivoRix = "sa" : .SQLUserPassBrivoRix = "StandIn1" : .SQLConnectionTimeOutBrivoRix = "15"
+            .SMUserName = "Admin" : .SMDefaultCurrencyID = "1" : .SMCustomerTypeID = "1" : .SMSupplierTypeID = "1" : .ScheduleTimeCustomerSupplier = "11:00 PM"
             .NSApiUrl = "http://127.0.0.1:14393/services/NetSuitePort_2018_2" : .NSUseTBA = True : .NSAccountID = "TSTDRV1"
             .NSConsumerKey = "ck" : .NSConsumerSecret = "cs" : .NSTokenID = "tk" : .NSTokenSecret = "ts"
         End With
@@ -65,9 +66,7 @@ Public NotInheritable Class ServiceStandIns
     Public Sub Dispose() Implements IDisposable.Dispose
         NetSuite.Dispose()
         Sql.Dispose()
-        For Each strFile In m_strFiles
-            File.Delete(strFile)
-        Next
+        File.Delete(m_strDataFile)
     End Sub
 End Class
 
@@ -164,15 +163,77 @@ Public Class ServiceTests
         Assert.Contains("999", CStr(logs.Rows(0)("Message")))
     End Sub
 
+    ' The download's new records (102, 202) are not in the ERP yet, and its changed ones (103, 203) have an old reference.
+    Private Shared Sub ResetDownloadedRecords()
+        For Each strTable In {"Customer", "Supplier"}
+            ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "DELETE FROM [" & strTable & "] WHERE [Name] IN ('Northgate Builders', 'Quarry Stone')")
+            ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "UPDATE [" & strTable & "] SET [ExternalReference] = 'old' WHERE [Name] = 'Changed Co'")
+        Next
+    End Sub
+
+    Private Shared Sub AssertDownloaded(ByVal strTable As String)
+        Dim strNew As String = If(strTable = "Customer", "Northgate Builders", "Quarry Stone")
+        Assert.Equal(If(strTable = "Customer", "102", "202"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = @p0", strNew))
+        Assert.Equal(If(strTable = "Customer", "103", "203"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = 'Changed Co'"))
+    End Sub
+
     <Fact>
     Public Sub CustomerAndSupplierDownloadInsertsNewAndUpdatesChanged()
+        ResetDownloadedRecords()
         m_fx.Service.DownloadCustomer()
         m_fx.Service.DownloadSupplier()
-        For Each strTable In {"Customer", "Supplier"}
-            Dim strNew As String = If(strTable = "Customer", "Northgate Builders", "Quarry Stone")
-            Assert.Equal(If(strTable = "Customer", "102", "202"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = @p0", strNew))
-            Assert.Equal(If(strTable = "Customer", "103", "203"), ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [ExternalReference] FROM [" & strTable & "] WHERE [Name] = 'Changed Co'"))
-        Next
+        AssertDownloaded("Customer")
+        AssertDownloaded("Supplier")
+    End Sub
+
+    Private Shared Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
+        frm.Controls.Find("Ribbon", True).OfType(Of ToolStrip).First().Items(strKey).PerformClick()
+    End Sub
+
+    ' As a user would, tries to close each wait form while it is shown.
+    Private Shared Sub TryToCloseWaitForms(ByVal state As Object)
+        Try
+            For Each frmWait In Application.OpenForms.OfType(Of frmWaitingStatus).Where(Function(f) f.Visible AndAlso f.IsHandleCreated).ToArray()
+                frmWait.BeginInvoke(New Action(AddressOf frmWait.Close))
+            Next
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BrivoRixApiTestsSavesAndDownloadsBehindItsWaitForm()
+        Dim strSettings As String = clsSettings.SettingsFile
+        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        ResetDownloadedRecords()
+        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Try
+            Using tmrCloser As New Threading.Timer(AddressOf TryToCloseWaitForms, Nothing, 500, 500), answerer As New DialogAnswerer(), frm As New frmBrivoRixAPI()
+                frm.Show()
+                frm.btnTestDBConnection.PerformClick()
+                ClickTool(frm, "Save")
+                Assert.Equal(2, answerer.Texts.Count)
+                Assert.Contains("Database Connection Successful!", answerer.Texts(0))
+                Assert.Contains("Save Successfully!", answerer.Texts(1))
+                frm.btnDownloadCustomersFromNS.PerformClick()
+                AssertDownloaded("Customer")
+                frm.btnDownloadSuppliersFromNS.PerformClick()
+                AssertDownloaded("Supplier")
+            End Using
+            Assert.Equal("Erp", clsSettings.LoadSettings().SQLDBNameBrivoRix)
+        Finally
+            If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OptionEditedInTheGridIsSavedAndReadBack()
+        Using answerer As New DialogAnswerer(), frm As New frmOption()
+            frm.Show()
+            Dim row = frm.gvData.Rows.First(Function(r) r.Cells("ConfigKey").Text = "NSDepartmentID")
+            row.Cells("ConfigValue").Value = "14"
+            ClickTool(frm, "Save")
+        End Using
+        Assert.Equal("14", clsDbConfigOptions.GetConfigValue(clsDbConfigOptions.GetDataTable(), "NSDepartmentID"))
     End Sub
 End Class
 
