@@ -11,6 +11,18 @@ Public Class DataLayerTests
         Return New SqlParameter(strName, objValue)
     End Function
 
+    ''' <summary>Empties tables that other tests of the collection (the MYOB forms) leave rows in.</summary>
+    Private Shared Sub Clear(ParamArray astrTables() As String)
+        Using cn As New SqlConnection(g_strConnectionString)
+            cn.Open()
+            For Each strTable As String In astrTables
+                Using cmd As New SqlCommand("DELETE FROM [" & strTable & "]", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ConfigOptionsAsTheServiceReadsThem()
         clsDbConfigOptions.Insert("NSLocationID", "7", "NetSuite location")
@@ -68,6 +80,7 @@ Public Class DataLayerTests
 
     <Fact>
     Public Sub ItemsAndStocktakeDetailJoin()
+        Clear("StocktakeDetails", "Stocktakes")
         Dim guidItem As Guid = Guid.NewGuid()
         Using cn As New SqlConnection(g_strConnectionString)
             cn.Open()
@@ -106,6 +119,7 @@ Public Class DataLayerTests
 
     <Fact>
     Public Sub OrdersListUploadRollbackAndDelete()
+        Clear("OrderDetails", "Orders")
         Dim guidOrder As Guid = clsDbOrders.Insert(Nothing, "SO-1", "C-1", "Acme", "Ref A", "", False, Date.Now.AddDays(-1), Nothing)
         Dim guidUploaded As Guid = clsDbOrders.Insert(Nothing, "SO-2", "C-2", "Bolt", "Ref B", "", True, Date.Now, Date.Now)
         clsDbOrderDetails.Insert(guidOrder, "SO-1", Guid.NewGuid(), "I-2", "Washer", 5D, Date.Now)
