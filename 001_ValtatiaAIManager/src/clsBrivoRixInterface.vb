@@ -90,7 +90,7 @@ Public Class clsBrivoRixInterface
                 objBaseObject.Insert(objectData.OuterXml)
             End If
             m_logger.WriteEvent(String.Format("Processed 3rd party: {0} {1} ID {2}", actionType, objectType, objectId),
-                                String.Format("{0} ID {1} successfully ", objectType, objectId) & CStr(CType(actionType, Integer) & "ed").Replace("ee", "e") & ".",
+                                String.Format("{0} ID {1} successfully ", objectType, objectId) & (actionType.ToString & "ed").Replace("ee", "e") & ".",
                                 EventLogEntryType.Information)
 
         Catch ex As Exception

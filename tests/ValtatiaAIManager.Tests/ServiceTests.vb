@@ -46,11 +46,16 @@ Public NotInheritable Class ServiceStandIns
         Execute(g_strConnectionString, "INSERT INTO [InterfaceMappings] ([ID], [InterfaceID], [MappingTypeID], [SourceValue], [DestinationValue]) VALUES (NEWID(), 1, 2, '7', '66')")
         Execute(g_strConnectionStringBrivoRix, "INSERT INTO [Customer] ([Name], [CurrencyID], [Version], [ExternalReference]) VALUES ('Harbour Joinery Ltd', 1, 1, '101'), ('Changed Co', 1, 1, 'old')")
         Execute(g_strConnectionStringBrivoRix, "INSERT INTO [Supplier] ([Name], [CurrencyID], [Version], [ExternalReference]) VALUES ('Timber Supplies Co', 1, 1, '201'), ('Gone Timber', 1, 1, '999'), ('Changed Co', 1, 1, 'old')")
-        Execute(g_strConnectionStringBrivoRix, "INSERT INTO [SalesInvoiceItem] ([SalesInvoiceID], [Description], [InvoicedQuantity], [Value], [TaxValue], [CostCodeID], [LineTypeID], [Length], [Width], [Weight], [Area], [DeliveredInFull], [UnitID], " &
-                "[OriginalUnitPrice], [UnitPrice], [OriginalDiscountValue], [DiscountValue], [TaxPercent], [OriginalTaxValue], [OriginalValue]) VALUES (5, 'Oak beam', 2, 100, 20, 7, 1, 0, 0, 0, 0, 1, 1, 50, 50, 0, 0, 20, 20, 100)")
+        AddInvoiceLine(5)
 
         Service.LoadLocalVariables()
         Service.IniBrivoRixNetSuiteVariables()
+    End Sub
+
+    ''' <summary>An invoice line on the ERP invoice: 2 pieces, 100 before tax, 20 tax, cost code 7.</summary>
+    Public Shared Sub AddInvoiceLine(ByVal intSalesInvoiceID As Integer)
+        Execute(g_strConnectionStringBrivoRix, "INSERT INTO [SalesInvoiceItem] ([SalesInvoiceID], [Description], [InvoicedQuantity], [Value], [TaxValue], [CostCodeID], [LineTypeID], [Length], [Width], [Weight], [Area], [DeliveredInFull], [UnitID], " &
+                "[OriginalUnitPrice], [UnitPrice], [OriginalDiscountValue], [DiscountValue], [TaxPercent], [OriginalTaxValue], [OriginalValue]) VALUES (@p0, 'Oak beam', 2, 100, 20, 7, 1, 0, 0, 0, 0, 1, 1, 50, 50, 0, 0, 20, 20, 100)", intSalesInvoiceID)
     End Sub
 
     Public Shared Function Execute(ByVal strConnection As String, ByVal strSQL As String, ByVal ParamArray values() As Object) As Object
@@ -101,24 +106,28 @@ Public Class ServiceTests
         Dim brivoRix As New clsBrivoRixInterface(logger, "Erp", "127.0.0.1,14392", False, "sa", "StandIn1", 15, "Admin")
         brivoRix.Start()
         Try
-            Dim post = Function(intStatus As Integer, strDesc As String) CInt(ServiceStandIns.Execute(g_strConnectionStringBrivoRix,
-                "INSERT INTO [SystemNotificationMessage] ([SourceSystemObjectID], [SystemObjectKey], [EventType], [XML]) VALUES (37, 9, 1, @p0); SELECT SCOPE_IDENTITY()",
-                "<PurchaseOrderObject><PurchaseOrder><Name>PO-S2</Name><Description>" & strDesc & "</Description><StatusID>" & intStatus & "</StatusID></PurchaseOrder></PurchaseOrderObject>"))
-            Dim processed = Function(intID As Integer) As Boolean
-                                Dim dtUntil As Date = Date.Now.AddSeconds(20)
-                                Do Until CBool(ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [Processed] FROM [SystemNotificationMessage] WHERE [MessageID] = @p0", intID)) OrElse Date.Now > dtUntil
-                                    Thread.Sleep(100)
-                                Loop
-                                Return CBool(ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "SELECT [Processed] FROM [SystemNotificationMessage] WHERE [MessageID] = @p0", intID))
-                            End Function
+            ' Writes a message as the ERP does and waits for the listener's verdict: "processed", or "failed: " and its notes.
+            Dim post = Function(intObject As Integer, strXml As String) As String
+                           Dim intID As Integer = CInt(ServiceStandIns.Execute(g_strConnectionStringBrivoRix,
+                               "INSERT INTO [SystemNotificationMessage] ([SourceSystemObjectID], [SystemObjectKey], [EventType], [XML]) VALUES (@p0, 9, 1, @p1); SELECT SCOPE_IDENTITY()", intObject, strXml))
+                           Dim strSql As String = "SELECT CASE WHEN [Failed] = 1 THEN 'failed: ' + [Notes] WHEN [Processed] = 1 THEN 'processed' END FROM [SystemNotificationMessage] WHERE [MessageID] = @p0"
+                           Dim dtUntil As Date = Date.Now.AddSeconds(20)
+                           Do While IsDBNull(ServiceStandIns.Execute(g_strConnectionStringBrivoRix, strSql, intID)) AndAlso Date.Now < dtUntil
+                               Thread.Sleep(100)
+                           Loop
+                           Return ServiceStandIns.Execute(g_strConnectionStringBrivoRix, strSql, intID).ToString
+                       End Function
+            Dim order = Function(intStatus As Integer, strDesc As String) "<PurchaseOrderObject><PurchaseOrder><Name>PO-S2</Name><Description>" & strDesc & "</Description><StatusID>" & intStatus & "</StatusID></PurchaseOrder></PurchaseOrderObject>"
             ' Not approved: the message is closed, nothing is queued.
-            Assert.True(processed(post(1, "draft")))
+            Assert.Equal("processed", post(37, order(1, "draft")))
             Assert.Null(Sync("PO-S2"))
-            Assert.True(processed(post(2, "first")))
+            Assert.Equal("processed", post(37, order(2, "first")))
             Assert.Equal(clsIntegration.ObjectDataType.PurchaseOrder, CType(Sync("PO-S2")("ObjectDataType"), clsIntegration.ObjectDataType))
             ' A second one refreshes the pending row.
-            Assert.True(processed(post(2, "second")))
+            Assert.Equal("processed", post(37, order(2, "second")))
             Assert.Contains("second", CStr(Sync("PO-S2")("XmlData")))
+            ' A receipt without its Complete flag can't be judged: the message fails with the error.
+            Assert.StartsWith("failed: Object reference not set", post(53, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-S2</Name></PurchaseOrderReceipt></PurchaseOrderReceiptObject>"))
         Finally
             brivoRix.Stop()
         End Try
@@ -146,6 +155,31 @@ Public Class ServiceTests
         Assert.Equal("101", inv.entity.internalId)
         Assert.Equal(New Date(2024, 3, 7), inv.tranDate.Date)
         Assert.Equal(120D, inv.itemList.item(0).grossAmt)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseOrderUpdateAndDeleteAndInvoiceUpdateReachNetSuite()
+        Dim client As New clsNetSuite(New clsNetSuiteAPIConfiguration With {.NSApiUrl = g_AppSettings.NSApiUrl, .NSUseTBA = True, .NSAccountID = "TSTDRV1"})
+        client.SetServicePreferences(False, 5)
+        Dim strInvoice As String = "<SalesInvoiceObject><SalesInvoice><SalesInvoiceID>6</SalesInvoiceID><Name>INV-2</Name><InvoiceDate>2024-03-07T00:00:00</InvoiceDate><CustomerID>1</CustomerID><StatusID>2</StatusID></SalesInvoice></SalesInvoiceObject>"
+        ServiceStandIns.AddInvoiceLine(6)
+        Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-2", 1))
+        Queue(SystemObject.SalesInvoice, strInvoice)
+        m_fx.Service.ProcessDataSync()
+        ' Updates: the order line's quantity changes; the invoice gets a second line.
+        Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-2", 1).Replace("<OrderQuantity>4<", "<OrderQuantity>6<"))
+        ServiceStandIns.AddInvoiceLine(6)
+        Queue(SystemObject.SalesInvoice, strInvoice)
+        m_fx.Service.ProcessDataSync()
+        Assert.Equal(6D, client.GetPurchaseOrderByJobRef("PO-2", "889").itemList.item.Single().quantity)
+        Assert.Equal(2, client.GetSaleInvoiceByBrivoRixInvNo("INV-2", "891").itemList.item.Length)
+        Assert.Equal(0, clsDbDataSyncs.GetDataTable(New SqlParameter("@IsProcessed", False), New SqlParameter("@ObjectDataKey", "INV-2")).Rows.Count)
+
+        Dim doc As New XmlDocument
+        doc.LoadXml(PurchaseOrderXml("PO-2", 1))
+        Assert.True(New cls3rdPartyInterface(Nothing).ProcessObject(NotificationEventType.Delete, SystemObject.PurchaseOrder, doc, ""))
+        m_fx.Service.ProcessDataSync()
+        Assert.Null(client.GetPurchaseOrderByJobRef("PO-2", "889"))
     End Sub
 
     <Fact>
@@ -272,6 +306,7 @@ Public Class ServiceHostTests
             Loop
             Assert.Contains("Valtatia - Accounting Interface Service has been started.", newLines())
             Assert.Contains("Finished Downloading Customer and Suppliers Data", newLines())
+            Assert.Contains("Customer ID 0 successfully Inserted.", newLines())
             Assert.StartsWith(Date.Now.ToString("dd/MM/yyyy"), clsSettings.LoadSettings().LastSyncedCustomerSupplier)
         Finally
             RunScript("stop", strRun)
