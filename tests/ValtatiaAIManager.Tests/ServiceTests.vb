@@ -7,8 +7,8 @@ Imports WelreRix.Integration
 
 ''' <summary>
 ''' The service's parts against the stand-ins: the SQL Server stand-in (port 14392: "Interface", and "Erp" with the
-''' ERP library stand-in's tables) and the NetSuite stand-in (port 14393) holding one customer and one vendor of
-''' subsidiary 2 that the ERP already knows (101, 201) and one of each that it doesn't (102, 202).
+''' ERP library stand-in's tables) and the NetSuite stand-in (port 14393) holding customers and vendors of subsidiary 2:
+''' one of each that the ERP knows (101, 201), one it doesn't (102, 202), one it knows under an old reference (103, 203).
 ''' </summary>
 Public NotInheritable Class ServiceStandIns
     Implements IDisposable
