@@ -1,7 +1,7 @@
 #!/bin/bash
 # Starts ValtatiaAIService under mono-service with its stand-ins: the SQL Server stand-in (interface
 # database "Interface" and ERP database "Erp"), the NetSuite stand-in (stubs/NetSuite/sample-data.xml),
-# and a settings.xml pointing the service at them (the old one is kept as settings.xml.bak).
+# and a settings.xml pointing the service at them (the old one is kept in $RUN and put back on stop).
 #   bash 001_ValtatiaAIManager/ServiceHost/run.sh [SQLPORT] [NSPORT]   start (after dotnet build Valtatia.sln)
 #   bash 001_ValtatiaAIManager/ServiceHost/run.sh stop                 stop the service, then the stand-ins
 # SCHEDULE="hh:mm AM" sets the daily customer/supplier download time (default 11:00 PM).
@@ -16,7 +16,7 @@ if [ "$1" = stop ]; then
     [ -f "$RUN/service.lock" ] && kill "$(cat "$RUN/service.lock")" 2>/dev/null || true
     for _ in $(seq 50); do [ -f "$RUN/service.lock" ] || break; sleep 0.2; done
     for p in "$RUN"/*.pid; do [ -f "$p" ] && kill "$(cat "$p")" 2>/dev/null; rm -f "$p"; done
-    if [ -f "$SETTINGS.bak" ]; then mv "$SETTINGS.bak" "$SETTINGS"; else rm -f "$SETTINGS"; fi
+    if [ -f "$RUN/settings.kept" ]; then mv "$RUN/settings.kept" "$SETTINGS"; elif [ -f "$RUN/settings.none" ]; then rm -f "$SETTINGS" "$RUN/settings.none"; fi
     exit 0
 fi
 
@@ -31,7 +31,7 @@ dotnet "$ROOT/stubs/NetSuite/bin/Debug/net10.0/NetSuite.dll" --port "$NSPORT" --
 echo $! > "$RUN/netsuite.pid"
 until (exec 3<>/dev/tcp/127.0.0.1/$SQLPORT) 2>/dev/null && (exec 3<>/dev/tcp/127.0.0.1/$NSPORT) 2>/dev/null; do sleep 0.2; done
 
-if [ -f "$SETTINGS" ] && [ ! -f "$SETTINGS.bak" ]; then cp "$SETTINGS" "$SETTINGS.bak"; fi
+if [ -f "$RUN/settings.kept" ] || [ -f "$RUN/settings.none" ]; then :; elif [ -f "$SETTINGS" ]; then cp "$SETTINGS" "$RUN/settings.kept"; else touch "$RUN/settings.none"; fi
 cat > "$SETTINGS" <<EOF
 <?xml version="1.0"?>
 <clsSettings xmlns:xsi="http://www.w3.org/2001/XMLSchema-instance" xmlns:xsd="http://www.w3.org/2001/XMLSchema">
