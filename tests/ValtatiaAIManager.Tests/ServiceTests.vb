@@ -272,13 +272,13 @@ Public Class ServiceTests
 End Class
 
 ''' <summary>
-''' The service host under mono-service, started with its stand-ins by ServiceHost/run.sh (ports 14394, 14395),
+''' The service host under mono-service, started with its stand-ins by run.sh service (ports 14394, 14395),
 ''' with the daily download scheduled for this minute; run.sh stop sends SIGTERM and puts settings.xml back.
 ''' </summary>
 Public Class ServiceHostTests
 
     Private Shared Sub RunScript(ByVal strArgs As String, ByVal strRun As String, Optional ByVal strSchedule As String = "")
-        Dim info As New ProcessStartInfo("bash", """" & SqlServerStandIn.RepoPath("001_ValtatiaAIManager/ServiceHost/run.sh") & """ " & strArgs) With {.UseShellExecute = False}
+        Dim info As New ProcessStartInfo("bash", """" & SqlServerStandIn.RepoPath("run.sh") & """ " & strArgs) With {.UseShellExecute = False}
         info.EnvironmentVariables("RUN") = strRun
         info.EnvironmentVariables("SCHEDULE") = strSchedule
         Using prc As Process = Process.Start(info)
@@ -298,7 +298,7 @@ Public Class ServiceHostTests
                                Return sr.ReadToEnd()
                            End Using
                        End Function
-        RunScript("14394 14395", strRun, Date.Now.ToString("hh:mm tt"))
+        RunScript("service 14394 14395", strRun, Date.Now.ToString("hh:mm tt"))
         Try
             Dim dtUntil As Date = Date.Now.AddSeconds(40)
             Do Until (File.Exists(strLog) AndAlso newLines().Contains("Finished Downloading Customer and Suppliers Data")) OrElse Date.Now > dtUntil

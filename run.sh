@@ -1,14 +1,16 @@
 #!/bin/bash
-# Starts ValtatiaAIService under mono-service with its stand-ins: the SQL Server stand-in (interface
-# database "Interface" and ERP database "Erp"), the NetSuite stand-in (stubs/NetSuite/sample-data.xml),
-# and a settings.xml pointing the service at them (the old one is kept in $RUN and put back on stop).
-#   bash 001_ValtatiaAIManager/ServiceHost/run.sh [SQLPORT] [NSPORT]   start (after dotnet build Valtatia.sln)
-#   bash 001_ValtatiaAIManager/ServiceHost/run.sh stop                 stop the service, then the stand-ins
+# Starts the program with its stand-ins: the SQL Server stand-in (interface database "Interface" and ERP
+# database "Erp"), the NetSuite stand-in (stubs/NetSuite/sample-data.xml) and, for the window, the MYOB
+# AccountRight and MYOB Advanced stand-ins and a declared scanner; settings.xml is pointed at them (the old
+# one is kept in $RUN and put back on stop). Build first: dotnet build Valtatia.sln
+#   bash run.sh window                      opens the window (under xvfb-run when there is no DISPLAY); closing it stops the rest
+#   bash run.sh service [SQLPORT] [NSPORT]  starts ValtatiaAIService under mono-service
+#   bash run.sh stop                        stops the service, then the stand-ins
 # SCHEDULE="hh:mm AM" sets the daily customer/supplier download time (default 11:00 PM).
 # The log is written to "/usr/share/Valtatia/Accounting Interface/Logs"; the run's files are in $RUN.
 set -e
-ROOT=$(cd "$(dirname "$0")/../.." && pwd)
-RUN=${RUN:-/tmp/valtatia-service}
+ROOT=$(cd "$(dirname "$0")" && pwd)
+RUN=${RUN:-/tmp/valtatia-run}
 SETTINGS="/usr/share/Valtatia/Accounting Interface/settings.xml"
 export MONO_IOMAP=all
 
@@ -20,8 +22,9 @@ if [ "$1" = stop ]; then
     exit 0
 fi
 
-SQLPORT=${1:-14390}
-NSPORT=${2:-14391}
+MODE=${1:-service}
+SQLPORT=${2:-14390}
+NSPORT=${3:-14391}
 mkdir -p "$RUN" "$(dirname "$SETTINGS")"
 dotnet "$ROOT/stubs/SqlServer/bin/Debug/net10.0/SqlServerStandIn.dll" "$SQLPORT" "$RUN/data" \
     --schema "Interface=$ROOT/001_ValtatiaAIManager/src/Database/InterfaceDatabase.sql" \
@@ -29,7 +32,20 @@ dotnet "$ROOT/stubs/SqlServer/bin/Debug/net10.0/SqlServerStandIn.dll" "$SQLPORT"
 echo $! > "$RUN/sql.pid"
 dotnet "$ROOT/stubs/NetSuite/bin/Debug/net10.0/NetSuite.dll" --port "$NSPORT" --data "$ROOT/stubs/NetSuite/sample-data.xml" > "$RUN/netsuite.log" 2>&1 &
 echo $! > "$RUN/netsuite.pid"
-until (exec 3<>/dev/tcp/127.0.0.1/$SQLPORT) 2>/dev/null && (exec 3<>/dev/tcp/127.0.0.1/$NSPORT) 2>/dev/null; do sleep 0.2; done
+PORTS="$SQLPORT $NSPORT"
+if [ "$MODE" = window ]; then
+    dotnet "$ROOT/stubs/MyobAccountRight/bin/Debug/net10.0/MyobAccountRight.dll" 14350 "$ROOT/stubs/MyobAccountRight/sample-data.json" > "$RUN/myob.log" 2>&1 &
+    echo $! > "$RUN/myob.pid"
+    bash "$ROOT/stubs/MyobAdvanced/trust-cert.sh" > /dev/null
+    dotnet "$ROOT/stubs/MyobAdvanced/bin/Debug/net10.0/MyobAdvanced.dll" --port 14360 --user admin --password admin --company Demo --branch WA \
+        --data "$ROOT/stubs/MyobAdvanced/sample-data.xml" > "$RUN/myobadv.log" 2>&1 &
+    echo $! > "$RUN/myobadv.pid"
+    # One scanner for the POS for .NET stand-in: each line appended to $RUN/scans.txt is a scan.
+    echo "Scanner|StandInScanner|$RUN/scans.txt" > "$RUN/pos-devices.txt"
+    export POS_DEVICES_FILE="$RUN/pos-devices.txt"
+    PORTS="$PORTS 14350 14360"
+fi
+for port in $PORTS; do until (exec 3<>/dev/tcp/127.0.0.1/$port) 2>/dev/null; do sleep 0.2; done; done
 
 if [ -f "$RUN/settings.kept" ] || [ -f "$RUN/settings.none" ]; then :; elif [ -f "$SETTINGS" ]; then cp "$SETTINGS" "$RUN/settings.kept"; else touch "$RUN/settings.none"; fi
 cat > "$SETTINGS" <<EOF
@@ -44,11 +60,20 @@ cat > "$SETTINGS" <<EOF
   <SQLServerNameBrivoRix>127.0.0.1,$SQLPORT</SQLServerNameBrivoRix><SQLDBNameBrivoRix>Erp</SQLDBNameBrivoRix>
   <SQLUseWindowAuthBrivoRix>false</SQLUseWindowAuthBrivoRix><SQLUserNameBrivoRix>sa</SQLUserNameBrivoRix><SQLUserPassBrivoRix>StandIn1</SQLUserPassBrivoRix>
   <SMUserName>Admin</SMUserName><ScheduleTimeCustomerSupplier>${SCHEDULE:-11:00 PM}</ScheduleTimeCustomerSupplier>
+  <MYOBLocalApiUrl>http://127.0.0.1:14350/accountright</MYOBLocalApiUrl><MYOBPassword></MYOBPassword>
+  <MyobAdvWSEndpointURL>https://127.0.0.1:14360/entity/Manufacturing/18.100.001</MyobAdvWSEndpointURL>
+  <MyobAdvAPIUsername>admin</MyobAdvAPIUsername><MyobAdvAPIPass>admin</MyobAdvAPIPass><MyobAdvCompanyName>Demo</MyobAdvCompanyName>
 </clsSettings>
 EOF
 
 # The proxy asks the address in its config (My.Settings) for the account's data center.
-BIN="$ROOT/001_ValtatiaAIManager/ServiceHost/bin/Debug/net48"
-sed -i "s#<value>https\?://[^<]*/services/NetSuitePort_2018_2</value>#<value>http://127.0.0.1:$NSPORT/services/NetSuitePort_2018_2</value>#" "$BIN/ValtatiaAIServiceHost.exe.config"
-mono-service -l:"$RUN/service.lock" -d:"$BIN" ValtatiaAIServiceHost.exe
+if [ "$MODE" = window ]; then BIN="$ROOT/001_ValtatiaAIManager/src/bin/Debug/net48"; EXE=ValtatiaAIManager.exe
+else BIN="$ROOT/001_ValtatiaAIManager/ServiceHost/bin/Debug/net48"; EXE=ValtatiaAIServiceHost.exe; fi
+sed -i "s#<value>https\?://[^<]*/services/NetSuitePort_2018_2</value>#<value>http://127.0.0.1:$NSPORT/services/NetSuitePort_2018_2</value>#" "$BIN/$EXE.config"
+if [ "$MODE" = window ]; then
+    trap 'bash "$ROOT/run.sh" stop' EXIT
+    if [ -n "$DISPLAY" ]; then (cd "$BIN" && mono "$EXE"); else (cd "$BIN" && xvfb-run -a mono "$EXE"); fi
+    exit 0
+fi
+mono-service -l:"$RUN/service.lock" -d:"$BIN" "$EXE"
 echo "service started (pid $(cat "$RUN/service.lock" 2>/dev/null)); log in $(dirname "$SETTINGS")/Logs"
