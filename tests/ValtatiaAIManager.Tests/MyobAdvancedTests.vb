@@ -89,14 +89,21 @@ Public Class MyobAdvancedTests
     End Sub
 
     <Fact>
-    Public Sub ProductionOrdersFormListsTheOrders()
-        Using answerer As New DialogAnswerer(), frm As New frmMyOBAdvProdOrder()
+    Public Sub ProductionOrdersOpenFromTheMenuAndListTheOrders()
+        Dim settingsKept As clsSettings = g_AppSettings
+        g_AppSettings = New clsSettings With {.INTFEnable = True, .INTFUseMYOB = False, .INTFUseMYOBAdv = True, .INTFUseBrivoRixNetSuite = False, .INTFUseKounta = False,
+            .MyobAdvWSEndpointURL = settingsKept.MyobAdvWSEndpointURL, .MyobAdvAPIUsername = "admin", .MyobAdvAPIPass = "s3cret", .MyobAdvCompanyName = "Demo", .MyobAdvBranchName = "WA"}
+        Using answerer As New DialogAnswerer(), frm As frmMain = WindowTests.StartupForm()
             frm.Show()
+            WindowTests.ClickItem(frm.uebLeftMenu, frm.uebLeftMenu.Groups("MYOB ADVANCED").Items("MyOBAdv Production Orders"))
+            Dim child As frmMyOBAdvProdOrder = frm.MdiChildren.OfType(Of frmMyOBAdvProdOrder).Single()
             Assert.Empty(answerer.Texts)
-            Dim t = DirectCast(frm.gvData.DataSource, DataTable)
+            Dim t = DirectCast(child.gvData.DataSource, DataTable)
             Assert.Equal({"AM000101", "AM000102"}, t.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("ProductionNbr"))))
             Assert.Equal(4.5D, CDec(t.Rows(1)("QtytoProduce")))
+            child.Close()
         End Using
+        g_AppSettings = settingsKept
     End Sub
 
     <Fact>

@@ -10,14 +10,14 @@ Imports Valtatia.AI.Manager
 <Collection("SQL Server stand-in")>
 Public Class WindowTests
 
-    Private Shared Function StartupForm() As frmMain
+    Friend Shared Function StartupForm() As frmMain
         Dim app As New Global.Valtatia.AI.Manager.My.MyApplication()
         GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnCreateMainForm", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, Nothing)
         Return DirectCast(GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), frmMain)
     End Function
 
     ' A left click on the item, as the user gives it.
-    Private Shared Sub ClickItem(ByVal bar As UltraExplorerBar, ByVal item As UltraExplorerBarItem)
+    Friend Shared Sub ClickItem(ByVal bar As UltraExplorerBar, ByVal item As UltraExplorerBarItem)
         Dim rect As Drawing.Rectangle = CType(bar.GetType().GetMethod("ElementOf", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {item}), Infragistics.Win.UIElement).Rect
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)
         For Each strHandler In {"OnMouseDown", "OnMouseUp"}
