@@ -120,22 +120,14 @@ Public NotInheritable Class DialogAnswerer
     End Sub
 End Class
 
-<Collection("SQL Server stand-in")>
-Public Class MyobTests
-    Implements IClassFixture(Of MyobStandIn)
-
-    Public Sub New(ByVal standIn As MyobStandIn)
-        MyobStandIn.UseLocalSettings()
-        ' As in the window: worker events come back on the thread that owns the forms.
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-    End Sub
-
-    Private Shared Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
+''' <summary>What a user does on the forms: click a ribbon tool; and the test data put in a database.</summary>
+Friend Module MyobFormActions
+    Friend Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
         frm.Controls.Find("Ribbon", True).OfType(Of ToolStrip).First().Items(strKey).PerformClick()
     End Sub
 
-    Private Shared Sub Execute(ByVal strSql As String, ByVal ParamArray aobjValues() As Object)
-        Using cn As New SqlConnection(g_strConnectionString)
+    Friend Sub Execute(ByVal strConnection As String, ByVal strSql As String, ByVal ParamArray aobjValues() As Object)
+        Using cn As New SqlConnection(strConnection)
             cn.Open()
             Using cmd As New SqlCommand(strSql, cn)
                 For i As Integer = 0 To aobjValues.Length - 1
@@ -144,6 +136,17 @@ Public Class MyobTests
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+    End Sub
+End Module
+
+<Collection("SQL Server stand-in")>
+Public Class MyobTests
+    Implements IClassFixture(Of MyobStandIn)
+
+    Public Sub New(ByVal standIn As MyobStandIn)
+        MyobStandIn.UseLocalSettings()
+        ' As in the window: worker events come back on the thread that owns the forms.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
 
     <Fact>
@@ -202,9 +205,9 @@ Public Class MyobTests
     <Fact>
     Public Sub StocktakeDetailShowsCountedMinusOnHand()
         Dim gStocktake As Guid = Guid.NewGuid(), gItem As Guid = Guid.NewGuid()
-        Execute("INSERT INTO [Stocktakes] ([ID], [Reference], [DateCreated]) VALUES (@p0, @p1, @p2)", gStocktake, "ST-1", New Date(2024, 6, 1))
-        Execute("INSERT INTO [Items] ([ID], [ItemNumber], [ItemName], [QtyOnHand]) VALUES (@p0, 'W1', 'Widget', 10.5)", gItem)
-        Execute("INSERT INTO [StocktakeDetails] ([ID], [StocktakeID], [ItemID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'W1', 'Widget', 8)", Guid.NewGuid(), gStocktake, gItem)
+        Execute(g_strConnectionString, "INSERT INTO [Stocktakes] ([ID], [Reference], [DateCreated]) VALUES (@p0, @p1, @p2)", gStocktake, "ST-1", New Date(2024, 6, 1))
+        Execute(g_strConnectionString, "INSERT INTO [Items] ([ID], [ItemNumber], [ItemName], [QtyOnHand]) VALUES (@p0, 'W1', 'Widget', 10.5)", gItem)
+        Execute(g_strConnectionString, "INSERT INTO [StocktakeDetails] ([ID], [StocktakeID], [ItemID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'W1', 'Widget', 8)", Guid.NewGuid(), gStocktake, gItem)
         Dim row As DataRow = clsDbStocktakes.GetStocktakeList(True).Select("ID='" & gStocktake.ToString & "'")(0)
         Using frm As New frmStocktakeDetail(row)
             frm.Show()
@@ -217,8 +220,8 @@ Public Class MyobTests
 
     Private Shared Function NewOrder(ByVal gCustomer As Guid, ByVal strItemNumber As String) As Guid
         Dim gOrder As Guid = Guid.NewGuid()
-        Execute("INSERT INTO [Orders] ([ID], [CustomerID], [CustomerName], [IsUploaded], [DateCreated]) VALUES (@p0, @p1, 'Company 4', 0, @p2)", gOrder, gCustomer, New Date(2024, 5, 2))
-        Execute("INSERT INTO [OrderDetails] ([ID], [OrderID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'x', 1)", Guid.NewGuid(), gOrder, strItemNumber)
+        Execute(g_strConnectionString, "INSERT INTO [Orders] ([ID], [CustomerID], [CustomerName], [IsUploaded], [DateCreated]) VALUES (@p0, @p1, 'Company 4', 0, @p2)", gOrder, gCustomer, New Date(2024, 5, 2))
+        Execute(g_strConnectionString, "INSERT INTO [OrderDetails] ([ID], [OrderID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'x', 1)", Guid.NewGuid(), gOrder, strItemNumber)
         Return gOrder
     End Function
 
