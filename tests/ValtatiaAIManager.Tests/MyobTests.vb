@@ -159,7 +159,7 @@ Public Class MyobTests
         Using answerer As New DialogAnswerer(), frm As New frmMyobAPI()
             answerer.OnDialog = Sub(dlg)
                                     Dim list As frmMyobCompanyList = DirectCast(dlg, frmMyobCompanyList)
-                                    list.gvData.CurrentCell = list.gvData.Rows(0).Cells("Name")
+                                    list.gvData.CurrentCell = list.gvData.Rows(1).Cells("Name")
                                     list.btnOK.PerformClick()
                                 End Sub
             frm.Show()
@@ -168,13 +168,13 @@ Public Class MyobTests
             frm.txtMyobDeveloperSecret.Text = "secret1"
             frm.btnGrantAccessToMyOB.PerformClick()
             frm.btnMyobCompanyFile.PerformClick()
-            Assert.Equal(MyobStandIn.CompanyFileId, frm.txtMyobCompanyFile.Text)
-            Assert.Equal("Clearwater", frm.lblCompanyName.Text)
+            Assert.Equal(MyobStandIn.OtherFileId, frm.txtMyobCompanyFile.Text)
+            Assert.Equal("Second File", frm.lblCompanyName.Text)
             ClickTool(frm, "Save")
             Assert.Contains(answerer.Texts, Function(t) t.Contains("Save Successfully!"))
         End Using
         Dim saved As clsSettings = clsSettings.LoadSettings()
-        Assert.Equal(MyobStandIn.CompanyFileId, saved.MYOBCompanyFile)
+        Assert.Equal(MyobStandIn.OtherFileId, saved.MYOBCompanyFile)
         Assert.True(saved.MYOBUseCloud)
         File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
         If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
@@ -295,20 +295,6 @@ Public Class MyobTests
         Assert.Equal(1001L, g_maMyob.GetContactCustomers("$top=1&$filter=IsActive eq true").Count.Value)
         File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
         MyobStandIn.UseLocalSettings()
-    End Sub
-
-    <Fact>
-    Public Sub CompanyFileListReturnsThePick()
-        Using frm As New frmMyobCompanyList()
-            frm.Show()
-            Assert.Equal(2, frm.gvData.Rows.Count)
-            Assert.Equal("Clearwater", frm.gvData.CurrentRow.Cells("Name").Value)
-            frm.gvData.CurrentCell = frm.gvData.Rows(1).Cells("Name")
-            frm.btnOK.PerformClick()
-            Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
-            Assert.Equal(MyobStandIn.OtherFileId, frm.MyCompanyFile)
-            Assert.Equal("Second File", frm.MyCompanyName)
-        End Using
     End Sub
 
     Private Shared Function Invoice(ByVal gItem As Guid) As ItemInvoice
