@@ -28,8 +28,11 @@ Public Class MyobFormTests
     ''' <summary>Moves onto a column's header in the grid and clicks it, as a user picking the Find column.</summary>
     Private Shared Sub ClickHeader(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal strColumn As String)
         Dim view As DataGridView = grid.Controls.OfType(Of DataGridView).First()
-        GetType(Infragistics.Win.UltraWinGrid.UltraGrid).GetMethod("OnViewCellMouseEnter", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {view, New DataGridViewCellEventArgs(view.Columns(strColumn).Index, -1)})
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(view, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Dim rect As Drawing.Rectangle = view.GetCellDisplayRectangle(view.Columns(strColumn).Index, -1, False)
+        Dim args As New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)
+        For Each strEvent As String In {"OnMouseMove", "OnMouseClick"}
+            GetType(Control).GetMethod(strEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(view, {args})
+        Next
     End Sub
 
     Private Shared Sub PressEnter(ByVal txt As TextBox, ByVal strText As String)
@@ -88,5 +91,6 @@ Public Class MyobFormTests
             Assert.Equal(1, t.Select("Name='INV-77'").Length)
             Assert.Equal("Total records: " & t.Rows.Count, m_frmMain.tssTotalRecords.Text)
         End Using
+        Execute(g_strConnectionStringBrivoRix, "DELETE FROM [SalesInvoice] WHERE [Name]=@p0", "INV-77")
     End Sub
 End Class
