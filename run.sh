@@ -61,6 +61,7 @@ cat > "$SETTINGS" <<EOF
   <SQLUseWindowAuthBrivoRix>false</SQLUseWindowAuthBrivoRix><SQLUserNameBrivoRix>sa</SQLUserNameBrivoRix><SQLUserPassBrivoRix>StandIn1</SQLUserPassBrivoRix>
   <SMUserName>Admin</SMUserName><ScheduleTimeCustomerSupplier>${SCHEDULE:-11:00 PM}</ScheduleTimeCustomerSupplier>
   <MYOBLocalApiUrl>http://127.0.0.1:14350/accountright</MYOBLocalApiUrl><MYOBPassword></MYOBPassword>
+  <MYOBAuthUrl>http://127.0.0.1:14350/oauth2</MYOBAuthUrl><MYOBCloudApiUrl>http://127.0.0.1:14350/accountright</MYOBCloudApiUrl>
   <MyobAdvWSEndpointURL>https://127.0.0.1:14360/entity/Manufacturing/18.100.001</MyobAdvWSEndpointURL>
   <MyobAdvAPIUsername>admin</MyobAdvAPIUsername><MyobAdvAPIPass>admin</MyobAdvAPIPass><MyobAdvCompanyName>Demo</MyobAdvCompanyName>
 </clsSettings>

@@ -11,12 +11,12 @@ Imports MYOB.AccountRight.SDK.Contracts.Version2.Sale
 Imports Valtatia.AI.Manager
 
 ''' <summary>
-''' Runs the AccountRight stand-in (stubs/MyobAccountRight) on 127.0.0.1:14350 with two company files;
+''' Runs the AccountRight stand-in (stubs/MyobAccountRight) on 127.0.0.1:14351 with two company files;
 ''' the first holds 1001 active customers and items (two pages of 1000) and one inactive of each.
 ''' </summary>
 Public Class MyobStandIn
     Implements IDisposable
-    Public Const Port As Integer = 14350
+    Public Const Port As Integer = 14351
     Public Const CompanyFileId As String = "11111111-0000-0000-0000-000000000001"
     Public Const OtherFileId As String = "11111111-0000-0000-0000-000000000002"
     Public Shared ReadOnly Url As String = "http://127.0.0.1:" & Port & "/accountright"
