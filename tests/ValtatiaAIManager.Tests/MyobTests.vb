@@ -289,11 +289,16 @@ Public Class MyobTests
         Assert.Contains("sign-in failed", Assert.ThrowsAny(Of Exception)(Sub() clsMyobHelper.ConnectToMyob(True)).Message)
         g_AppSettings.MYOBDeveloperSecret = "secret1"
         clsMyobHelper.ConnectToMyob(True)
-        ' Later connections take the saved token.
+        ' Later connections take the saved token, refreshed once it has run out.
+        Dim strTokenFile As String = Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json")
+        Dim objToken = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(strTokenFile))
+        objToken("expires") = Date.UtcNow.AddMinutes(-1)
+        File.WriteAllText(strTokenFile, objToken.ToString())
         clsMyobHelper.ConnectToMyob(False)
+        Assert.NotEqual(CStr(objToken("access_token")), CStr(Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(strTokenFile))("access_token")))
         clsMyobHelper.OpenCompanyFile()
         Assert.Equal(1001L, g_maMyob.GetContactCustomers("$top=1&$filter=IsActive eq true").Count.Value)
-        File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
+        File.Delete(strTokenFile)
         MyobStandIn.UseLocalSettings()
     End Sub
 
