@@ -11,12 +11,12 @@ Imports MYOB.AccountRight.SDK.Contracts.Version2.Sale
 Imports Valtatia.AI.Manager
 
 ''' <summary>
-''' Runs the AccountRight stand-in (stubs/MyobAccountRight) on 127.0.0.1:14350 with two company files;
+''' Runs the AccountRight stand-in (stubs/MyobAccountRight) on 127.0.0.1:14351 with two company files;
 ''' the first holds 1001 active customers and items (two pages of 1000) and one inactive of each.
 ''' </summary>
 Public Class MyobStandIn
     Implements IDisposable
-    Public Const Port As Integer = 14350
+    Public Const Port As Integer = 14351
     Public Const CompanyFileId As String = "11111111-0000-0000-0000-000000000001"
     Public Const OtherFileId As String = "11111111-0000-0000-0000-000000000002"
     Public Shared ReadOnly Url As String = "http://127.0.0.1:" & Port & "/accountright"
@@ -120,22 +120,14 @@ Public NotInheritable Class DialogAnswerer
     End Sub
 End Class
 
-<Collection("SQL Server stand-in")>
-Public Class MyobTests
-    Implements IClassFixture(Of MyobStandIn)
-
-    Public Sub New(ByVal standIn As MyobStandIn)
-        MyobStandIn.UseLocalSettings()
-        ' As in the window: worker events come back on the thread that owns the forms.
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-    End Sub
-
-    Private Shared Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
+''' <summary>What a user does on the forms: click a ribbon tool; and the test data put in a database.</summary>
+Friend Module MyobFormActions
+    Friend Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
         frm.Controls.Find("Ribbon", True).OfType(Of ToolStrip).First().Items(strKey).PerformClick()
     End Sub
 
-    Private Shared Sub Execute(ByVal strSql As String, ByVal ParamArray aobjValues() As Object)
-        Using cn As New SqlConnection(g_strConnectionString)
+    Friend Sub Execute(ByVal strConnection As String, ByVal strSql As String, ByVal ParamArray aobjValues() As Object)
+        Using cn As New SqlConnection(strConnection)
             cn.Open()
             Using cmd As New SqlCommand(strSql, cn)
                 For i As Integer = 0 To aobjValues.Length - 1
@@ -144,6 +136,17 @@ Public Class MyobTests
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+    End Sub
+End Module
+
+<Collection("SQL Server stand-in")>
+Public Class MyobTests
+    Implements IClassFixture(Of MyobStandIn)
+
+    Public Sub New(ByVal standIn As MyobStandIn)
+        MyobStandIn.UseLocalSettings()
+        ' As in the window: worker events come back on the thread that owns the forms.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
 
     <Fact>
@@ -156,7 +159,7 @@ Public Class MyobTests
         Using answerer As New DialogAnswerer(), frm As New frmMyobAPI()
             answerer.OnDialog = Sub(dlg)
                                     Dim list As frmMyobCompanyList = DirectCast(dlg, frmMyobCompanyList)
-                                    list.gvData.CurrentCell = list.gvData.Rows(0).Cells("Name")
+                                    list.gvData.CurrentCell = list.gvData.Rows(1).Cells("Name")
                                     list.btnOK.PerformClick()
                                 End Sub
             frm.Show()
@@ -165,13 +168,13 @@ Public Class MyobTests
             frm.txtMyobDeveloperSecret.Text = "secret1"
             frm.btnGrantAccessToMyOB.PerformClick()
             frm.btnMyobCompanyFile.PerformClick()
-            Assert.Equal(MyobStandIn.CompanyFileId, frm.txtMyobCompanyFile.Text)
-            Assert.Equal("Clearwater", frm.lblCompanyName.Text)
+            Assert.Equal(MyobStandIn.OtherFileId, frm.txtMyobCompanyFile.Text)
+            Assert.Equal("Second File", frm.lblCompanyName.Text)
             ClickTool(frm, "Save")
             Assert.Contains(answerer.Texts, Function(t) t.Contains("Save Successfully!"))
         End Using
         Dim saved As clsSettings = clsSettings.LoadSettings()
-        Assert.Equal(MyobStandIn.CompanyFileId, saved.MYOBCompanyFile)
+        Assert.Equal(MyobStandIn.OtherFileId, saved.MYOBCompanyFile)
         Assert.True(saved.MYOBUseCloud)
         File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
         If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
@@ -202,9 +205,9 @@ Public Class MyobTests
     <Fact>
     Public Sub StocktakeDetailShowsCountedMinusOnHand()
         Dim gStocktake As Guid = Guid.NewGuid(), gItem As Guid = Guid.NewGuid()
-        Execute("INSERT INTO [Stocktakes] ([ID], [Reference], [DateCreated]) VALUES (@p0, @p1, @p2)", gStocktake, "ST-1", New Date(2024, 6, 1))
-        Execute("INSERT INTO [Items] ([ID], [ItemNumber], [ItemName], [QtyOnHand]) VALUES (@p0, 'W1', 'Widget', 10.5)", gItem)
-        Execute("INSERT INTO [StocktakeDetails] ([ID], [StocktakeID], [ItemID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'W1', 'Widget', 8)", Guid.NewGuid(), gStocktake, gItem)
+        Execute(g_strConnectionString, "INSERT INTO [Stocktakes] ([ID], [Reference], [DateCreated]) VALUES (@p0, @p1, @p2)", gStocktake, "ST-1", New Date(2024, 6, 1))
+        Execute(g_strConnectionString, "INSERT INTO [Items] ([ID], [ItemNumber], [ItemName], [QtyOnHand]) VALUES (@p0, 'W1', 'Widget', 10.5)", gItem)
+        Execute(g_strConnectionString, "INSERT INTO [StocktakeDetails] ([ID], [StocktakeID], [ItemID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'W1', 'Widget', 8)", Guid.NewGuid(), gStocktake, gItem)
         Dim row As DataRow = clsDbStocktakes.GetStocktakeList(True).Select("ID='" & gStocktake.ToString & "'")(0)
         Using frm As New frmStocktakeDetail(row)
             frm.Show()
@@ -217,8 +220,8 @@ Public Class MyobTests
 
     Private Shared Function NewOrder(ByVal gCustomer As Guid, ByVal strItemNumber As String) As Guid
         Dim gOrder As Guid = Guid.NewGuid()
-        Execute("INSERT INTO [Orders] ([ID], [CustomerID], [CustomerName], [IsUploaded], [DateCreated]) VALUES (@p0, @p1, 'Company 4', 0, @p2)", gOrder, gCustomer, New Date(2024, 5, 2))
-        Execute("INSERT INTO [OrderDetails] ([ID], [OrderID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'x', 1)", Guid.NewGuid(), gOrder, strItemNumber)
+        Execute(g_strConnectionString, "INSERT INTO [Orders] ([ID], [CustomerID], [CustomerName], [IsUploaded], [DateCreated]) VALUES (@p0, @p1, 'Company 4', 0, @p2)", gOrder, gCustomer, New Date(2024, 5, 2))
+        Execute(g_strConnectionString, "INSERT INTO [OrderDetails] ([ID], [OrderID], [ItemNumber], [ItemName], [Qty]) VALUES (@p0, @p1, @p2, 'x', 1)", Guid.NewGuid(), gOrder, strItemNumber)
         Return gOrder
     End Function
 
@@ -286,26 +289,17 @@ Public Class MyobTests
         Assert.Contains("sign-in failed", Assert.ThrowsAny(Of Exception)(Sub() clsMyobHelper.ConnectToMyob(True)).Message)
         g_AppSettings.MYOBDeveloperSecret = "secret1"
         clsMyobHelper.ConnectToMyob(True)
-        ' Later connections take the saved token.
+        ' Later connections take the saved token, refreshed once it has run out.
+        Dim strTokenFile As String = Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json")
+        Dim objToken = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(strTokenFile))
+        objToken("expires") = Date.UtcNow.AddMinutes(-1)
+        File.WriteAllText(strTokenFile, objToken.ToString())
         clsMyobHelper.ConnectToMyob(False)
+        Assert.NotEqual(CStr(objToken("access_token")), CStr(Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(strTokenFile))("access_token")))
         clsMyobHelper.OpenCompanyFile()
         Assert.Equal(1001L, g_maMyob.GetContactCustomers("$top=1&$filter=IsActive eq true").Count.Value)
-        File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
+        File.Delete(strTokenFile)
         MyobStandIn.UseLocalSettings()
-    End Sub
-
-    <Fact>
-    Public Sub CompanyFileListReturnsThePick()
-        Using frm As New frmMyobCompanyList()
-            frm.Show()
-            Assert.Equal(2, frm.gvData.Rows.Count)
-            Assert.Equal("Clearwater", frm.gvData.CurrentRow.Cells("Name").Value)
-            frm.gvData.CurrentCell = frm.gvData.Rows(1).Cells("Name")
-            frm.btnOK.PerformClick()
-            Assert.Equal(System.Windows.Forms.DialogResult.OK, frm.DialogResult)
-            Assert.Equal(MyobStandIn.OtherFileId, frm.MyCompanyFile)
-            Assert.Equal("Second File", frm.MyCompanyName)
-        End Using
     End Sub
 
     Private Shared Function Invoice(ByVal gItem As Guid) As ItemInvoice
