@@ -40,11 +40,9 @@ End Class
 Public Class MyobAdvancedTests
     Implements IDisposable
 
-    Private ReadOnly m_strSavedSettings As String
+    Private ReadOnly m_settingsFile As New SettingsFileKept()
 
     Public Sub New(standIn As MyobAdvancedStandIn)
-        ' Test API saves the settings file; keep the machine's own.
-        m_strSavedSettings = If(File.Exists(clsSettings.SettingsFile), File.ReadAllText(clsSettings.SettingsFile), Nothing)
         g_AppSettings.MyobAdvWSEndpointURL = standIn.Url
         g_AppSettings.MyobAdvAPIUsername = "admin"
         g_AppSettings.MyobAdvAPIPass = "s3cret"
@@ -53,11 +51,8 @@ Public Class MyobAdvancedTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If m_strSavedSettings Is Nothing Then
-            File.Delete(clsSettings.SettingsFile)
-        Else
-            File.WriteAllText(clsSettings.SettingsFile, m_strSavedSettings)
-        End If
+        ' Test API saves the settings file; the machine's own goes back.
+        m_settingsFile.PutBack()
     End Sub
 
     <Fact>

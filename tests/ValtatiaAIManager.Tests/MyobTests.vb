@@ -151,8 +151,7 @@ Public Class MyobTests
 
     <Fact>
     Public Sub MyobApiGrantsAccessAndSavesThePickedCompanyFile()
-        Dim strSettings As String = clsSettings.SettingsFile
-        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        Dim settingsFile As New SettingsFileKept()
         g_AppSettings.MYOBCompanyFile = ""
         g_AppSettings.MYOBCloudApiUrl = MyobStandIn.Url
         g_AppSettings.MYOBAuthUrl = "http://127.0.0.1:" & MyobStandIn.Port & "/oauth2"
@@ -177,7 +176,7 @@ Public Class MyobTests
         Assert.Equal(MyobStandIn.OtherFileId, saved.MYOBCompanyFile)
         Assert.True(saved.MYOBUseCloud)
         File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
-        If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+        settingsFile.PutBack()
         MyobStandIn.UseLocalSettings()
     End Sub
 

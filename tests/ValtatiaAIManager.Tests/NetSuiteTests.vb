@@ -85,8 +85,7 @@ Public Class NetSuiteTests
 
     <Fact>
     Public Sub TestNetSuiteButtonSavesAndReportsAWrongAccount()
-        Dim strSettings As String = clsSettings.SettingsFile
-        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        Dim settingsFile As New SettingsFileKept()
         Threading.SynchronizationContext.SetSynchronizationContext(New Windows.Forms.WindowsFormsSynchronizationContext())
         Using answerer As New DialogAnswerer(), frm As New frmNetSuiteAPI()
             frm.Show()
@@ -101,7 +100,7 @@ Public Class NetSuiteTests
             Assert.Contains(answerer.Texts, Function(t) t.Contains("Tested Failed!") AndAlso t.Contains("Invalid login"))
         End Using
         Assert.Equal("WRONG1", clsSettings.LoadSettings().NSAccountID)
-        If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+        settingsFile.PutBack()
     End Sub
 
     <Fact>

@@ -236,8 +236,7 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub BrivoRixApiTestsSavesAndDownloadsBehindItsWaitForm()
-        Dim strSettings As String = clsSettings.SettingsFile
-        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        Dim settingsFile As New SettingsFileKept()
         ResetDownloadedRecords()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Try
@@ -255,7 +254,7 @@ Public Class ServiceTests
             End Using
             Assert.Equal("Erp", clsSettings.LoadSettings().SQLDBNameBrivoRix)
         Finally
-            If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+            settingsFile.PutBack()
         End Try
     End Sub
 

@@ -53,8 +53,7 @@ Public Class WindowTests
 
     <Fact>
     Public Sub ConfigurationSaveRebuildsTheStatusBar()
-        Dim strSettings As String = clsSettings.SettingsFile
-        Dim bytKept As Byte() = If(File.Exists(strSettings), File.ReadAllBytes(strSettings), Nothing)
+        Dim settingsFile As New SettingsFileKept()
         Dim settingsKept As clsSettings = g_AppSettings
         Dim strConnectionKept As String = g_strConnectionString
         g_AppSettings = clsSettings.LoadSettings()
@@ -72,7 +71,7 @@ Public Class WindowTests
             Assert.Contains("Initial Catalog=Elsewhere", g_strConnectionString)
         End Using
         Assert.Equal("Elsewhere", clsSettings.LoadSettings().SQLDBName)
-        If bytKept Is Nothing Then File.Delete(strSettings) Else File.WriteAllBytes(strSettings, bytKept)
+        settingsFile.PutBack()
         g_AppSettings = settingsKept
         g_strConnectionString = strConnectionKept
     End Sub
