@@ -52,7 +52,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ConfigurationSaveRebuildsTheStatusBar()
+    Public Sub ConfigurationTestsTheConnectionAndSaveRebuildsTheStatusBar()
         Dim settingsFile As New SettingsFileKept()
         Dim settingsKept As clsSettings = g_AppSettings
         Dim strConnectionKept As String = g_strConnectionString
@@ -60,12 +60,21 @@ Public Class WindowTests
         Using answerer As New DialogAnswerer(), frm As frmMain = StartupForm()
             answerer.OnDialog = Sub(dlg)
                                     Dim config As frmConfiguration = DirectCast(dlg, frmConfiguration)
-                                    config.txtServerName.Text = "127.0.0.1,14999"
+                                    config.rdbUseSQLAuth.Checked = True
+                                    config.txtServerName.Text = "127.0.0.1,14330"
+                                    config.txtDatabase.Text = "Interface"
+                                    config.txtUserName.Text = "sa"
+                                    config.btnTestDBConnection.PerformClick()
                                     config.txtDatabase.Text = "Elsewhere"
+                                    config.btnTestDBConnection.PerformClick()
+                                    config.txtServerName.Text = "127.0.0.1,14999"
                                     ClickTool(config, "Save And Close")
                                 End Sub
             frm.Show()
             ClickTool(frm, "Database")
+            Assert.Equal(2, answerer.Texts.Count)
+            Assert.Contains("Database Connection Successful!", answerer.Texts(0))
+            Assert.Contains("Database Connection Failure!", answerer.Texts(1))
             Assert.Equal("Server Name: 127.0.0.1,14999", frm.tssServerName.Text)
             Assert.Equal("Database: Elsewhere", frm.tssDBName.Text)
             Assert.Contains("Initial Catalog=Elsewhere", g_strConnectionString)
