@@ -13,6 +13,8 @@ ROOT=$(cd "$(dirname "$0")" && pwd)
 RUN=${RUN:-/tmp/valtatia-run}
 SETTINGS="/usr/share/Valtatia/Accounting Interface/settings.xml"
 export MONO_IOMAP=all
+# The program keeps dates as text in the day-first (Australian) form, e.g. the last customer/supplier sync.
+export LANG=en_AU.UTF-8
 
 if [ "$1" = stop ]; then
     [ -f "$RUN/service.lock" ] && kill "$(cat "$RUN/service.lock")" 2>/dev/null || true

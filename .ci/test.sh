@@ -3,6 +3,8 @@
 set -uo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
+# The culture run.sh starts the program with (day-first dates).
+export LANG=en_AU.UTF-8
 log=$(mktemp)
 xvfb-run -a dotnet test Valtatia.sln --no-build -nologo -m:1 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}

@@ -478,6 +478,8 @@ CREATE TABLE [dbo].[PurchaseOrderItem] (
     [ReceivedinFull] tinyint NOT NULL DEFAULT 0,
     [UnitPrice] float NULL,
     [Value] float NULL,
+    [TaxValue] float NULL,
+    [TotalValueIncTaxSystem] float NULL,
     [CreatedBy] nvarchar(255) NULL,
     [CreatedOn] datetime NULL,
     [UpdatedBy] nvarchar(255) NULL,
