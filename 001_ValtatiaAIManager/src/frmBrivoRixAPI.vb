@@ -25,10 +25,10 @@ Public Class frmBrivoRixAPI
         Me.txtUserName.Text = g_AppSettings.SQLUserNameBrivoRix
         Me.txtPassword.Text = g_AppSettings.SQLUserPassBrivoRix
         Me.txtConnectionTimeout.Text = g_AppSettings.SQLConnectionTimeOutBrivoRix
-        ' Only the time of day matters here. DateTime.Parse gives the stored "hh:mm tt" text on
-        ' today's date, whatever the culture's date order. For example, "07:30 PM" shows as
+        ' Only the time of day matters here. The stored "hh:mm tt" text is appended to today's
+        ' date so that DateTime.Parse gets a full date and time. For example, "07:30 PM" shows as
         ' 07:30 PM in the picker.
-        Me.dtpScheduleAt.Value = DateTime.Parse(g_AppSettings.ScheduleTimeCustomerSupplier)
+        Me.dtpScheduleAt.Value = DateTime.Parse(DateTime.Now.ToString("dd/MM/yyyy ") + g_AppSettings.ScheduleTimeCustomerSupplier)
 
         Me.txtAppUserName.Text = g_AppSettings.SMUserName
         Me.txtDefaultCurrencyID.Text = g_AppSettings.SMDefaultCurrencyID
