@@ -20,7 +20,7 @@ Public Class MyobStandIn
     Public Const CompanyFileId As String = "11111111-0000-0000-0000-000000000001"
     Public Const OtherFileId As String = "11111111-0000-0000-0000-000000000002"
     Public Shared ReadOnly Url As String = "http://127.0.0.1:" & Port & "/accountright"
-    Private ReadOnly m_process As Process
+    Private ReadOnly m_standIn As StandInProcess
 
     Public Shared Function CustomerUid(ByVal i As Integer) As Guid
         Return New Guid("c0000000-0000-0000-0000-" & i.ToString("D12"))
@@ -47,14 +47,7 @@ Public Class MyobStandIn
         Dim strData As String = Path.Combine(Path.GetTempPath(), "myob-standin-" & Guid.NewGuid().ToString("N") & ".json")
         File.WriteAllText(strData, sb.ToString())
 
-        Dim strRoot As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(strRoot, "Valtatia.sln"))
-            strRoot = Path.GetDirectoryName(strRoot.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim strDll As String = Directory.GetFiles(Path.Combine(strRoot, "stubs", "MyobAccountRight", "bin"), "MyobAccountRight.dll", SearchOption.AllDirectories).First()
-        Dim psi As New ProcessStartInfo("dotnet", """" & strDll & """ " & Port & " """ & strData & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        m_process = Process.Start(psi)
-        m_process.StandardOutput.ReadLine() ' the "listening" line
+        m_standIn = New StandInProcess("MyobAccountRight", Port & " """ & strData & """")
     End Sub
 
     ''' <summary>The local API with the company file's user, as saved in Myob API.</summary>
@@ -68,8 +61,7 @@ Public Class MyobStandIn
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not m_process.HasExited Then m_process.Kill()
-        m_process.Dispose()
+        m_standIn.Dispose()
     End Sub
 End Class
 

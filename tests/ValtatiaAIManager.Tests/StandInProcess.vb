@@ -9,11 +9,7 @@ Public Class StandInProcess
     Private ReadOnly m_process As Process
 
     Public Sub New(strName As String, strArgs As String)
-        Dim strRoot As String = AppContext.BaseDirectory
-        Do Until File.Exists(Path.Combine(strRoot, "Valtatia.sln"))
-            strRoot = Path.GetDirectoryName(strRoot.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Dim info As New ProcessStartInfo("dotnet", """" & Path.Combine(strRoot, "stubs", strName, "bin", "Debug", "net10.0", strName & ".dll") & """ " & strArgs)
+        Dim info As New ProcessStartInfo("dotnet", """" & SqlServerStandIn.RepoPath("stubs/" & strName & "/bin/Debug/net10.0/" & strName & ".dll") & """ " & strArgs)
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         m_process = Process.Start(info)
