@@ -250,6 +250,9 @@ Namespace com.netsuite.webservices
         ABORT_SEARCH_EXCEEDED_MAX_TIME
         
         '''<remarks/>
+        DUP_RCRD
+        
+        '''<remarks/>
         EXCEEDED_CONCURRENT_REQUEST_LIMIT
         
         '''<remarks/>
@@ -257,6 +260,9 @@ Namespace com.netsuite.webservices
         
         '''<remarks/>
         INVALID_ACCOUNT
+        
+        '''<remarks/>
+        INVALID_INITIALIZE_REF
         
         '''<remarks/>
         INVALID_KEY_OR_REF
@@ -274,10 +280,19 @@ Namespace com.netsuite.webservices
         INVALID_PAGE_INDEX
         
         '''<remarks/>
+        INVALID_RCRD_TYPE
+        
+        '''<remarks/>
         INVALID_REQUEST
         
         '''<remarks/>
         INVALID_SEARCH
+        
+        '''<remarks/>
+        INVALID_SRCH
+        
+        '''<remarks/>
+        INVALID_SRCH_OPERATOR
         
         '''<remarks/>
         INVALID_TYPE
@@ -287,6 +302,9 @@ Namespace com.netsuite.webservices
         
         '''<remarks/>
         RCRD_HAS_BEEN_CHANGED
+        
+        '''<remarks/>
+        RCRD_HAS_DEPENDENTS
         
         '''<remarks/>
         UNEXPECTED_ERROR
