@@ -28,7 +28,13 @@ Public Class clsMyobHelper
 
         Dim objToken As JObject = Nothing
         If blnGrantAccess Then
-            objToken = SignIn()
+            ' The grant's button has no Try of its own, so its failure is shown here.
+            Try
+                objToken = SignIn()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Error")
+                Exit Sub
+            End Try
         ElseIf File.Exists(TokenFile) Then
             objToken = JObject.Parse(File.ReadAllText(TokenFile))
             If CDate(objToken("expires")) <= Date.UtcNow.AddMinutes(1) Then
@@ -58,24 +64,14 @@ Public Class clsMyobHelper
     End Sub
 
     ''' <summary>
-    ''' Asks the sign-in service for a code for the developer key and trades it for a token. The
-    ''' service must answer the request with the redirect that carries the code.
+    ''' Gives the user MYOB's sign-in address to open in a browser, takes back the address the browser
+    ''' lands on (or its code alone) and trades the code for a token.
     ''' </summary>
     Private Shared Function SignIn() As JObject
         Dim strUrl As String = g_AppSettings.MYOBAuthUrl.TrimEnd("/"c) & "/account/authorize?client_id=" & HttpUtility.UrlEncode(g_AppSettings.MYOBDeveloperKey) &
             "&redirect_uri=" & HttpUtility.UrlEncode(g_AppSettings.MYOBRedirectURL) & "&response_type=code&scope=CompanyFile"
-        Dim objRequest As HttpWebRequest = CType(WebRequest.Create(strUrl), HttpWebRequest)
-        objRequest.AllowAutoRedirect = False
-        Dim strLocation As String
-        Try
-            Using objResponse As WebResponse = objRequest.GetResponse()
-                strLocation = objResponse.Headers("Location")
-            End Using
-        Catch ex As WebException
-            Throw New Exception("MYOB sign-in failed: " & ex.Message, ex)
-        End Try
-        Dim strCode As String = Nothing
-        If Not String.IsNullOrEmpty(strLocation) Then strCode = HttpUtility.ParseQueryString(New Uri(strLocation).Query)("code")
+        Dim strCode As String = InputBox("Open this address in a browser and sign in to MYOB, then paste here the address the browser lands on (or its code).", "Grant Access To Myob", strUrl).Trim
+        If strCode.Contains("?") Then strCode = HttpUtility.ParseQueryString(strCode.Substring(strCode.IndexOf("?"c) + 1))("code")
         If String.IsNullOrEmpty(strCode) Then Throw New Exception("MYOB sign-in did not grant access.")
         Return RequestToken("grant_type=authorization_code&code=" & HttpUtility.UrlEncode(strCode) & "&redirect_uri=" & HttpUtility.UrlEncode(g_AppSettings.MYOBRedirectURL))
     End Function

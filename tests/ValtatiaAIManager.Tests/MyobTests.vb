@@ -141,23 +141,46 @@ Public Class MyobTests
         Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
 
-    <Fact>
-    Public Sub MyobApiGrantsAccessAndSavesThePickedCompanyFile()
-        Dim settingsFile As New SettingsFileKept()
-        g_AppSettings.MYOBCompanyFile = ""
+    Private Shared ReadOnly TokenFile As String = Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json")
+
+    ''' <summary>Myob API shown, set to the cloud with the stand-in's developer key and the given secret.</summary>
+    Private Shared Function CloudForm(ByVal strSecret As String) As frmMyobAPI
         g_AppSettings.MYOBCloudApiUrl = MyobStandIn.Url
         g_AppSettings.MYOBAuthUrl = "http://127.0.0.1:" & MyobStandIn.Port & "/oauth2"
-        Using answerer As New DialogAnswerer(), frm As New frmMyobAPI()
+        Dim frm As New frmMyobAPI()
+        frm.Show()
+        frm.rdbUseMyobCloud.Checked = True
+        frm.txtMyobDeveloperKey.Text = "key1"
+        frm.txtMyobDeveloperSecret.Text = strSecret
+        Return frm
+    End Function
+
+    ''' <summary>Answers the sign-in prompt as the README says: fetches the address shown and pastes where it redirects.</summary>
+    Private Shared Sub PasteSignInRedirect(ByVal dlg As Form)
+        Dim txt As TextBox = dlg.Controls.OfType(Of TextBox).First()
+        Dim request As HttpWebRequest = CType(WebRequest.Create(txt.Text), HttpWebRequest)
+        request.AllowAutoRedirect = False
+        Using response As WebResponse = request.GetResponse()
+            txt.Text = response.Headers("Location")
+        End Using
+        dlg.AcceptButton.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub MyobApiGrantsAccessThroughTheSignInAddressAndSavesThePickedCompanyFile()
+        Dim settingsFile As New SettingsFileKept()
+        g_AppSettings.MYOBCompanyFile = ""
+        Dim strShown As String = Nothing
+        Using answerer As New DialogAnswerer(), frm As frmMyobAPI = CloudForm("secret1")
             answerer.OnDialog = Sub(dlg)
-                                    Dim list As frmMyobCompanyList = DirectCast(dlg, frmMyobCompanyList)
+                                    Dim list As frmMyobCompanyList = TryCast(dlg, frmMyobCompanyList)
+                                    If list Is Nothing Then strShown = dlg.Controls.OfType(Of TextBox).First().Text : PasteSignInRedirect(dlg) : Exit Sub
                                     list.gvData.CurrentCell = list.gvData.Rows(1).Cells("Name")
                                     list.btnOK.PerformClick()
                                 End Sub
-            frm.Show()
-            frm.rdbUseMyobCloud.Checked = True
-            frm.txtMyobDeveloperKey.Text = "key1"
-            frm.txtMyobDeveloperSecret.Text = "secret1"
             frm.btnGrantAccessToMyOB.PerformClick()
+            Assert.Contains("/oauth2/account/authorize?client_id=key1&redirect_uri=http%3a%2f%2fdesktop&response_type=code&scope=CompanyFile", strShown)
+            Assert.True(File.Exists(TokenFile))
             frm.btnMyobCompanyFile.PerformClick()
             Assert.Equal(MyobStandIn.OtherFileId, frm.txtMyobCompanyFile.Text)
             Assert.Equal("Second File", frm.lblCompanyName.Text)
@@ -167,7 +190,7 @@ Public Class MyobTests
         Dim saved As clsSettings = clsSettings.LoadSettings()
         Assert.Equal(MyobStandIn.OtherFileId, saved.MYOBCompanyFile)
         Assert.True(saved.MYOBUseCloud)
-        File.Delete(Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json"))
+        File.Delete(TokenFile)
         settingsFile.PutBack()
         MyobStandIn.UseLocalSettings()
     End Sub
@@ -271,25 +294,23 @@ Public Class MyobTests
     End Sub
 
     <Fact>
-    Public Sub GrantAccessSignsInAndTheCloudApiTakesTheToken()
-        g_AppSettings.MYOBUseCloud = True
-        g_AppSettings.MYOBCloudApiUrl = MyobStandIn.Url
-        g_AppSettings.MYOBAuthUrl = "http://127.0.0.1:" & MyobStandIn.Port & "/oauth2"
-        g_AppSettings.MYOBDeveloperKey = "key1"
-        g_AppSettings.MYOBDeveloperSecret = "wrong"
-        Assert.Contains("sign-in failed", Assert.ThrowsAny(Of Exception)(Sub() clsMyobHelper.ConnectToMyob(True)).Message)
-        g_AppSettings.MYOBDeveloperSecret = "secret1"
-        clsMyobHelper.ConnectToMyob(True)
+    Public Sub GrantWithAWrongSecretShowsTheErrorAndAnExpiredTokenIsRefreshed()
+        Using answerer As New DialogAnswerer With {.OnDialog = AddressOf PasteSignInRedirect}, frm As frmMyobAPI = CloudForm("wrong")
+            frm.btnGrantAccessToMyOB.PerformClick()
+            Assert.Contains(answerer.Texts, Function(t) t.Contains("MYOB sign-in failed"))
+            Assert.True(frm.Visible)
+            frm.txtMyobDeveloperSecret.Text = "secret1"
+            frm.btnGrantAccessToMyOB.PerformClick()
+        End Using
         ' Later connections take the saved token, refreshed once it has run out.
-        Dim strTokenFile As String = Path.Combine(Path.GetDirectoryName(clsSettings.SettingsFile), "MyobOAuth.json")
-        Dim objToken = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(strTokenFile))
+        Dim objToken = Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(TokenFile))
         objToken("expires") = Date.UtcNow.AddMinutes(-1)
-        File.WriteAllText(strTokenFile, objToken.ToString())
+        File.WriteAllText(TokenFile, objToken.ToString())
         clsMyobHelper.ConnectToMyob(False)
-        Assert.NotEqual(CStr(objToken("access_token")), CStr(Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(strTokenFile))("access_token")))
+        Assert.NotEqual(CStr(objToken("access_token")), CStr(Newtonsoft.Json.Linq.JObject.Parse(File.ReadAllText(TokenFile))("access_token")))
         clsMyobHelper.OpenCompanyFile()
         Assert.Equal(1001L, g_maMyob.GetContactCustomers("$top=1&$filter=IsActive eq true").Count.Value)
-        File.Delete(strTokenFile)
+        File.Delete(TokenFile)
         MyobStandIn.UseLocalSettings()
     End Sub
 
