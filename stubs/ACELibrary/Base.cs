@@ -11,13 +11,13 @@ using System.Xml;
 
 namespace ACELibrary.Base
 {
-    /// <summary>A child table of a business object: its rows point at the main row through ForeignKey.</summary>
+    /// <summary>A child table of a business object: its rows point at the main row through ForeignKey. Reads add the Extra columns (", expression AS [Name]").</summary>
     public class ChildTable
     {
-        public string TableName, DbTable, KeyColumn, ForeignKey;
-        public ChildTable(string tableName, string keyColumn, string foreignKey, string dbTable = null)
+        public string TableName, DbTable, KeyColumn, ForeignKey, Extra;
+        public ChildTable(string tableName, string keyColumn, string foreignKey, string dbTable = null, string extra = "")
         {
-            TableName = tableName; KeyColumn = keyColumn; ForeignKey = foreignKey; DbTable = dbTable ?? tableName;
+            TableName = tableName; KeyColumn = keyColumn; ForeignKey = foreignKey; DbTable = dbTable ?? tableName; Extra = extra;
         }
     }
 
@@ -170,7 +170,7 @@ namespace ACELibrary.Base
             ds.Tables.Add(main);
             foreach (var child in Children)
             {
-                var rows = Db.Query(cn, tx, "SELECT * FROM [" + child.DbTable + "] WHERE [" + child.ForeignKey + "] = @p0", id);
+                var rows = Db.Query(cn, tx, "SELECT *" + child.Extra + " FROM [" + child.DbTable + "] WHERE [" + child.ForeignKey + "] = @p0", id);
                 rows.TableName = child.TableName;
                 ds.Tables.Add(rows);
             }

@@ -224,13 +224,14 @@ namespace ACELibrary.ContractManagement.Detailed
 
 namespace ACELibrary.Suppliers
 {
-    /// <summary>Receipts against purchase orders; a receipt's key is TransactionID.</summary>
+    /// <summary>Receipts against purchase orders; a receipt's key is TransactionID. Its items read with their order's number as Order.</summary>
     public class PurchaseOrderReceipt : BaseBusinessObject
     {
         public PurchaseOrderReceipt(string userName, string connectionString) : base(userName, connectionString) { }
         protected override int SystemObjectID => 53;
         protected override string KeyColumn => "TransactionID";
-        protected override ChildTable[] Children => new[] { new ChildTable("PurchaseOrderReceiptItem", "TransActionLineID", "TransactionID") };
+        protected override ChildTable[] Children => new[] { new ChildTable("PurchaseOrderReceiptItem", "TransActionLineID", "TransactionID", null,
+            ", (SELECT [Name] FROM [PurchaseOrder] WHERE [PurchaseOrder].[PurchaseOrderID] = [PurchaseOrderReceiptItem].[PurchaseOrderID]) AS [Order]") };
 
         /// <summary>One receipt line per order line still to receive, for the quantity outstanding.</summary>
         public DataSet PrefillReceipt(int purchaseOrderID, int transactionID)
@@ -363,7 +364,8 @@ namespace ACELibrary.Item
     /// <summary>
     /// Search over all stock transactions. Arguments: row count, item, name, section type, from and to
     /// dates, contract, phase, status, section size, item type, item name, transaction type (-1 for
-    /// all), transaction (0 for all), work order, open transactions only.
+    /// all), transaction (0 for all), work order, open transactions only. Three arguments are the base
+    /// search's: row count, transaction, name.
     /// </summary>
     public class ItemTransactionSearch : ItemTransactionBase
     {
@@ -373,6 +375,7 @@ namespace ACELibrary.Item
 
         public override DataSet Search(params object[] args)
         {
+            if (args.Length <= 3) return base.Search(args);
             var where = new List<string>(); var values = new List<object>();
             void Add(string clause, object value) { where.Add(string.Format(clause, "@p" + values.Count)); values.Add(value); }
             object Arg(int i) => args.Length > i ? args[i] : null;

@@ -8,7 +8,8 @@ Imports WelreRix.Integration
 ''' <summary>
 ''' The service's parts against the stand-ins: the SQL Server stand-in (port 14392: "Interface", and "Erp" with the
 ''' ERP library stand-in's tables) and the NetSuite stand-in (port 14393) holding customers and vendors of subsidiary 2:
-''' one of each that the ERP knows (101, 201), one it doesn't (102, 202), one it knows under an old reference (103, 203).
+''' one of each that the ERP knows (101, 201), one it doesn't (102, 202), one it knows under an old reference (103, 203);
+''' and purchase order PO-HELD (job reference field 889) with an item receipt made from it.
 ''' </summary>
 Public NotInheritable Class ServiceStandIns
     Implements IDisposable
@@ -25,7 +26,10 @@ Public NotInheritable Class ServiceStandIns
             Dim a() As String = rec.Split(" "c)
             strRecords &= String.Format("<record xsi:type=""r:{0}"" internalId=""{1}""><r:companyName>{2}</r:companyName><r:subsidiary internalId=""2""/><r:isInactive>false</r:isInactive></record>", a(0), a(1), String.Join(" ", a.Skip(2)))
         Next
-        File.WriteAllText(m_strDataFile, "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"">" & strRecords & "</records>")
+        strRecords &= "<record xsi:type=""t:PurchaseOrder"" internalId=""301""><t:customFieldList><c:customField xsi:type=""c:StringCustomFieldRef"" internalId=""889""><c:value>PO-HELD</c:value></c:customField></t:customFieldList></record>" &
+            "<record xsi:type=""t:ItemReceipt"" internalId=""302""><t:createdFrom internalId=""301""/></record>"
+        File.WriteAllText(m_strDataFile, "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"" " &
+            "xmlns:t=""urn:purchases_2018_2.transactions.webservices.netsuite.com"" xmlns:c=""urn:core_2018_2.platform.webservices.netsuite.com"">" & strRecords & "</records>")
         NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strDataFile & """")
 
         g_strConnectionString = Sql.ConnectionString("Interface")
@@ -89,10 +93,10 @@ Public Class ServiceTests
     End Function
 
     ' Queues a notification as the listener hands it on, as cls3rdPartyInterface takes it.
-    Private Shared Sub Queue(ByVal objType As SystemObject, ByVal strXml As String)
+    Private Shared Sub Queue(ByVal objType As SystemObject, ByVal strXml As String, Optional ByVal eEvent As NotificationEventType = NotificationEventType.Insert)
         Dim doc As New XmlDocument
         doc.LoadXml(strXml)
-        Assert.True(New cls3rdPartyInterface(Nothing).ProcessObject(NotificationEventType.Insert, objType, doc, ""))
+        Assert.True(New cls3rdPartyInterface(Nothing).ProcessObject(eEvent, objType, doc, ""))
     End Sub
 
     Private Shared Function PurchaseOrderXml(ByVal strName As String, ByVal intSupplierID As Integer) As String
@@ -136,8 +140,14 @@ Public Class ServiceTests
     <Fact>
     Public Sub PendingPurchaseOrderReceiptAndInvoiceReachNetSuite()
         Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-1", 1))
-        Queue(SystemObject.PurchaseOrderReceipt, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-1</Name><Date>2024-03-05T00:00:00</Date><Complete>1</Complete><ExternalReference/></PurchaseOrderReceipt>" &
-              "<PurchaseOrderReceiptItem><PurchaseOrderItemID>11</PurchaseOrderItemID><Order>PO-1</Order><Quantity>3</Quantity></PurchaseOrderReceiptItem></PurchaseOrderReceiptObject>")
+        ' A receipt of order PO-1's line 11 saved in the ERP; its notification message is taken and queued as the listener does.
+        Dim objOrderID As Object = ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "INSERT INTO [SystemNotificationSettings] ([SystemObjectID], [EventType], [Enabled]) VALUES (53, 1, 1); INSERT INTO [PurchaseOrder] ([Name]) VALUES ('PO-1'); SELECT SCOPE_IDENTITY()")
+        Dim dsReceipt As New DataSet
+        dsReceipt.ReadXml(New StringReader("<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-1</Name><Date>2024-03-05T00:00:00</Date><Complete>1</Complete><ExternalReference/></PurchaseOrderReceipt>" &
+              "<PurchaseOrderReceiptItem><PurchaseOrderItemID>11</PurchaseOrderItemID><PurchaseOrderID>" & objOrderID.ToString & "</PurchaseOrderID><Quantity>3</Quantity></PurchaseOrderReceiptItem></PurchaseOrderReceiptObject>"))
+        Dim intReceiptID As Integer = New ACELibrary.Suppliers.PurchaseOrderReceipt("Admin", g_strConnectionStringBrivoRix).Insert(dsReceipt)
+        Queue(SystemObject.PurchaseOrderReceipt, CStr(ServiceStandIns.Execute(g_strConnectionStringBrivoRix, "UPDATE [SystemNotificationMessage] SET [Processed] = 1 WHERE [SourceSystemObjectID] = 53 AND [SystemObjectKey] = @p0; " &
+              "SELECT [XML] FROM [SystemNotificationMessage] WHERE [SourceSystemObjectID] = 53 AND [SystemObjectKey] = @p0", intReceiptID)))
         Queue(SystemObject.SalesInvoice, "<SalesInvoiceObject><SalesInvoice><SalesInvoiceID>5</SalesInvoiceID><Name>INV-1</Name><InvoiceDate>2024-03-07T00:00:00</InvoiceDate><CustomerID>1</CustomerID><StatusID>2</StatusID></SalesInvoice></SalesInvoiceObject>")
         m_fx.Service.ProcessDataSync()
 
@@ -175,11 +185,18 @@ Public Class ServiceTests
         Assert.Equal(2, client.GetSaleInvoiceByBrivoRixInvNo("INV-2", "891").itemList.item.Length)
         Assert.Equal(0, clsDbDataSyncs.GetDataTable(New SqlParameter("@IsProcessed", False), New SqlParameter("@ObjectDataKey", "INV-2")).Rows.Count)
 
-        Dim doc As New XmlDocument
-        doc.LoadXml(PurchaseOrderXml("PO-2", 1))
-        Assert.True(New cls3rdPartyInterface(Nothing).ProcessObject(NotificationEventType.Delete, SystemObject.PurchaseOrder, doc, ""))
+        Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-2", 1), NotificationEventType.Delete)
         m_fx.Service.ProcessDataSync()
         Assert.Null(client.GetPurchaseOrderByJobRef("PO-2", "889"))
+    End Sub
+
+    <Fact>
+    Public Sub ARefusedPurchaseOrderDeleteLogsNetSuitesReason()
+        ' NetSuite's PO-HELD has a receipt made from it, so NetSuite refuses the delete (RCRD_HAS_DEPENDENTS).
+        Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-HELD", 1), NotificationEventType.Delete)
+        m_fx.Service.ProcessDataSync()
+        Dim logs As DataTable = clsDbDataSyncLogs.GetDataTable(New SqlParameter("@DataSyncID", Sync("PO-HELD")("ID")))
+        Assert.Equal("This record cannot be deleted because it has dependent records.", Assert.Single(logs.Rows.Cast(Of DataRow))("Message"))
     End Sub
 
     <Fact>

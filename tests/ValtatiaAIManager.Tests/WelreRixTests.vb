@@ -99,6 +99,22 @@ Public Class WelreRixTests
     End Sub
 
     <Fact>
+    Public Sub TheBaseSearchByIDFindsThatOneTransaction()
+        Dim transactions As Base.BaseIntegrationObject = [Shared].Factory.Create("InventoryTransactions")
+        Dim strXml As String = "<ItemInventoryTransactionObject><ItemInventoryTransaction><Name>Count</Name><ItemTransactionTypeID>11</ItemTransactionTypeID></ItemInventoryTransaction></ItemInventoryTransactionObject>"
+        transactions.Insert(strXml)
+        Dim intID As Integer = transactions.Insert(strXml)
+        Assert.Equal(intID.ToString, Assert.Single(transactions.Search(intID, "*").SelectNodes("//TransactionID").Cast(Of XmlNode)).InnerText)
+    End Sub
+
+    <Fact>
+    Public Sub ASalesInvoiceItemIsStoredWithItsQuantity()
+        Dim items As Base.BaseIntegrationObject = [Shared].Factory.Create("SalesInvoiceItem")
+        Dim intID As Integer = items.Insert("<SalesInvoiceItemObject><SalesInvoiceItem><SalesInvoiceID>1</SalesInvoiceID><InvoicedQuantity>2.5</InvoicedQuantity></SalesInvoiceItem></SalesInvoiceItemObject>")
+        Assert.Equal("2.5", Text(items.GetByID(intID), "/SalesInvoiceItemObject/SalesInvoiceItem/InvoicedQuantity"))
+    End Sub
+
+    <Fact>
     Public Sub AReceiptIsFilledWithWhatThePurchaseOrderStillAwaits()
         Dim intOrder As Integer = [Shared].Factory.Create("PurchaseOrder").Insert("<PurchaseOrderObject><PurchaseOrder><Name>PO-1</Name><SupplierID>2</SupplierID></PurchaseOrder>" &
             "<PurchaseOrderItem><ItemID>4</ItemID><OrderQuantity>10</OrderQuantity><ReceivedQuantity>4</ReceivedQuantity><ReceivedinFull>0</ReceivedinFull></PurchaseOrderItem></PurchaseOrderObject>")
