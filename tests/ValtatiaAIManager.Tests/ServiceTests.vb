@@ -168,7 +168,7 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub PurchaseOrderUpdateAndDeleteAndInvoiceUpdateReachNetSuite()
+    Public Sub PurchaseOrderAndInvoiceUpdateAndDeleteReachNetSuite()
         Dim client As New clsNetSuite(New clsNetSuiteAPIConfiguration With {.NSApiUrl = g_AppSettings.NSApiUrl, .NSUseTBA = True, .NSAccountID = "TSTDRV1"})
         client.SetServicePreferences(False, 5)
         Dim strInvoice As String = "<SalesInvoiceObject><SalesInvoice><SalesInvoiceID>6</SalesInvoiceID><Name>INV-2</Name><InvoiceDate>2024-03-07T00:00:00</InvoiceDate><CustomerID>1</CustomerID><StatusID>2</StatusID></SalesInvoice></SalesInvoiceObject>"
@@ -186,8 +186,11 @@ Public Class ServiceTests
         Assert.Equal(0, clsDbDataSyncs.GetDataTable(New SqlParameter("@IsProcessed", False), New SqlParameter("@ObjectDataKey", "INV-2")).Rows.Count)
 
         Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-2", 1), NotificationEventType.Delete)
+        Queue(SystemObject.SalesInvoice, strInvoice, NotificationEventType.Delete)
         m_fx.Service.ProcessDataSync()
         Assert.Null(client.GetPurchaseOrderByJobRef("PO-2", "889"))
+        Assert.Null(client.GetSaleInvoiceByBrivoRixInvNo("INV-2", "891"))
+        Assert.Equal(0, clsDbDataSyncs.GetDataTable(New SqlParameter("@IsProcessed", False), New SqlParameter("@ObjectDataKey", "INV-2")).Rows.Count)
     End Sub
 
     <Fact>
