@@ -789,27 +789,36 @@ Public Class ValtatiaAIService
             ' A delete whose invoice is not found in NetSuite does nothing, and the row stays pending.
             If objEventType = clsIntegration.ObjectEventType.Delete Then
                 If objNetSuiteSI IsNot Nothing Then
-                    m_netSuite.SetServicePreferences(True, 5)
-                    Dim refRecord As New RecordRef()
-                    refRecord.[type] = RecordType.invoice
-                    refRecord.typeSpecified = True
-                    refRecord.internalId = objNetSuiteSI.internalId
-                    Dim listParams As New List(Of SqlParameter)
-                    Dim objWriteResponse As WriteResponse = m_netSuite.DeleteRecord(refRecord, Nothing)
-                    If objWriteResponse.status.isSuccess Then
-                        listParams.Add(New SqlParameter("@IsProcessed", True))
-                        listParams.Add(New SqlParameter("@DateProcessed", Date.Now))
-                    Else
-                        Dim strMessage As String = ""
-                        For Each detail As StatusDetail In objWriteResponse.status.statusDetail
-                            strMessage &= detail.message & ControlChars.CrLf
-                        Next
-                        clsDbDataSyncLogs.Insert(guidRecordID, 0, strMessage, Date.Now)
+                    Try
+                        m_netSuite.SetServicePreferences(True, 5)
+                        Dim refRecord As New RecordRef()
+                        refRecord.[type] = RecordType.invoice
+                        refRecord.typeSpecified = True
+                        refRecord.internalId = objNetSuiteSI.internalId
+                        Dim listParams As New List(Of SqlParameter)
+                        Dim objWriteResponse As WriteResponse = m_netSuite.DeleteRecord(refRecord, Nothing)
+                        If objWriteResponse.status.isSuccess Then
+                            listParams.Add(New SqlParameter("@IsProcessed", True))
+                            listParams.Add(New SqlParameter("@DateProcessed", Date.Now))
+                        Else
+                            Dim strMessage As String = ""
+                            For Each detail As StatusDetail In objWriteResponse.status.statusDetail
+                                strMessage &= detail.message & ControlChars.CrLf
+                            Next
+                            clsDbDataSyncLogs.Insert(guidRecordID, 0, strMessage, Date.Now)
+                            listParams.Add(New SqlParameter("@NoOfFailed", intRetried + 1))
+                            listParams.Add(New SqlParameter("@IsFailed", True))
+                            listParams.Add(New SqlParameter("@DateFailed", Date.Now))
+                        End If
+                        clsDbDataSyncs.Update(guidRecordID, listParams.ToArray)
+                    Catch ex As Exception
+                        clsDbDataSyncLogs.Insert(guidRecordID, 0, ex.Message, Date.Now)
+                        Dim listParams As New List(Of SqlParameter)
                         listParams.Add(New SqlParameter("@NoOfFailed", intRetried + 1))
                         listParams.Add(New SqlParameter("@IsFailed", True))
                         listParams.Add(New SqlParameter("@DateFailed", Date.Now))
-                    End If
-                    clsDbDataSyncs.Update(guidRecordID, listParams.ToArray)
+                        clsDbDataSyncs.Update(guidRecordID, listParams.ToArray)
+                    End Try
                 End If
             Else
                 Dim blnIsNewTransaction As Boolean = False

@@ -9,7 +9,7 @@ Imports WelreRix.Integration
 ''' The service's parts against the stand-ins: the SQL Server stand-in (port 14392: "Interface", and "Erp" with the
 ''' ERP library stand-in's tables) and the NetSuite stand-in (port 14393) holding customers and vendors of subsidiary 2:
 ''' one of each that the ERP knows (101, 201), one it doesn't (102, 202), one it knows under an old reference (103, 203);
-''' and purchase order PO-HELD (job reference field 889) with an item receipt made from it.
+''' purchase order PO-HELD (job reference field 889) with an item receipt made from it, and invoice INV-HELD (field 891) with a credit memo made from it.
 ''' </summary>
 Public NotInheritable Class ServiceStandIns
     Implements IDisposable
@@ -27,9 +27,11 @@ Public NotInheritable Class ServiceStandIns
             strRecords &= String.Format("<record xsi:type=""r:{0}"" internalId=""{1}""><r:companyName>{2}</r:companyName><r:subsidiary internalId=""2""/><r:isInactive>false</r:isInactive></record>", a(0), a(1), String.Join(" ", a.Skip(2)))
         Next
         strRecords &= "<record xsi:type=""t:PurchaseOrder"" internalId=""301""><t:customFieldList><c:customField xsi:type=""c:StringCustomFieldRef"" internalId=""889""><c:value>PO-HELD</c:value></c:customField></t:customFieldList></record>" &
-            "<record xsi:type=""t:ItemReceipt"" internalId=""302""><t:createdFrom internalId=""301""/></record>"
+            "<record xsi:type=""t:ItemReceipt"" internalId=""302""><t:createdFrom internalId=""301""/></record>" &
+            "<record xsi:type=""s:Invoice"" internalId=""303""><s:customFieldList><c:customField xsi:type=""c:StringCustomFieldRef"" internalId=""891""><c:value>INV-HELD</c:value></c:customField></s:customFieldList></record>" &
+            "<record xsi:type=""m:CreditMemo"" internalId=""304""><m:createdFrom internalId=""303""/></record>"
         File.WriteAllText(m_strDataFile, "<records xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"" xmlns:r=""urn:relationships_2018_2.lists.webservices.netsuite.com"" " &
-            "xmlns:t=""urn:purchases_2018_2.transactions.webservices.netsuite.com"" xmlns:c=""urn:core_2018_2.platform.webservices.netsuite.com"">" & strRecords & "</records>")
+            "xmlns:t=""urn:purchases_2018_2.transactions.webservices.netsuite.com"" xmlns:s=""urn:sales_2018_2.transactions.webservices.netsuite.com"" xmlns:m=""urn:customers_2018_2.transactions.webservices.netsuite.com"" xmlns:c=""urn:core_2018_2.platform.webservices.netsuite.com"">" & strRecords & "</records>")
         NetSuite = New StandInProcess("NetSuite", "--port 14393 --data """ & m_strDataFile & """")
 
         g_strConnectionString = Sql.ConnectionString("Interface")
@@ -194,12 +196,15 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
-    Public Sub ARefusedPurchaseOrderDeleteLogsNetSuitesReason()
-        ' NetSuite's PO-HELD has a receipt made from it, so NetSuite refuses the delete (RCRD_HAS_DEPENDENTS).
+    Public Sub ARefusedPurchaseOrderOrInvoiceDeleteLogsNetSuitesReason()
+        ' NetSuite's PO-HELD has a receipt made from it and INV-HELD a credit memo, so NetSuite refuses their deletes (RCRD_HAS_DEPENDENTS).
         Queue(SystemObject.PurchaseOrder, PurchaseOrderXml("PO-HELD", 1), NotificationEventType.Delete)
+        Queue(SystemObject.SalesInvoice, "<SalesInvoiceObject><SalesInvoice><SalesInvoiceID>7</SalesInvoiceID><Name>INV-HELD</Name><InvoiceDate>2024-03-08T00:00:00</InvoiceDate><CustomerID>1</CustomerID><StatusID>2</StatusID></SalesInvoice></SalesInvoiceObject>", NotificationEventType.Delete)
         m_fx.Service.ProcessDataSync()
-        Dim logs As DataTable = clsDbDataSyncLogs.GetDataTable(New SqlParameter("@DataSyncID", Sync("PO-HELD")("ID")))
-        Assert.Equal("This record cannot be deleted because it has dependent records.", Assert.Single(logs.Rows.Cast(Of DataRow))("Message"))
+        For Each strKey In {"PO-HELD", "INV-HELD"}
+            Dim logs As DataTable = clsDbDataSyncLogs.GetDataTable(New SqlParameter("@DataSyncID", Sync(strKey)("ID")))
+            Assert.Equal("This record cannot be deleted because it has dependent records.", Assert.Single(logs.Rows.Cast(Of DataRow))("Message"))
+        Next
     End Sub
 
     <Fact>
