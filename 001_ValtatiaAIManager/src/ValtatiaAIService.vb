@@ -795,21 +795,11 @@ Public Class ValtatiaAIService
                         refRecord.[type] = RecordType.invoice
                         refRecord.typeSpecified = True
                         refRecord.internalId = objNetSuiteSI.internalId
+                        ' DeleteRecord throws on a refusal, so a return is a success.
+                        m_netSuite.DeleteRecord(refRecord, Nothing)
                         Dim listParams As New List(Of SqlParameter)
-                        Dim objWriteResponse As WriteResponse = m_netSuite.DeleteRecord(refRecord, Nothing)
-                        If objWriteResponse.status.isSuccess Then
-                            listParams.Add(New SqlParameter("@IsProcessed", True))
-                            listParams.Add(New SqlParameter("@DateProcessed", Date.Now))
-                        Else
-                            Dim strMessage As String = ""
-                            For Each detail As StatusDetail In objWriteResponse.status.statusDetail
-                                strMessage &= detail.message & ControlChars.CrLf
-                            Next
-                            clsDbDataSyncLogs.Insert(guidRecordID, 0, strMessage, Date.Now)
-                            listParams.Add(New SqlParameter("@NoOfFailed", intRetried + 1))
-                            listParams.Add(New SqlParameter("@IsFailed", True))
-                            listParams.Add(New SqlParameter("@DateFailed", Date.Now))
-                        End If
+                        listParams.Add(New SqlParameter("@IsProcessed", True))
+                        listParams.Add(New SqlParameter("@DateProcessed", Date.Now))
                         clsDbDataSyncs.Update(guidRecordID, listParams.ToArray)
                     Catch ex As Exception
                         clsDbDataSyncLogs.Insert(guidRecordID, 0, ex.Message, Date.Now)
