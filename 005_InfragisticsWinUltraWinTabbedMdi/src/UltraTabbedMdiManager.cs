@@ -355,7 +355,7 @@ namespace Infragistics.Win.UltraWinTabbedMdi
             {
                 for (int i = 0; i < this.menuItems.Length; ++i)
                 {
-                    if (this.menuItems[i].View == menuItem)
+                    if (this.menuItems[i] != null && this.menuItems[i].View == menuItem)
                         return (MdiTabMenuItems)i;
                 }
             }
