@@ -71,7 +71,7 @@ Public Class ValtatiaAIService
         Try
             ' Mappings are loaded once here. A change to them takes effect only after the service
             ' restarts.
-            m_dtInterfaceMappings = clsDbInterfaceMappings.GetDataTable(New SqlParameter("@InterfaceID", 1))
+            m_dtInterfaceMappings = clsDbInterfaceMappings.GetDataTable(New SqlParameter("@InterfaceID", clsIntegration.AppInterface.BrivoRixToNetSuite))
             Dim strSQLDBNameBrivoRix As String = g_AppSettings.SQLDBNameBrivoRix
             Dim strSQLServerNameBrivoRix As String = g_AppSettings.SQLServerNameBrivoRix
             Dim blnSQLUseWindowAuthBrivoRix As Boolean = g_AppSettings.SQLUseWindowAuthBrivoRix
@@ -263,13 +263,13 @@ Public Class ValtatiaAIService
         If blnCanAdd Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strCustomerAdd)
-            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, 1, 0)
+            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, Integration.NotificationEventType.Insert, 0)
         End If
         Thread.Sleep(1000)
         If blnCanEdit Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strCustomerEdit)
-            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, 2, 0)
+            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, Integration.NotificationEventType.Update, 0)
         End If
 
     End Sub
@@ -364,13 +364,13 @@ Public Class ValtatiaAIService
         If blnCanAdd Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strSupplierAdd)
-            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, 1, 0)
+            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, Integration.NotificationEventType.Insert, 0)
         End If
 
         If blnCanEdit Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strSupplierEdit)
-            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, 2, 0)
+            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, Integration.NotificationEventType.Update, 0)
         End If
     End Sub
     Private Sub ProcessBrivoRixPurchaseOrder(ByVal guidRecordID As Guid, ByVal xmlDoc As XmlDocument, ByVal strDataKey As String, ByVal objEventType As clsIntegration.ObjectEventType, ByVal intRetried As Integer)

@@ -91,7 +91,7 @@ Public Class cls3rdPartyInterface
                     lstSqlParams.Add(New SqlClient.SqlParameter("@XmlData", xmlObjectData.OuterXml))
                     clsDbDataSyncs.Update(iRowId, lstSqlParams.ToArray())
                 Else
-                    clsDbDataSyncs.Insert(1, objNotificationEventType, eObjectDataType, strObjectDataKey, xmlObjectData.OuterXml, 0, False, False, DateTime.Now, Nothing, Nothing, Nothing)
+                    clsDbDataSyncs.Insert(clsIntegration.AppInterface.BrivoRixToNetSuite, objNotificationEventType, eObjectDataType, strObjectDataKey, xmlObjectData.OuterXml, 0, False, False, DateTime.Now, Nothing, Nothing, Nothing)
                 End If
 
                 bIsOK = True
