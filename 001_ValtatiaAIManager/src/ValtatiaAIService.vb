@@ -118,7 +118,7 @@ Public Class ValtatiaAIService
                     Dim intInterfaceID As clsIntegration.AppInterface = objRow("InterfaceID")
                     Dim intObjectEvent As clsIntegration.ObjectEventType = CType(objRow("ObjectEventType"), clsIntegration.ObjectEventType)
                     Dim intObjectDataType As clsIntegration.ObjectDataType = CType(objRow("ObjectDataType"), clsIntegration.ObjectDataType)
-                    Dim intNoOfRetried As Integer = Convert.ToInt32(clsMethods.ParseInteger(objRow("NoOfFailed")))
+                    Dim intNoOfRetried As Integer = clsMethods.ParseInteger(objRow("NoOfFailed"))
                     ' Appending "" turns a DBNull key into an empty string instead of throwing.
                     Dim strDataKey As String = objRow("ObjectDataKey") & ""
                     Dim strData As String = objRow("XmlData")

@@ -31,7 +31,7 @@ Public Class cls3rdPartyInterface
         ' is none, the status stays 0, so an invoice or purchase order update is not queued.
         Dim objXmlNode As XmlNode = xmlObjectData.DocumentElement.SelectSingleNode("//StatusID")
         If Not objXmlNode Is Nothing Then
-            iStatusID = Convert.ToInt32(clsMethods.ParseInteger(objXmlNode.InnerText))
+            iStatusID = clsMethods.ParseInteger(objXmlNode.InnerText)
         End If
 
         objXmlNode = xmlObjectData.DocumentElement.SelectSingleNode("//Name")

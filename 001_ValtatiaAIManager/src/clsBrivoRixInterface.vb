@@ -128,10 +128,10 @@ Public Class clsBrivoRixInterface
                 Try
                     Success = True
                     strErrorMessage = String.Empty
-                    EventType = Convert.ToInt32(clsMethods.ParseInteger(row("EventType")))
-                    SourceSystemObjectType = Convert.ToInt32(clsMethods.ParseInteger(row("SourceSystemObjectID")))
-                    SysObjKey = Convert.ToInt32(clsMethods.ParseInteger(row("SystemObjectKey")))
-                    MessageID = Convert.ToInt32(clsMethods.ParseInteger(row("MessageID")))
+                    EventType = clsMethods.ParseInteger(row("EventType"))
+                    SourceSystemObjectType = clsMethods.ParseInteger(row("SourceSystemObjectID"))
+                    SysObjKey = clsMethods.ParseInteger(row("SystemObjectKey"))
+                    MessageID = clsMethods.ParseInteger(row("MessageID"))
                     dataDoc = New XmlDocument
                     dataDoc.LoadXml(CStr(row("XML")))
                     ' The log name joins the first Name and Description, with " / " only when

@@ -43,7 +43,7 @@ Public Class frmConfiguration
 
         ' Rebuilt from the values just stored so g_strConnectionString matches this dialog's
         ' edits.
-        g_strConnectionString = CStr(clsMethods.BuildConnectionString(g_AppSettings.SQLUseWindowAuth, g_AppSettings.SQLServerName, g_AppSettings.SQLDBName, g_AppSettings.SQLConnectionTimeOut, g_AppSettings.SQLUserName, g_AppSettings.SQLUserPass))
+        g_strConnectionString = clsMethods.BuildConnectionString(g_AppSettings.SQLUseWindowAuth, g_AppSettings.SQLServerName, g_AppSettings.SQLDBName, g_AppSettings.SQLConnectionTimeOut, g_AppSettings.SQLUserName, g_AppSettings.SQLUserPass)
     End Sub
 
     Private Sub SetControlStatus()
