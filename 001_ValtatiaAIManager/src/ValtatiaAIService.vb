@@ -71,7 +71,7 @@ Public Class ValtatiaAIService
         Try
             ' Mappings are loaded once here. A change to them takes effect only after the service
             ' restarts.
-            m_dtInterfaceMappings = clsDbInterfaceMappings.GetDataTable(New SqlParameter("@InterfaceID", 1))
+            m_dtInterfaceMappings = clsDbInterfaceMappings.GetDataTable(New SqlParameter("@InterfaceID", clsIntegration.AppInterface.BrivoRixToNetSuite))
             Dim strSQLDBNameBrivoRix As String = g_AppSettings.SQLDBNameBrivoRix
             Dim strSQLServerNameBrivoRix As String = g_AppSettings.SQLServerNameBrivoRix
             Dim blnSQLUseWindowAuthBrivoRix As Boolean = g_AppSettings.SQLUseWindowAuthBrivoRix
@@ -118,7 +118,7 @@ Public Class ValtatiaAIService
                     Dim intInterfaceID As clsIntegration.AppInterface = objRow("InterfaceID")
                     Dim intObjectEvent As clsIntegration.ObjectEventType = CType(objRow("ObjectEventType"), clsIntegration.ObjectEventType)
                     Dim intObjectDataType As clsIntegration.ObjectDataType = CType(objRow("ObjectDataType"), clsIntegration.ObjectDataType)
-                    Dim intNoOfRetried As Integer = Convert.ToInt32(clsMethods.ParseInteger(objRow("NoOfFailed")))
+                    Dim intNoOfRetried As Integer = clsMethods.ParseInteger(objRow("NoOfFailed"))
                     ' Appending "" turns a DBNull key into an empty string instead of throwing.
                     Dim strDataKey As String = objRow("ObjectDataKey") & ""
                     Dim strData As String = objRow("XmlData")
@@ -263,13 +263,13 @@ Public Class ValtatiaAIService
         If blnCanAdd Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strCustomerAdd)
-            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, 1, 0)
+            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, Integration.NotificationEventType.Insert, 0)
         End If
         Thread.Sleep(1000)
         If blnCanEdit Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strCustomerEdit)
-            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, 2, 0)
+            objBrivoRix.ActionSystemObject("Customer", objXmlDoc, Integration.NotificationEventType.Update, 0)
         End If
 
     End Sub
@@ -364,13 +364,13 @@ Public Class ValtatiaAIService
         If blnCanAdd Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strSupplierAdd)
-            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, 1, 0)
+            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, Integration.NotificationEventType.Insert, 0)
         End If
 
         If blnCanEdit Then
             Dim objXmlDoc As New XmlDocument
             objXmlDoc.LoadXml(strSupplierEdit)
-            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, 2, 0)
+            objBrivoRix.ActionSystemObject("Supplier", objXmlDoc, Integration.NotificationEventType.Update, 0)
         End If
     End Sub
     Private Sub ProcessBrivoRixPurchaseOrder(ByVal guidRecordID As Guid, ByVal xmlDoc As XmlDocument, ByVal strDataKey As String, ByVal objEventType As clsIntegration.ObjectEventType, ByVal intRetried As Integer)
