@@ -378,14 +378,14 @@ Public Class ValtatiaAIService
         Dim strNSSupplierID As String = "-1"
         ' A missing SupplierID or OrderDate element throws out of this method. ProcessDataSync
         ' only logs it.
-        Dim intSupplierID As String = xmlDoc.DocumentElement.SelectSingleNode("//PurchaseOrder/SupplierID").InnerText
-        Dim dtSMSupplier As DataTable = clsDbSMSupplier.GetSupplierByID(intSupplierID)
+        Dim strSupplierID As String = xmlDoc.DocumentElement.SelectSingleNode("//PurchaseOrder/SupplierID").InnerText
+        Dim dtSMSupplier As DataTable = clsDbSMSupplier.GetSupplierByID(strSupplierID)
         If dtSMSupplier.Rows.Count > 0 Then
             strNSSupplierID = dtSMSupplier.Rows(0)("ExternalReference") & ""
             ' An empty ExternalReference counts as a failed attempt. DownloadSupplier is what
             ' fills this reference from NetSuite.
             If strNSSupplierID.Trim.Length = 0 Then
-                clsDbDataSyncLogs.Insert(guidRecordID, 0, "There is not External Reference for this supplier " & intSupplierID, Date.Now)
+                clsDbDataSyncLogs.Insert(guidRecordID, 0, "There is not External Reference for this supplier " & strSupplierID, Date.Now)
                 Dim listParams As New List(Of SqlParameter)
                 listParams.Add(New SqlParameter("@NoOfFailed", intRetried + 1))
                 listParams.Add(New SqlParameter("@IsFailed", True))

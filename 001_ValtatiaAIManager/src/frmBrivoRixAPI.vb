@@ -128,14 +128,13 @@ Public Class frmBrivoRixAPI
             Dim strDBName As String = Me.txtDatabase.Text.Trim
             Dim strDBUser As String = Me.txtUserName.Text.Trim
             Dim strDBPass As String = Me.txtPassword.Text.Trim
-            Dim intTimeOut As String = strConnectionTimeout
 
             ' The entered values are saved and persisted before the connection attempt, so they
             ' are kept whether or not the test succeeds.
             Me.SaveDatabaseTab()
             g_AppSettings.SaveSettings()
 
-            g_strConnectionStringBrivoRix = clsMethods.BuildConnectionString(Me.rdbUseWindowsAuth.Checked, strDBServer, strDBName, intTimeOut, strDBUser, strDBPass)
+            g_strConnectionStringBrivoRix = clsMethods.BuildConnectionString(Me.rdbUseWindowsAuth.Checked, strDBServer, strDBName, strConnectionTimeout, strDBUser, strDBPass)
             ' Using disposes the connection even when Open throws. Any exception produces the same
             ' generic failure message, and its detail is not shown.
             Using serverSource As New SqlConnection(g_strConnectionStringBrivoRix)

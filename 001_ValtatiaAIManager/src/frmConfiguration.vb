@@ -152,11 +152,9 @@ Public Class frmConfiguration
             Dim strDatabase As String = txtDatabase.Text.Trim
             Dim strUserName As String = txtUserName.Text.Trim
             Dim strPassword As String = txtPassword.Text.Trim
-            Dim strConnetionString As String = strConnectionTimeout
+            Dim strConnectionString As String = clsMethods.BuildConnectionString(rdbUseWindowsAuth.Checked, strServerName, strDatabase, strConnectionTimeout, strUserName, strPassword)
 
-            Dim strSQL As Object = clsMethods.BuildConnectionString(rdbUseWindowsAuth.Checked, strServerName, strDatabase, strConnetionString, strUserName, strPassword)
-
-            Using sqlConnection As New SqlClient.SqlConnection(CStr(strSQL))
+            Using sqlConnection As New SqlClient.SqlConnection(strConnectionString)
                 sqlConnection.Open()
                 MessageBox.Show("Database Connection Successful!", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
 

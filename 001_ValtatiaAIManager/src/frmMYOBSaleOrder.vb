@@ -138,15 +138,15 @@ Public Class frmMYOBSaleOrder
     Private Sub txtFilter_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFilter.KeyPress
         ' The filter is applied only when Enter is pressed.
         If e.KeyChar = ChrW(CInt(Keys.Enter)) Then
-            Dim strDummy As String
+            Dim strFilter As String
             Try
-                strDummy = Me.txtFilter.Text.Trim()
+                strFilter = Me.txtFilter.Text.Trim()
                 Dim band As UltraGridBand = Me.gvData.DisplayLayout.Bands(0)
                 ' Clearing first stops conditions from piling up, so only the latest text filters
                 ' the column.
                 band.ColumnFilters(m_strFilterColumnName).FilterConditions.Clear()
                 band.ColumnFilters(m_strFilterColumnName).FilterConditions.Add(
-                    FilterComparisionOperator.Contains, strDummy)
+                    FilterComparisionOperator.Contains, strFilter)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error")
             End Try
