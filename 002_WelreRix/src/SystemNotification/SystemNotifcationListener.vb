@@ -53,10 +53,10 @@ Namespace SystemNotification
         ''' of Start, and after that it is the SqlDependency callback thread.
         ''' </summary>
         Private Sub OnMessageReceived(ByVal mMessages As System.Xml.XmlDocument)
-            Dim [temp] As New MessageReceivedDelegate(AddressOf OnMessageReceived1)
+            Dim [temp] As New MessageReceivedDelegate(AddressOf RaiseMessageReceived)
             [temp].Invoke(mMessages)
         End Sub
-        Private Sub OnMessageReceived1(ByVal mMessages As System.Xml.XmlDocument)
+        Private Sub RaiseMessageReceived(ByVal mMessages As System.Xml.XmlDocument)
             RaiseEvent MessageReceived(mMessages)
         End Sub
 
