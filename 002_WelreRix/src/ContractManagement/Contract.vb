@@ -40,7 +40,6 @@ Namespace ContractManagement
                 xmlDoc.LoadXml(xmlString)
                 Dim ContractNode As System.Xml.XmlNode = xmlDoc.SelectSingleNode("/ContractObject/Contract/ContractID")
                 Dim LocationNode As System.Xml.XmlNode = xmlDoc.SelectSingleNode("/ContractObject/Contract/LocationID")
-                Dim tempdoc As New Xml.XmlDocument
                 ' ContractID text is trimmed and then converted, so " 42 " gives 42. Values above
                 ' the Int32 range throw OverflowException.
                 Dim oldLocationID As System.Xml.XmlNode = GetByID(CInt(Convert.ToInt64(ContractNode.InnerText.Trim))).SelectSingleNode("/ContractObject/Contract/LocationID")
@@ -68,7 +67,6 @@ Namespace ContractManagement
             Dim ContractNode As System.Xml.XmlNode = xmlDocument.SelectSingleNode("/ContractObject/Contract/ContractID")
             Dim LocationNode As System.Xml.XmlNode = xmlDocument.SelectSingleNode("/ContractObject/Contract/LocationID")
 
-            Dim tempdoc As New Xml.XmlDocument
             ' Stored values are read before validation, so an unknown ContractID fails before any
             ' write.
             Dim oldLocationID As System.Xml.XmlNode = GetByID(CInt(Convert.ToInt64(ContractNode.InnerText.Trim))).SelectSingleNode("/ContractObject/Contract/LocationID")
