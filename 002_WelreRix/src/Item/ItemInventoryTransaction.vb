@@ -167,8 +167,7 @@ Public Class ItemInventoryTransaction
 
         Dim myWriter As New StringWriter()
         ds.WriteXml(myWriter, XmlWriteMode.WriteSchema)
-        Dim tablename As String = myWriter.ToString()
-        xmlDoc.LoadXml(tablename)
+        xmlDoc.LoadXml(myWriter.ToString())
         Return xmlDoc
 
     End Function
