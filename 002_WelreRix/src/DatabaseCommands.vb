@@ -205,10 +205,10 @@ Public Class DatabaseCommands
         Dim bool As Boolean = True
         Dim query As String = CType(command.CommandText, String)
         Dim parameterName As String = "@where" & CStr(SQLCommand.Parameters.Count)
-        Dim stremp As Boolean = UCase(query).Contains("WHERE")
-        If stremp = False Then
+        Dim hasWhere As Boolean = UCase(query).Contains("WHERE")
+        If hasWhere = False Then
             query = query + " where " + paramname + " = " + parameterName
-        ElseIf (stremp = bool) Then
+        ElseIf (hasWhere = bool) Then
             query = query + " and " + paramname + " = " + parameterName
         End If
         SQLCommand.Parameters.AddWithValue(parameterName, WhereParameterValue(value))
