@@ -202,13 +202,12 @@ Public Class DatabaseCommands
 
     Public Sub Addparameters(ByVal command As SqlCommand, ByVal paramname As String, ByVal value As Object)
         REM this function created for where clause
-        Dim bool As Boolean = True
         Dim query As String = CType(command.CommandText, String)
         Dim parameterName As String = "@where" & CStr(SQLCommand.Parameters.Count)
         Dim hasWhere As Boolean = UCase(query).Contains("WHERE")
         If hasWhere = False Then
             query = query + " where " + paramname + " = " + parameterName
-        ElseIf (hasWhere = bool) Then
+        ElseIf (hasWhere = True) Then
             query = query + " and " + paramname + " = " + parameterName
         End If
         SQLCommand.Parameters.AddWithValue(parameterName, WhereParameterValue(value))
