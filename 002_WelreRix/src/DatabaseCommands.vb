@@ -60,7 +60,7 @@ Public Class DatabaseCommands
     Public Property DateValue() As String
         Get
             ' Only the date part is kept, as 'yyyy-MM-dd', so any time of day is dropped.
-            Return "'" & CStr(_dateValue.ToString("yyyy-MM-dd")) & "'"
+            Return "'" & _dateValue.ToString("yyyy-MM-dd") & "'"
         End Get
         Set(ByVal Value As String)
             ' CDate parses with the current culture, so the same string can give a different date
@@ -116,7 +116,7 @@ Public Class DatabaseCommands
                         .CommandText = strQuery
                         ' Timeout is in seconds: 1800 is 30 minutes.
                         .CommandTimeout = 1800
-                        SQLCommand = CType(mobjCommand, SqlCommand)
+                        SQLCommand = mobjCommand
                     End With
                 End If
             Catch ex As Exception
@@ -202,7 +202,7 @@ Public Class DatabaseCommands
 
     Public Sub Addparameters(ByVal command As SqlCommand, ByVal paramname As String, ByVal value As Object)
         REM this function created for where clause
-        Dim query As String = CType(command.CommandText, String)
+        Dim query As String = command.CommandText
         Dim parameterName As String = "@where" & CStr(SQLCommand.Parameters.Count)
         Dim hasWhere As Boolean = UCase(query).Contains("WHERE")
         If hasWhere = False Then
