@@ -8,6 +8,7 @@ using System.Data.SqlClient;
 using System.Globalization;
 using System.Linq;
 using System.Xml;
+using NotficationEventType = ACELibrary.SystemNotification.SystemNotifcationSettings.NotficationEventType;
 
 namespace ACELibrary.Base
 {
@@ -247,7 +248,7 @@ namespace ACELibrary.Base
                     inserted.Add(newKey);
                 }
                 tx.Commit();
-                foreach (var key in inserted) Notify(cn, 1, key);
+                foreach (var key in inserted) Notify(cn, NotficationEventType.Insert, key);
             }
             return newKey;
         }
@@ -291,7 +292,7 @@ namespace ACELibrary.Base
                     updated.Add(id);
                 }
                 tx.Commit();
-                foreach (var key in updated) Notify(cn, 2, key);
+                foreach (var key in updated) Notify(cn, NotficationEventType.Update, key);
             }
         }
 
@@ -306,7 +307,7 @@ namespace ACELibrary.Base
                     Db.Execute(cn, tx, "DELETE FROM [" + child.DbTable + "] WHERE [" + child.ForeignKey + "] = @p0", id);
                 Db.Execute(cn, tx, "DELETE FROM [" + DbTable + "] WHERE [" + KeyColumn + "] = @p0", id);
                 tx.Commit();
-                Notify(cn, 3, id, before);
+                Notify(cn, NotficationEventType.Delete, id, before);
             }
         }
 
@@ -351,14 +352,14 @@ namespace ACELibrary.Base
         }
 
         /// <summary>Adds a SystemNotificationMessage row when the ERP's settings enable this object and event.</summary>
-        protected void Notify(SqlConnection cn, int eventType, int key, DataSet record = null)
+        protected void Notify(SqlConnection cn, NotficationEventType eventType, int key, DataSet record = null)
         {
-            if (SystemObjectID == 0 || !NotificationEnabled(cn, SystemObjectID, eventType)) return;
+            if (SystemObjectID == 0 || !NotificationEnabled(cn, SystemObjectID, (int)eventType)) return;
             if (record == null) { record = Read(cn, null, key); record.Tables.Remove("MetaData"); }
             Db.Execute(cn, null,
                 "INSERT INTO [SystemNotificationMessage] ([SourceSystemObjectID], [SystemObjectKey], [EventType], [XML], [Processed], [Processing], [Failed], [CreatedOn], [CreatedBy]) " +
                 "VALUES (@p0, @p1, @p2, @p3, 0, 0, 0, @p4, @p5)",
-                SystemObjectID, key, eventType, record.GetXml(), DateTime.Now, UserName ?? "");
+                SystemObjectID, key, (int)eventType, record.GetXml(), DateTime.Now, UserName ?? "");
         }
 
         internal static bool NotificationEnabled(SqlConnection cn, int systemObjectID, int eventType)
