@@ -125,15 +125,15 @@ Public Class ServiceTests
                        End Function
             Dim order = Function(intStatus As Integer, strDesc As String) "<PurchaseOrderObject><PurchaseOrder><Name>PO-S2</Name><Description>" & strDesc & "</Description><StatusID>" & intStatus & "</StatusID></PurchaseOrder></PurchaseOrderObject>"
             ' Not approved: the message is closed, nothing is queued.
-            Assert.Equal("processed", post(37, order(1, "draft")))
+            Assert.Equal("processed", post(SystemObject.PurchaseOrder, order(1, "draft")))
             Assert.Null(Sync("PO-S2"))
-            Assert.Equal("processed", post(37, order(2, "first")))
+            Assert.Equal("processed", post(SystemObject.PurchaseOrder, order(2, "first")))
             Assert.Equal(clsIntegration.ObjectDataType.PurchaseOrder, CType(Sync("PO-S2")("ObjectDataType"), clsIntegration.ObjectDataType))
             ' A second one refreshes the pending row.
-            Assert.Equal("processed", post(37, order(2, "second")))
+            Assert.Equal("processed", post(SystemObject.PurchaseOrder, order(2, "second")))
             Assert.Contains("second", CStr(Sync("PO-S2")("XmlData")))
             ' A receipt without its Complete flag can't be judged: the message fails with the error.
-            Assert.StartsWith("failed: Object reference not set", post(53, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-S2</Name></PurchaseOrderReceipt></PurchaseOrderReceiptObject>"))
+            Assert.StartsWith("failed: Object reference not set", post(SystemObject.PurchaseOrderReceipt, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-S2</Name></PurchaseOrderReceipt></PurchaseOrderReceiptObject>"))
         Finally
             brivoRix.Stop()
         End Try
