@@ -423,7 +423,7 @@ sealed class Session
             var msg = _server.Broker.Receive(queue, timeout, () => attention = attention || _tds.DataAvailable);
             if (attention)
             {
-                var next = _tds.Read(); // the client cancelled the wait
+                _tds.Read(); // the client cancelled the wait
                 w.Done(0xFD, TdsWriter.DoneAttention, 0, 0);
                 return true;
             }

@@ -174,9 +174,8 @@ namespace Infragistics.Win.UltraWinTabControl
         internal void OnTabsChanged()
         {
             this.header.Controls.Clear();
-            foreach (UltraTab tab in this.tabs)
+            foreach (UltraTab t in this.tabs)
             {
-                UltraTab t = tab;
                 RadioButton b = new RadioButton { Appearance = System.Windows.Forms.Appearance.Button, Text = t.Text, AutoSize = true, Visible = t.Visible, Name = "tab" + (t.Key ?? t.Text) };
                 b.Click += delegate { this.SelectedTab = t; };
                 this.header.Controls.Add(b);

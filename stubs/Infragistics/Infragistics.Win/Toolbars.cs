@@ -214,10 +214,9 @@ namespace Infragistics.Win.UltraWinToolbars
                 foreach (RibbonGroup group in tab.Groups)
                 {
                     if (strip.Items.Count > 0) strip.Items.Add(new ToolStripSeparator());
-                    foreach (ToolBase instance in group.Tools)
+                    foreach (ToolBase tool in group.Tools)
                     {
-                        ToolBase tool = instance;
-                        if (this.tools.Exists(instance.Key)) instance.ShareWith(this.tools[instance.Key]);
+                        if (this.tools.Exists(tool.Key)) tool.ShareWith(this.tools[tool.Key]);
                         tool.ToolbarsManager = this;
                         SharedProps props = tool.SharedProps;
                         Appearance app = props.AppearancesLarge.Appearance ?? props.AppearancesSmall.Appearance;
