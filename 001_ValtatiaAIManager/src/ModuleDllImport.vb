@@ -28,11 +28,19 @@ Module ModuleDllImport
     ByVal lpFileName As String) As Integer
     End Function
 
-    <DllImport("kernel32")>
     Function GetPrivateProfileInt(
                                  ByVal lpAppName As String,
                                  ByVal lpKeyName As String,
                                  ByVal lpDefault As String,
+                                 ByVal lpFileName As String) As Integer
+        Return NativeGetPrivateProfileInt(lpAppName, lpKeyName, CInt(lpDefault), lpFileName)
+    End Function
+
+    <DllImport("kernel32", EntryPoint:="GetPrivateProfileInt")>
+    Private Function NativeGetPrivateProfileInt(
+                                 ByVal lpAppName As String,
+                                 ByVal lpKeyName As String,
+                                 ByVal nDefault As Integer,
                                  ByVal lpFileName As String) As Integer
     End Function
 #End Region
