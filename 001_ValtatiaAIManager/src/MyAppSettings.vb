@@ -125,9 +125,9 @@ Public Class clsSettings
 
 
     ''' <summary>
-    ''' All four SaveSettings overloads behave the same way. They create the folder if needed and
-    ''' truncate any existing file. Every exception is swallowed, so a caller cannot tell whether
-    ''' the save worked.
+    ''' All four SaveSettings overloads create the folder if needed and
+    ''' truncate any existing file. The default save passes errors on to its caller; the other
+    ''' overloads swallow every exception, so their callers cannot tell whether the save worked.
     ''' </summary>
     Public Sub SaveSettings()
         Try
@@ -146,6 +146,7 @@ Public Class clsSettings
                 fstrSettings.Close()
             End Using
         Catch
+            Throw
         End Try
     End Sub
 
@@ -221,7 +222,7 @@ Public Class clsSettings
                 fileSettings.Directory.Create()
             End If
             If fileSettings.Exists Then
-                Using fstrSettings As New FileStream(fileSettings.FullName, FileMode.Open)
+                Using fstrSettings As New FileStream(fileSettings.FullName, FileMode.Open, FileAccess.Read, FileShare.Read)
                     Dim xmlSerializer As System.Xml.Serialization.XmlSerializer = New System.Xml.Serialization.XmlSerializer(GetType(clsSettings))
                     LoadSettings = CType(xmlSerializer.Deserialize(fstrSettings), clsSettings)
                     fstrSettings.Close()
