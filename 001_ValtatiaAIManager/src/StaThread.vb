@@ -40,7 +40,7 @@ Public Class StaThread
     ''' </summary>
     Public Sub Run(aAction As Action)
         ' The action and the exception slot are shared. Calls must not overlap, must not come from
-        ' the worker thread itself, and must happen before Dispose, or the caller waits forever.
+        ' the worker thread itself, and must happen before Dispose, or the caller waits forever or fails.
         m_aAction = aAction
         m_areStartTask.Set()
         m_areTaskFinished.WaitOne()
@@ -89,6 +89,9 @@ Public Class StaThread
 
                     m_mreClose.Dispose()
                     m_mreClose = Nothing
+
+                    m_areStartTask.Dispose()
+                    m_areTaskFinished.Dispose()
                 End If
             End If
 
