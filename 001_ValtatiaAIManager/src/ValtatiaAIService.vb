@@ -1020,8 +1020,12 @@ Public Class ValtatiaAIService
 
     Protected Overrides Sub OnStop()
         Try
+            m_blnServiceIsStopping = True
             If m_Timer IsNot Nothing Then
                 m_Timer.Enabled = False
+            End If
+            If m_TimerDownloadCustomerSupplier IsNot Nothing Then
+                m_TimerDownloadCustomerSupplier.Enabled = False
             End If
             ' A failure to stop the BrivoRix interface is ignored so that the stop still completes
             ' and is logged.
@@ -1032,7 +1036,6 @@ Public Class ValtatiaAIService
 
                 End Try
             End If
-            m_blnServiceIsStopping = True
             m_Logging.WriteEvent("Valtatia - Accounting Interface Service has been stopped.", EventLogEntryType.Information)
         Catch ex As Exception
             m_Logging.WriteEvent(m_strLoggingIniName & "OnStop(). " & ex.Message, EventLogEntryType.Error)
@@ -1055,7 +1058,9 @@ Public Class ValtatiaAIService
             m_Logging.WriteEvent(m_strLoggingIniName & "m_Timer_Elapsed(). " & ex.Message, EventLogEntryType.Error)
         Finally
             ' Re-enabled in Finally so that a failing pass still schedules the next one.
-            m_Timer.Enabled = True
+            If Not m_blnServiceIsStopping Then
+                m_Timer.Enabled = True
+            End If
         End Try
     End Sub
     Private Sub m_TimerIniInterface_Elapsed(sender As Object, e As ElapsedEventArgs) Handles m_TimerIniInterface.Elapsed
@@ -1095,9 +1100,12 @@ Public Class ValtatiaAIService
             ' Twelve-hour format with the current culture's AM/PM designator. At 14:05 this gives
             ' "02:05 PM", so ScheduleTimeCustomerSupplier must be written in exactly that form.
             Dim strTimeNow As String = DateTime.Now.ToString("hh:mm tt")
-            ' The setting is parsed with the current culture. An empty or unreadable value throws
-            ' here, and the tick is only logged.
-            Dim dtmLastSyncCustomerSupplier As DateTime = Date.Parse(g_AppSettings.LastSyncedCustomerSupplier)
+            ' The setting is read in the same format it is saved in below. An empty or unreadable
+            ' value counts as never synced.
+            Dim dtmLastSyncCustomerSupplier As DateTime
+            If Not DateTime.TryParseExact(g_AppSettings.LastSyncedCustomerSupplier, "dd/MM/yyyy hh:mm:ss tt", System.Globalization.CultureInfo.CurrentCulture, System.Globalization.DateTimeStyles.None, dtmLastSyncCustomerSupplier) Then
+                dtmLastSyncCustomerSupplier = DateTime.MinValue
+            End If
             ' The download runs only on a tick whose clock reading, formatted "hh:mm tt", equals
             ' the scheduled time exactly, and only if the last sync was on another calendar day.
             ' The timer interval must be short enough for some tick to land inside the scheduled
@@ -1116,8 +1124,8 @@ Public Class ValtatiaAIService
                 End Try
                 ' This is written even when one or both downloads above failed, because each has
                 ' its own catch. A failed download is therefore not tried again until the next
-                ' day's scheduled minute. The value is saved day-first, which only parses back
-                ' correctly under a culture that reads dates day-first.
+                ' day's scheduled minute. The value is saved day-first, in the same format that is
+                ' read back above.
                 g_AppSettings.LastSyncedCustomerSupplier = DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt")
                 g_AppSettings.SaveSettings()
                 m_Logging.WriteEvent("Finished Downloading Customer and Suppliers Data ", EventLogEntryType.Information)
@@ -1125,7 +1133,9 @@ Public Class ValtatiaAIService
         Catch ex As Exception
             m_Logging.WriteEvent("m_TimerDownloadCustomerSupplier. Error: " & ex.Message, EventLogEntryType.Error)
         Finally
-            m_TimerDownloadCustomerSupplier.Enabled = True
+            If Not m_blnServiceIsStopping Then
+                m_TimerDownloadCustomerSupplier.Enabled = True
+            End If
         End Try
     End Sub
 End Class
