@@ -64,7 +64,7 @@ Public Class cls3rdPartyInterface
                     Dim objXmlNode1 As XmlNode = xmlObjectData.DocumentElement.SelectSingleNode("//Complete")
                     eObjectDataType = clsIntegration.ObjectDataType.PurchaseOrderReceipt
                     ' A receipt is queued only when Complete is exactly "1".
-                    If objXmlNode1.InnerText = "1" Then bProcess = True             ' Complete
+                    If Not objXmlNode1 Is Nothing AndAlso objXmlNode1.InnerText = "1" Then bProcess = True             ' Complete
             End Select
         End If
 

@@ -132,8 +132,9 @@ Public Class ServiceTests
             ' A second one refreshes the pending row.
             Assert.Equal("processed", post(SystemObject.PurchaseOrder, order(2, "second")))
             Assert.Contains("second", CStr(Sync("PO-S2")("XmlData")))
-            ' A receipt without its Complete flag can't be judged: the message fails with the error.
-            Assert.StartsWith("failed: Object reference not set", post(SystemObject.PurchaseOrderReceipt, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-S2</Name></PurchaseOrderReceipt></PurchaseOrderReceiptObject>"))
+            ' A receipt without its Complete flag is not complete: the message is closed, nothing is queued.
+            Assert.Equal("processed", post(SystemObject.PurchaseOrderReceipt, "<PurchaseOrderReceiptObject><PurchaseOrderReceipt><Name>GRN-S2</Name></PurchaseOrderReceipt></PurchaseOrderReceiptObject>"))
+            Assert.Null(Sync("GRN-S2"))
         Finally
             brivoRix.Stop()
         End Try
