@@ -662,11 +662,14 @@ Partial Friend NotInheritable Class clsDbCustomers
     ''' Rejects sort clauses that contain anything but column names, brackets, commas and sort directions
     ''' </summary>
     Private Shared Sub CheckOrderBy(ByVal strOrderBy As String)
-        ' Only word characters, whitespace, square brackets, commas and dots pass. So "[LastName]
-        ' DESC, [FirstName]" is accepted, while quotes, semicolons, parentheses and dashes are
-        ' rejected. This is the only check on text that is concatenated after ORDER BY. A value of
-        ' Nothing is not tested.
-        If strOrderBy IsNot Nothing AndAlso Not Regex.IsMatch(strOrderBy, "^[\w\s\[\],.]*$") Then
+        ' Only a comma separated list of column names (plain, bracketed or dotted), each with an
+        ' optional ASC or DESC, passes. So "[LastName]
+        ' DESC, [FirstName]" is accepted, while quotes, semicolons, parentheses, dashes and other
+        ' words are rejected. This is the only check on text that is concatenated after ORDER BY.
+        ' A value of Nothing is not tested.
+        Dim strName As String = "(?:\w+|\[[\w\s]*\])"
+        Dim strItem As String = strName & "(?:\s*\.\s*" & strName & ")*(?:\s*(?:ASC|DESC))?"
+        If strOrderBy IsNot Nothing AndAlso Not Regex.IsMatch(strOrderBy, "^\s*(?:" & strItem & "(?:\s*,\s*" & strItem & ")*)?\s*$", RegexOptions.IgnoreCase) Then
             Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
         End If
     End Sub
