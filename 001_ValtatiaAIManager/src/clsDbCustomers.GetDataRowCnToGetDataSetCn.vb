@@ -754,7 +754,7 @@ Partial Friend NotInheritable Class clsDbCustomers
 	''' </summary>
 	Private Shared Function SafeOrderBy(ByVal strOrderBy As String) As String
 
-		If String.IsNullOrEmpty(strOrderBy) Then Return strOrderBy
+		If String.IsNullOrEmpty(strOrderBy) Then Return "(SELECT NULL)"
 
 		' These names must stay in step with the SELECT lists in this class, because only these
 		' columns can be sorted on.
