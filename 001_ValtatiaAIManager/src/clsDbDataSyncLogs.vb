@@ -19,13 +19,16 @@ Friend NotInheritable Class clsDbDataSyncLogs
 	''' Rejects sort expressions that contain anything but column names, brackets, commas and sort directions
 	''' </summary>
 	Private Shared Function CheckOrderBy(ByVal strOrderBy As String) As String
-		' Only word characters, whitespace, square brackets, commas and dots are allowed. For
+		' Only a comma-separated list of column names (plain or in square brackets, optionally
+		' dotted), each optionally followed by ASC or DESC, is allowed. For
 		' example, "[DateCreated] DESC, [MessageType]" passes, while any quote, semicolon,
-		' parenthesis or dash makes it fail. An empty string passes. Nothing skips the check
+		' parenthesis, dash or other keyword makes it fail. An empty string passes. Nothing skips the check
 		' and comes back unchanged, so nothing follows ORDER BY and the server rejects the
 		' statement. Column names are not compared with the table; an unknown name fails on
 		' the server.
-		If strOrderBy IsNot Nothing AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(strOrderBy, "^[\w\s\[\],.]*$") Then
+		If strOrderBy IsNot Nothing AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(strOrderBy, _
+				"^\s*(?:(?:\[[\w\s]+\]|\w+)(?:\.(?:\[[\w\s]+\]|\w+))*(?:\s+(?:ASC|DESC))?(?:\s*,\s*(?:\[[\w\s]+\]|\w+)(?:\.(?:\[[\w\s]+\]|\w+))*(?:\s+(?:ASC|DESC))?)*)?\s*$", _
+				System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
 			' Every caller builds its SQL inside its own Try, so this exception reaches the
 			' caller wrapped once more in that method's ApplicationException.
 			Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
