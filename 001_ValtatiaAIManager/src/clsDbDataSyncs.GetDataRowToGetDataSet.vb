@@ -12,9 +12,10 @@ Partial Friend NotInheritable Class clsDbDataSyncs
     ''' </summary>
     Private Shared Function CheckDataSyncsOrderBy(ByVal strOrderBy As String) As String
 
-        ' Null or empty input is returned as given, without any check.
+        ' Null or empty input means no chosen order, so a constant expression is returned that
+        ' keeps the ORDER BY clause valid without sorting the rows.
         If String.IsNullOrEmpty(strOrderBy) Then
-            Return strOrderBy
+            Return "(SELECT NULL)"
         End If
 
         ' Each part may carry an optional DataSyncs prefix, optional brackets and an optional ASC
