@@ -55,7 +55,7 @@ Partial Friend NotInheritable Class clsDbDataSyncs
 			If strOrderBy IsNot Nothing AndAlso Not Regex.IsMatch(strOrderBy, "^[\w\s\[\],.]*$") Then
 				Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
 			End If
-			strSQL &= " ORDER BY " & strOrderBy
+			If Not String.IsNullOrEmpty(strOrderBy) Then strSQL &= " ORDER BY " & strOrderBy
 
 			Using scmDataSyncs As New SqlClient.SqlCommand(strSQL, scConnection, stTransaction)
 				' The caller's parameter objects are attached to this command. A SqlParameter can
@@ -181,7 +181,7 @@ Partial Friend NotInheritable Class clsDbDataSyncs
 			If strOrderBy IsNot Nothing AndAlso Not Regex.IsMatch(strOrderBy, "^[\w\s\[\],.]*$") Then
 				Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
 			End If
-			strSQL &= " ORDER BY " & strOrderBy
+			If Not String.IsNullOrEmpty(strOrderBy) Then strSQL &= " ORDER BY " & strOrderBy
 
 			Using scmDataSyncs As New SqlClient.SqlCommand(strSQL, scConnection, stTransaction)
 				scmDataSyncs.Parameters.AddRange(aspParams)
