@@ -4166,12 +4166,14 @@ Friend NotInheritable Class clsDbItems
 	''' Accepts only column names, brackets, commas, dots and sort keywords in an ORDER BY clause
 	''' </summary>
 	Private Shared Function CheckOrderBy(ByVal strOrderBy As String) As String
-		' The pattern admits only letters, digits, underscores, whitespace, square brackets,
-		' commas and dots. For example, "[ItemName] DESC, QtyOnHand" passes, while
-		' "LEN(ItemName)" is rejected for its parentheses. Because the pattern uses * rather
-		' than +, both Nothing and "" pass this check. The caller then sends a bare ORDER BY,
-		' which the server refuses.
-		If (strOrderBy IsNot Nothing) AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(strOrderBy, "^[\w\s\[\],\.]*$") Then
+		' The pattern admits only a comma-separated list of column names, each plain or in
+		' square brackets, optionally dotted, and optionally followed by ASC or DESC. For
+		' example, "[ItemName] DESC, QtyOnHand" passes, while "LEN(ItemName)" is rejected for
+		' its parentheses. Because the whole list is optional, both Nothing and "" pass this
+		' check. The caller then sends a bare ORDER BY, which the server refuses.
+		Dim strName As String = "(?:\[[\w\s]+\]|\w+)(?:\.(?:\[[\w\s]+\]|\w+))*"
+		Dim strTerm As String = "\s*" & strName & "(?:\s+(?:ASC|DESC))?\s*"
+		If (strOrderBy IsNot Nothing) AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(strOrderBy, "^(?:" & strTerm & "(?:," & strTerm & ")*)?$", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
 			' Every caller runs this inside its own Try, so this exception becomes the
 			' InnerException of that caller's wrapping ApplicationException.
 			Throw New ApplicationException("Invalid ORDER BY clause: " & strOrderBy)
