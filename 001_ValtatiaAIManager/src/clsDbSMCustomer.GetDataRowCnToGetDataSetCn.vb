@@ -221,7 +221,7 @@ Partial Friend NotInheritable Class clsDbSMCustomer
             ' Prepare the command text
             Dim strCommandText As String = "SELECT [CustomerID], [Name], [CustomerTypeID], " _
              & "[UpdatedOn], [UpdatedBy], [CreatedOn], [CreatedBy], [Version], [System], [ExternalReference], [CurrencyID], [TaxCodeID], [PaymentTermsID], [EDIFileFormat], [EDIReference], [EDIEMail], [EDISubjectHeaderSuffix] " _
-             & "FROM [Customer] ORDER BY " & strOrderBy
+             & "FROM [Customer]" & If(String.IsNullOrWhiteSpace(strOrderBy), "", " ORDER BY " & strOrderBy)
             ' Create the command in a Using block to clean up resources
             Using cmdSelect As New SqlCommand(strCommandText, scConnection)
                 ' Create the dataadapter to hold the command
