@@ -36,7 +36,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
                 ' the InnerException.
                 If Not spParam.ParameterName.StartsWith("@") Then Throw New ApplicationException("Parameter name missing leading '@'. Parameter: " & spParam.ParameterName)
                 ' Only String values get LIKE. A Nothing value is not a String, so it takes
-                ' the "=" branch, as do numbers, dates and DBNull.
+                ' the "=" branch, as do numbers and dates. DBNull is matched with IS NULL.
                 If TypeOf spParam.Value Is String Then
                     ' The column is the parameter name with '@' trimmed from both ends, so
                     ' "@CustomerReference" becomes "[CustomerReference] LIKE
@@ -45,6 +45,8 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
                     ' matches every value starting with "INV-". Any "%", "_" or "[" in the
                     ' value acts as a wildcard.
                     asWheres.Add("[" & spParam.ParameterName.Trim(New Char() {"@"c}) & "] LIKE " & spParam.ParameterName)
+                ElseIf spParam.Value Is DBNull.Value Then
+                    asWheres.Add("[" & spParam.ParameterName.Trim(New Char() {"@"c}) & "] IS NULL")
                 Else
                     asWheres.Add("[" & spParam.ParameterName.Trim(New Char() {"@"c}) & "] = " & spParam.ParameterName)
                 End If
