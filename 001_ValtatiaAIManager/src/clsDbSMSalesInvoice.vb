@@ -330,7 +330,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 		Try
 
 			' Create the SQL statement
-			strSQL = "INSERT INTO [SalesInvoice] " & _
+			strSQL = "SET IDENTITY_INSERT [SalesInvoice] ON; INSERT INTO [SalesInvoice] " & _
 				"([SalesInvoiceID], " & _
 				"[Name], " & _
 				"[Description], " & _
@@ -395,6 +395,7 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoice
 			Using objConnection As New SqlConnection(g_strConnectionStringBrivoRix)
 				' The Using closes this connection on every path, including failure of the insert.
 				objConnection.Open()
+				strSQL = strSQL & "; SET IDENTITY_INSERT [SalesInvoice] OFF"
 				Using objCommand As New SqlCommand(strSQL, objConnection)
 
 					' Populate the parameters
