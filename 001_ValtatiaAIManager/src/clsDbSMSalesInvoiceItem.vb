@@ -341,11 +341,13 @@ Partial Friend NotInheritable Class clsDbSMSalesInvoiceItem
         Try
             Dim strSQL As String     ' SQL statement
             ' Same statement as the other overload, with SalesInvoiceItemID added as the first
-            ' column and placeholder.
-            strSQL = "INSERT INTO [SalesInvoiceItem] " & _
+            ' column and placeholder, and identity insert switched on around it.
+            strSQL = "SET IDENTITY_INSERT [SalesInvoiceItem] ON; " & _
+              "INSERT INTO [SalesInvoiceItem] " & _
               "([SalesInvoiceItemID], [SalesInvoiceID], [SalesOrderItemID], [TransActionLineID], [LineTypeID], [Description], [ItemID], [Length], [Width], [Weight], [Area], [CustomerPartNumber], [DeliveryDate], [ItemLocationID], [CostCodeID], [InvoicedQuantity], [DeliveredInFull], [UnitID], [OriginalUnitPrice], [UnitPrice], [DiscountPercent], [OriginalDiscountValue], [DiscountValue], [TaxCodeID], [TaxPercent], [OriginalTaxValue], [TaxValue], [OriginalValue], [Value], [Notes], [LineNumber], [ContractID], [ContractInvoiceScheduleID], [ContractMarkPhaseLotID], [MarkID], [QSAnalysisCategoryID]) " & _
               "VALUES " & _
-              "(@SalesInvoiceItemID, @SalesInvoiceID, @SalesOrderItemID, @TransActionLineID, @LineTypeID, @Description, @ItemID, @Length, @Width, @Weight, @Area, @CustomerPartNumber, @DeliveryDate, @ItemLocationID, @CostCodeID, @InvoicedQuantity, @DeliveredInFull, @UnitID, @OriginalUnitPrice, @UnitPrice, @DiscountPercent, @OriginalDiscountValue, @DiscountValue, @TaxCodeID, @TaxPercent, @OriginalTaxValue, @TaxValue, @OriginalValue, @Value, @Notes, @LineNumber, @ContractID, @ContractInvoiceScheduleID, @ContractMarkPhaseLotID, @MarkID, @QSAnalysisCategoryID)"
+              "(@SalesInvoiceItemID, @SalesInvoiceID, @SalesOrderItemID, @TransActionLineID, @LineTypeID, @Description, @ItemID, @Length, @Width, @Weight, @Area, @CustomerPartNumber, @DeliveryDate, @ItemLocationID, @CostCodeID, @InvoicedQuantity, @DeliveredInFull, @UnitID, @OriginalUnitPrice, @UnitPrice, @DiscountPercent, @OriginalDiscountValue, @DiscountValue, @TaxCodeID, @TaxPercent, @OriginalTaxValue, @TaxValue, @OriginalValue, @Value, @Notes, @LineNumber, @ContractID, @ContractInvoiceScheduleID, @ContractMarkPhaseLotID, @MarkID, @QSAnalysisCategoryID); " & _
+              "SET IDENTITY_INSERT [SalesInvoiceItem] OFF"
 
             ' Insert record
             Using cnDb As SqlClient.SqlConnection = New SqlClient.SqlConnection(g_strConnectionStringBrivoRix)
