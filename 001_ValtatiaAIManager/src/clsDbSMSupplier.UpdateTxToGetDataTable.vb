@@ -675,13 +675,14 @@ Partial Friend NotInheritable Class clsDbSMSupplier
     Dim dtbRecords As clsDbSMSupplier.clsDtSMSupplier
 
     Try
-      ' Only word characters, square brackets, whitespace, commas and dots are accepted, so
-      ' "[Name] DESC, [SupplierID]" passes while text containing ';', '-', quotes or parentheses
-      ' is refused before any SQL is built. Nothing is turned into an empty string, which fails
-      ' the pattern because "+" needs at least one character, so a missing sort always throws.
+      ' Only a comma-separated list of column names, each optionally bracketed or dotted and
+      ' followed by ASC or DESC, is accepted, so "[Name] DESC, [SupplierID]" passes while text
+      ' containing ';', '-', quotes, parentheses or further words is refused before any SQL is
+      ' built. Nothing is turned into an empty string, which fails the pattern because at least
+      ' one column is required, so a missing sort always throws.
       ' That exception is raised inside the Try and comes back out wrapped with the GetDataTable
       ' prefix.
-      If Not Regex.IsMatch(If(strOrderBy, ""), "^[\w\[\]\s,\.]+$") Then
+      If Not Regex.IsMatch(If(strOrderBy, ""), "^\s*(?:\[[\w\s]+\]|\w+)(?:\.(?:\[[\w\s]+\]|\w+))*(?:\s+(?:ASC|DESC))?(?:\s*,\s*(?:\[[\w\s]+\]|\w+)(?:\.(?:\[[\w\s]+\]|\w+))*(?:\s+(?:ASC|DESC))?)*\s*$", RegexOptions.IgnoreCase) Then
         Throw New ApplicationException("Invalid sort expression: " & strOrderBy)
       End If
 
