@@ -113,7 +113,7 @@ Public Class clsNetSuite
             If sessionResponse.status.isSuccess Then
                 Exit While
             Else
-                strErrMsg = sessionResponse.status.statusDetail(0).ToString
+                strErrMsg = sessionResponse.status.statusDetail(0).message
                 If IsRetry(strErrMsg, retryNo) Then
                     retryNo += 1
                 Else
@@ -347,9 +347,9 @@ Public Class clsNetSuite
                         End If
                     Next
                     If objSearchResult.pageIndex < objSearchResult.totalPages Then
-                        ' Each follow-up page gets a newly signed token passport with its own
-                        ' nonce and timestamp.
-                        m_netSuiteService.tokenPassport = CreateTokenPassport()
+                        ' With token login, each follow-up page gets a newly signed token passport
+                        ' with its own nonce and timestamp.
+                        PrepareLoginPassport()
                         objSearchResult = SearchMoreWithID(objSearchResult.searchId, intPageIndex + 1)
                     End If
                 Next
@@ -418,9 +418,9 @@ Public Class clsNetSuite
                         End If
                     Next
                     If objSearchResult.pageIndex < objSearchResult.totalPages Then
-                        ' Each follow-up page gets a newly signed token passport with its own
-                        ' nonce and timestamp.
-                        m_netSuiteService.tokenPassport = CreateTokenPassport()
+                        ' With token login, each follow-up page gets a newly signed token passport
+                        ' with its own nonce and timestamp.
+                        PrepareLoginPassport()
                         objSearchResult = SearchMoreWithID(objSearchResult.searchId, intPageIndex + 1)
                     End If
                 Next
