@@ -26,8 +26,8 @@ Public Class frmConfiguration
 
     Private Sub SaveDatabaseTab()
         Dim strConnectionTimeout As String = txtConnectionTimeout.Text.Trim
-        ' Returning here keeps the old database settings and connection string, but the caller
-        ' still runs the other saves.
+        ' Returning here keeps the old database settings and connection string, and the caller
+        ' then stops without running the other saves.
         If strConnectionTimeout.Length = 0 Then
             MessageBox.Show("Please enter Connection Timeout!")
             txtConnectionTimeout.Focus()
@@ -113,6 +113,7 @@ Public Class frmConfiguration
             Select Case e.Tool.Key
                 Case "Save And Close"
                     SaveDatabaseTab()
+                    If txtConnectionTimeout.Text.Trim.Length = 0 Then Exit Select
                     SaveInterfaceTab()
                     SaveSynchronizationTab()
 
