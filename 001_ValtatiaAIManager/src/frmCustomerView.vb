@@ -135,6 +135,7 @@ Public Class frmCustomerView
                         trans.Rollback()
                     Catch ex2 As Exception
                     End Try
+                    Throw
                 End Try
 
                 sqlConnection.Close()
