@@ -146,6 +146,7 @@ Public Class frmItemView
                         objTran.Rollback()
                     Catch ex2 As Exception
                     End Try
+                    Throw
                 End Try
 
                 oCon.Close()
