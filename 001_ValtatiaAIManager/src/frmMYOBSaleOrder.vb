@@ -144,7 +144,7 @@ Public Class frmMYOBSaleOrder
                 Dim band As UltraGridBand = Me.gvData.DisplayLayout.Bands(0)
                 ' Clearing first stops conditions from piling up, so only the latest text filters
                 ' the column.
-                band.ColumnFilters(m_strFilterColumnName).FilterConditions.Clear()
+                band.ColumnFilters.ClearAllFilters()
                 band.ColumnFilters(m_strFilterColumnName).FilterConditions.Add(
                     FilterComparisionOperator.Contains, strFilter)
             Catch ex As Exception
