@@ -58,8 +58,11 @@ Public Class frmMyOBAdvAPI
         Next device
 
         ' In a drop-down list, Text only selects a matching item. A saved name that is not among
-        ' the found devices leaves nothing selected, and a later save then stores an empty name.
+        ' the found devices is added to the list, so it stays selected and a later save keeps it.
         cboScanner.Text = g_AppSettings.MyobAdvScannerOPOSName
+        If cboScanner.SelectedIndex < 0 AndAlso Not String.IsNullOrEmpty(g_AppSettings.MyobAdvScannerOPOSName) Then
+            cboScanner.SelectedIndex = cboScanner.Items.Add(g_AppSettings.MyobAdvScannerOPOSName)
+        End If
 
     End Sub
 
@@ -96,6 +99,7 @@ Public Class frmMyOBAdvAPI
     End Sub
 
     Private Sub btnMyOBAdvTestAPI_Click(sender As Object, e As EventArgs) Handles btnMyOBAdvTestAPI.Click
+        Dim cSOAP As MyOBElsaNo.DefaultSoapClient = Nothing
         Try
             lblPleaseWait.Visible = True
             ' Saving before the test makes the login use exactly what is on screen, and keeps
@@ -115,7 +119,7 @@ Public Class frmMyOBAdvAPI
             binding.Security.Mode = BasicHttpSecurityMode.Transport
             Dim cAddress As New EndpointAddress(g_AppSettings.MyobAdvWSEndpointURL)
 
-            Dim cSOAP As New MyOBElsaNo.DefaultSoapClient(binding, cAddress)
+            cSOAP = New MyOBElsaNo.DefaultSoapClient(binding, cAddress)
 
 
             cSOAP.Login(g_AppSettings.MyobAdvAPIUsername, g_AppSettings.MyobAdvAPIPass, g_AppSettings.MyobAdvCompanyName, g_AppSettings.MyobAdvBranchName, "")
@@ -125,6 +129,13 @@ Public Class frmMyOBAdvAPI
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error")
         Finally
+            If cSOAP IsNot Nothing Then
+                Try
+                    cSOAP.Close()
+                Catch
+                    cSOAP.Abort()
+                End Try
+            End If
             lblPleaseWait.Visible = False
         End Try
     End Sub
