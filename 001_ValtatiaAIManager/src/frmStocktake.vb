@@ -107,7 +107,7 @@ Public Class frmStocktake
                 Dim band As UltraWinGrid.UltraGridBand = gvData.DisplayLayout.Bands(0)
                 ' Clear first so each Enter leaves exactly one Contains condition instead of
                 ' piling them up.
-                band.ColumnFilters(m_strFilterColumnName).FilterConditions.Clear()
+                band.ColumnFilters.ClearAllFilters()
                 band.ColumnFilters(m_strFilterColumnName).FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Contains, strFilterValue)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error")
