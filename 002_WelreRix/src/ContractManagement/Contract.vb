@@ -32,7 +32,7 @@ Namespace ContractManagement
 
         ''' <summary>
         ''' If the XML does not parse, ContractID is missing or bad, or the stored contract cannot
-        ''' be read, the update is dropped silently.
+        ''' be read, the exception propagates to the caller.
         ''' </summary>
         Public Overrides Sub Update(ByVal xmlString As String)
             Dim xmlDoc As New Xml.XmlDocument
@@ -49,7 +49,7 @@ Namespace ContractManagement
                     LocationNode.InnerText = oldLocationID.InnerText
                 End If
             Catch ex As Exception
-                Return
+                Throw
             End Try
 
             Me.Update(xmlDoc)
@@ -58,7 +58,7 @@ Namespace ContractManagement
 
 
         ''' <summary>
-        ''' Unlike the string overload, conversion and lookup errors propagate to the caller here.
+        ''' As in the string overload, conversion and lookup errors propagate to the caller here.
         ''' </summary>
         Public Overrides Sub Update(ByVal xmlDocument As Xml.XmlDocument)
 
@@ -85,7 +85,7 @@ Namespace ContractManagement
         End Sub
 
         ''' <summary>
-        ''' The OnlyShowOpenContracts value is not read. Non-open contracts are always removed.
+        ''' When OnlyShowOpenContracts is True, non-open contracts are removed.
         ''' </summary>
         Public Overloads Function Search(ByVal BusinessObjectID As Integer, ByVal Name As String, ByVal OnlyShowOpenContracts As Boolean, Optional ByVal RowCount As Integer = 1000) As System.Xml.XmlDocument
             Dim xmlDocument As New Xml.XmlDocument
@@ -95,10 +95,10 @@ Namespace ContractManagement
             Dim DataSet As New DataSet
             DataSet.ReadXml(New Xml.XmlNodeReader(xmlDocument))
 
-            ' Each row whose Status is not 'Open' is removed. AcceptChanges then drops the deleted
+            ' When OnlyShowOpenContracts is True, each row whose Status is not 'Open' is removed. AcceptChanges then drops the deleted
             ' rows, so they are not written out.
             Dim tempSelection() As DataRow = DataSet.Tables(0).Select("[Status] <> 'Open'")
-            If tempSelection IsNot Nothing AndAlso tempSelection.Length > 0 Then
+            If OnlyShowOpenContracts AndAlso tempSelection IsNot Nothing AndAlso tempSelection.Length > 0 Then
                 For i As Int32 = 0 To tempSelection.Length - 1
                     tempSelection(i).Delete()
                 Next
