@@ -162,7 +162,7 @@ Public Class DatabaseCommands
                                     Throw ex
                                 End If
                             Else
-                                Dim str As String = ex.InnerException.ToString
+                                Throw ex
 
                             End If
                         End Try
@@ -172,14 +172,14 @@ Public Class DatabaseCommands
                 Case ResultType.DataExecute
                     If mConnectionType = ConnectionType.SQLConnection Then
                         Try
-                            objExecute = mobjCommand.ExecuteNonQuery
+                            objExecute = command.ExecuteNonQuery
                         Catch ex As Exception
                             If (TypeOf ex Is SqlException) Then
                                 If CType(ex, SqlException).Errors.Count > 0 Then
                                     ' Same single retry on deadlock (1205), and every other error
                                     ' is rethrown.
                                     If CType(ex, SqlException).Errors(0).Number = 1205 Then
-                                        objExecute = mobjCommand.ExecuteNonQuery
+                                        objExecute = command.ExecuteNonQuery
                                     Else
                                         Throw ex
                                     End If
