@@ -162,6 +162,9 @@ Public Class ItemInventoryTransaction
         Dim xmlDoc As New XmlDocument
         Dim ds As New DataSet
         ds = GetByIDDataset(BusinessObjectID)
+        If ds Is Nothing Then
+            Return Nothing
+        End If
 
         xmlDoc.LoadXml(GetByIDDataset(BusinessObjectID).GetXml)
 
