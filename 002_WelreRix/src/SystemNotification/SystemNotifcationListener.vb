@@ -31,6 +31,7 @@ Namespace SystemNotification
         ''' through.
         ''' </summary>
         Private mLastMessageID As Integer = -1
+        Private ReadOnly mSyncRoot As New Object()
 
         Private Sub RaiseEventOnUIThread(ByVal [theEvent] As [Delegate], ByVal args() As Object)
 
@@ -157,6 +158,7 @@ Namespace SystemNotification
         ''' before the fill, so that executing the command registers the subscription.
         ''' </summary>
         Private Sub GetData()
+            SyncLock mSyncRoot
 
             'Clear previous data.
             mDataToWatch.Clear()
@@ -178,6 +180,7 @@ Namespace SystemNotification
             End Using
 
             NotifyMessages()
+            End SyncLock
         End Sub
 
         Private Sub NotifyMessages()
