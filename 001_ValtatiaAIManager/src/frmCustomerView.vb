@@ -246,7 +246,7 @@ Public Class frmCustomerView
                 Dim objCurrentBand As UltraGridBand
                 objCurrentBand = gvData.DisplayLayout.Bands(0)
                 ' Clearing first keeps conditions from piling up across searches.
-                objCurrentBand.ColumnFilters(m_strFilterColumnName).FilterConditions.Clear()
+                objCurrentBand.ColumnFilters.ClearAllFilters()
                 objCurrentBand.ColumnFilters(m_strFilterColumnName).FilterConditions.Add(FilterComparisionOperator.Contains, strFilterFilterText)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error")

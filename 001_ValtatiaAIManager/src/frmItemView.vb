@@ -254,9 +254,9 @@ Public Class frmItemView
                 Dim strFilterValue As String = txtFilter.Text.Trim
                 Dim objBand As UltraGridBand = gvData.DisplayLayout.Bands(0)
 
-                ' Only the current column's conditions are cleared. A filter set earlier on
-                ' another column stays applied.
-                objBand.ColumnFilters(m_strFilterColumnName).FilterConditions.Clear()
+                ' Every column's conditions are cleared, so a filter set earlier on another
+                ' column does not stay applied.
+                objBand.ColumnFilters.ClearAllFilters()
                 objBand.ColumnFilters(m_strFilterColumnName).FilterConditions.Add(FilterComparisionOperator.Contains, strFilterValue)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Error")
