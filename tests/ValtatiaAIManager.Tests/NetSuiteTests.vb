@@ -32,13 +32,17 @@ Public Class NetSuiteStandIn
         Global.Valtatia.AI.Manager.My.MySettings.Default("Valtatia_AI_Manager_com_netsuite_webservices_NetSuiteService") = Url
     End Sub
 
-    ''' <summary>A client logged in by token, as the service and the forms make it.</summary>
-    Public Function NewClient(Optional strAccount As String = Account) As clsNetSuite
+    ''' <summary>A client logged in by token, or by email and password with the token settings left empty, as the service and the forms make it.</summary>
+    Public Function NewClient(Optional strAccount As String = Account, Optional blnPasswordLogin As Boolean = False) As clsNetSuite
         Dim config As New clsNetSuiteAPIConfiguration
         config.NSApiUrl = Url
-        config.NSUseTBA = True
+        config.NSUseTBA = Not blnPasswordLogin
         config.NSAccountID = strAccount
-        config.NSConsumerKey = "ck" : config.NSConsumerSecret = "cs" : config.NSTokenID = "tk" : config.NSTokenSecret = "ts"
+        If blnPasswordLogin Then
+            config.NSEmail = "sync@example.com" : config.NSPassword = "pw" : config.NSRoleID = "3"
+        Else
+            config.NSConsumerKey = "ck" : config.NSConsumerSecret = "cs" : config.NSTokenID = "tk" : config.NSTokenSecret = "ts"
+        End If
         Dim client As New clsNetSuite(config)
         client.SetServicePreferences(True, 5)
         Return client
@@ -118,6 +122,10 @@ Public Class NetSuiteTests
         Assert.Equal({"Customer 1", "Customer 3", "Customer 5"}, client.GetCustomerList("-1", "1").Select(Function(c) c.companyName))
         Assert.Equal(6, client.GetVendorList().Count)
         Assert.Equal({"Vendor 1", "Vendor 3", "Vendor 5"}, client.GetVendorList("1").Select(Function(v) v.companyName))
+        ' Under password login the second page goes with the password passport alone, no unsigned token passport.
+        Dim passwordClient = m_standIn.NewClient(blnPasswordLogin:=True)
+        Assert.Equal(6, passwordClient.GetCustomerList().Count)
+        Assert.Equal(6, passwordClient.GetVendorList().Count)
     End Sub
 
     <Fact>
