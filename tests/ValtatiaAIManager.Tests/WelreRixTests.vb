@@ -133,6 +133,17 @@ Public Class WelreRixTests
     End Sub
 
     <Fact>
+    Public Sub AContractSearchKeepsClosedContractsUnlessOnlyOpenOnesAreAskedAndAnUnknownOneIsNotUpdated()
+        Dim contracts As ContractManagement.Contract = CType([Shared].Factory.Create("Contract"), ContractManagement.Contract)
+        contracts.Insert("<ContractObject><Contract><Name>Wharf</Name><Status>Open</Status></Contract></ContractObject>")
+        contracts.Insert("<ContractObject><Contract><Name>Wharf</Name><Status>Closed</Status></Contract></ContractObject>")
+        Assert.Equal(2, contracts.Search(0, "Wharf", False).SelectNodes("/ContractObject/Contract").Count)
+        Assert.Equal("Open", Assert.Single(contracts.Search(0, "Wharf", True).SelectNodes("/ContractObject/Contract/Status").Cast(Of XmlNode)).InnerText)
+        ' An update for a contract that isn't there fails instead of passing unnoticed.
+        Assert.ThrowsAny(Of Exception)(Sub() contracts.Update("<ContractObject><Contract><ContractID>99999</ContractID><Name>Nowhere</Name><LocationID>1</LocationID></Contract></ContractObject>"))
+    End Sub
+
+    <Fact>
     Public Sub NotificationSettingsSwitchAnEventOnAndOff()
         Dim customer As Base.BaseIntegrationObject = [Shared].Factory.Create("Customer")
         Dim intID As Integer = customer.Insert("<CustomerObject><Customer><Name>Notified Pty</Name></Customer></CustomerObject>")
@@ -181,6 +192,10 @@ Public Class WelreRixTests
         Dim ds As DataSet = CType(commands.ExecuteCommand(commands.SQLCommand, DatabaseCommands.ResultType.DataSet), DataSet)
         Assert.Equal(1, ds.Tables(0).Rows.Count)
         Assert.Equal("Queried Pty", ds.Tables(0).Rows(0)("Name"))
+        ' A second command given with DataExecute is the one that runs.
+        Dim update As New SqlCommand("UPDATE [Supplier] SET [Name] = 'Requeried Pty' WHERE [Name] = 'Queried Pty'", commands.SQLCommand.Connection)
+        Assert.Equal(1, CInt(commands.ExecuteCommand(update, DatabaseCommands.ResultType.DataExecute)))
+        Assert.Equal(0, CType(commands.ExecuteCommand(commands.SQLCommand, DatabaseCommands.ResultType.DataSet), DataSet).Tables(0).Rows.Count)
     End Sub
 
     <Fact>
