@@ -244,6 +244,38 @@ Public Class ServiceTests
         m_fx.Service.DownloadSupplier()
         AssertDownloaded("Customer")
         AssertDownloaded("Supplier")
+
+        ' Started and stopped as mono-service does, with the download scheduled for this minute and no last sync in the
+        ' settings: the service's timer downloads, and once stopped it downloads no more.
+        ResetDownloadedRecords()
+        Dim settingsFile As New SettingsFileKept()
+        Dim svc As New ValtatiaAIService
+        Dim serviceManager = Sub(strCall As String, args() As Object) GetType(ValtatiaAIService).GetMethod(strCall, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(svc, args)
+        If Date.Now.Second > 35 Then Thread.Sleep((61 - Date.Now.Second) * 1000)
+        With g_AppSettings
+            .INTFUseBrivoRixNetSuite = True : .SyncServiceIntervalInSeconds = 1 : .ScheduleTimeCustomerSupplier = Date.Now.ToString("hh:mm tt") : .LastSyncedCustomerSupplier = ""
+        End With
+        Try
+            serviceManager("OnStart", {New String() {}})
+            Try
+                Dim dtUntil As Date = Date.Now.AddSeconds(20)
+                Do While g_AppSettings.LastSyncedCustomerSupplier = "" AndAlso Date.Now < dtUntil
+                    Thread.Sleep(100)
+                Loop
+                AssertDownloaded("Customer")
+                AssertDownloaded("Supplier")
+                Assert.StartsWith(Date.Now.ToString("dd/MM/yyyy"), g_AppSettings.LastSyncedCustomerSupplier)
+            Finally
+                serviceManager("OnStop", {})
+            End Try
+            Thread.Sleep(1500)
+            g_AppSettings.LastSyncedCustomerSupplier = ""
+            Thread.Sleep(3000)
+            Assert.Equal("", g_AppSettings.LastSyncedCustomerSupplier)
+        Finally
+            g_AppSettings.ScheduleTimeCustomerSupplier = "11:00 PM"
+            settingsFile.PutBack()
+        End Try
     End Sub
 
     Private Shared Sub ClickTool(ByVal frm As Form, ByVal strKey As String)
