@@ -52,6 +52,10 @@ Public Class MyobFormTests
             Assert.Equal("<Name>", frm.lblFind.Text)
             PressEnter(frm.txtFilter, "Company 1000")
             Assert.Equal(1, frm.gvData.Rows.Count)
+            ' Filtering another column drops the Name filter: every customer is in Fremantle.
+            ClickHeader(frm.gvData, "Suburb")
+            PressEnter(frm.txtFilter, "Fremantle")
+            Assert.Equal(1001, frm.gvData.Rows.Count)
         End Using
         Dim dt As DataTable = clsDbCustomers.GetCustomerList()
         Assert.Equal(0, dt.Select("CompanyName='Stale Pty'").Length)

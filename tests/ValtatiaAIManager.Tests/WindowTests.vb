@@ -57,6 +57,8 @@ Public Class WindowTests
         Dim settingsKept As clsSettings = g_AppSettings
         Dim strConnectionKept As String = g_strConnectionString
         g_AppSettings = clsSettings.LoadSettings()
+        Dim intInterval As Integer = g_AppSettings.SyncServiceIntervalInSeconds
+        Dim resultWithoutTimeout As DialogResult, intIntervalSaved As Integer
         Using answerer As New DialogAnswerer(), frm As frmMain = StartupForm()
             answerer.OnDialog = Sub(dlg)
                                     Dim config As frmConfiguration = DirectCast(dlg, frmConfiguration)
@@ -68,13 +70,22 @@ Public Class WindowTests
                                     config.txtDatabase.Text = "Elsewhere"
                                     config.btnTestDBConnection.PerformClick()
                                     config.txtServerName.Text = "127.0.0.1,14999"
+                                    ' Without a timeout, Save And Close warns and neither closes nor saves.
+                                    Dim strTimeout As String = config.txtConnectionTimeout.Text
+                                    config.txtConnectionTimeout.Text = ""
+                                    config.numSyncServiceInterval.Value = intInterval Mod 1000 + 1
+                                    ClickTool(config, "Save And Close")
+                                    resultWithoutTimeout = config.DialogResult
+                                    intIntervalSaved = clsSettings.LoadSettings().SyncServiceIntervalInSeconds
+                                    config.txtConnectionTimeout.Text = strTimeout
                                     ClickTool(config, "Save And Close")
                                 End Sub
             frm.Show()
             ClickTool(frm, "Database")
-            Assert.Equal(2, answerer.Texts.Count)
+            Assert.Equal(3, answerer.Texts.Count)
             Assert.Contains("Database Connection Successful!", answerer.Texts(0))
             Assert.Contains("Database Connection Failure!", answerer.Texts(1))
+            Assert.Contains("Please enter Connection Timeout!", answerer.Texts(2))
             Assert.Equal("Server Name: 127.0.0.1,14999", frm.tssServerName.Text)
             Assert.Equal("Database: Elsewhere", frm.tssDBName.Text)
             Assert.Contains("Initial Catalog=Elsewhere", g_strConnectionString)
@@ -83,5 +94,8 @@ Public Class WindowTests
         settingsFile.PutBack()
         g_AppSettings = settingsKept
         g_strConnectionString = strConnectionKept
+        ' Checked once the settings are put back, so a failure leaves them as they were.
+        Assert.NotEqual(DialogResult.OK, resultWithoutTimeout)
+        Assert.Equal(intInterval, intIntervalSaved)
     End Sub
 End Class
