@@ -120,7 +120,7 @@ Public Class frmItemView
                     Dim ItemName As String = objItem.Name
                     Dim ItemDesc As String = objItem.Description
 
-                    Dim isActive As Boolean = objItem.IsInventoried
+                    Dim isInventoried As Boolean = objItem.IsInventoried
 
                     Dim sellingPrice As Decimal = 0
 
@@ -131,7 +131,7 @@ Public Class frmItemView
 
                     Dim qty As Decimal = CDec(objItem.QuantityOnHand)
 
-                    clsDbItems.Insert(oCon, objTran, MyobUniqueId, ItemNumber, ItemName, ItemDesc, qty, sellingPrice, isActive)
+                    clsDbItems.Insert(oCon, objTran, MyobUniqueId, ItemNumber, ItemName, ItemDesc, qty, sellingPrice, isInventoried)
 
                     ' 100 / intTotalItems is floating-point division. For example, 250 items give
                     ' 0.4 per item, so the last index 249 reports 99.6, which becomes 100. The
