@@ -74,13 +74,18 @@ Public Class MyobAdvancedTests
 
     <Fact>
     Public Sub SaveKeepsWhatIsOnScreen()
+        ' The saved scanner is not plugged in now, and saving keeps it.
+        Dim strScannerKept As String = g_AppSettings.MyobAdvScannerOPOSName
+        g_AppSettings.MyobAdvScannerOPOSName = "Counter Scanner"
         Using answerer As New DialogAnswerer(), frm As New frmMyOBAdvAPI()
             frm.Show()
             frm.txtMyOBAdvBranchName.Text = " NT "
             frm.Controls.Find("Ribbon", True).OfType(Of System.Windows.Forms.ToolStrip)().First().Items("Save").PerformClick()
             Assert.StartsWith("Save Successfully!|", Assert.Single(answerer.Texts))
             Assert.Equal("NT", clsSettings.LoadSettings(clsSettings.SettingsFile).MyobAdvBranchName)
+            Assert.Equal("Counter Scanner", clsSettings.LoadSettings(clsSettings.SettingsFile).MyobAdvScannerOPOSName)
         End Using
+        g_AppSettings.MyobAdvScannerOPOSName = strScannerKept
     End Sub
 
     <Fact>
