@@ -24,14 +24,14 @@ Public Class frmConfiguration
         SetControlStatus()
     End Sub
 
-    Private Sub SaveDatabaseTab()
+    Private Function SaveDatabaseTab() As Boolean
         Dim strConnectionTimeout As String = txtConnectionTimeout.Text.Trim
-        ' Returning here keeps the old database settings and connection string, and the caller
-        ' then stops without running the other saves.
+        ' Returning False here keeps the old database settings and connection string, and the
+        ' caller then stops without running the other saves.
         If strConnectionTimeout.Length = 0 Then
             MessageBox.Show("Please enter Connection Timeout!")
             txtConnectionTimeout.Focus()
-            Exit Sub
+            Return False
         End If
 
         g_AppSettings.SQLServerName = txtServerName.Text.Trim
@@ -44,7 +44,8 @@ Public Class frmConfiguration
         ' Rebuilt from the values just stored so g_strConnectionString matches this dialog's
         ' edits.
         g_strConnectionString = clsMethods.BuildConnectionString(g_AppSettings.SQLUseWindowAuth, g_AppSettings.SQLServerName, g_AppSettings.SQLDBName, g_AppSettings.SQLConnectionTimeOut, g_AppSettings.SQLUserName, g_AppSettings.SQLUserPass)
-    End Sub
+        Return True
+    End Function
 
     Private Sub SetControlStatus()
         Dim blnEnabled As Boolean = rdbUseSQLAuth.Checked
@@ -112,8 +113,7 @@ Public Class frmConfiguration
             ' These keys must match the ButtonTool keys set in InitializeComponent.
             Select Case e.Tool.Key
                 Case "Save And Close"
-                    SaveDatabaseTab()
-                    If txtConnectionTimeout.Text.Trim.Length = 0 Then Exit Select
+                    If Not SaveDatabaseTab() Then Exit Select
                     SaveInterfaceTab()
                     SaveSynchronizationTab()
 
