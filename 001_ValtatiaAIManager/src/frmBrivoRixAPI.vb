@@ -28,7 +28,7 @@ Public Class frmBrivoRixAPI
         ' Only the time of day matters here. The stored "hh:mm tt" text is appended to today's
         ' date so that DateTime.Parse gets a full date and time. For example, "07:30 PM" shows as
         ' 07:30 PM in the picker.
-        Me.dtpScheduleAt.Value = DateTime.Parse(DateTime.Now.ToString("dd/MM/yyyy ") + g_AppSettings.ScheduleTimeCustomerSupplier)
+        Me.dtpScheduleAt.Value = DateTime.Parse(DateTime.Now.ToString("yyyy-MM-dd ") + g_AppSettings.ScheduleTimeCustomerSupplier)
 
         Me.txtAppUserName.Text = g_AppSettings.SMUserName
         Me.txtDefaultCurrencyID.Text = g_AppSettings.SMDefaultCurrencyID
@@ -266,6 +266,7 @@ Public Class frmBrivoRixAPI
             For i As Integer = 0 To customerCount - 1
                 If Me.bgwDownloadlCustomers.CancellationPending Then
                     e.Cancel = True
+                    Exit Sub
                 End If
 
                 Dim objCustomer As Customer = listCustomers(i)
@@ -454,6 +455,7 @@ Public Class frmBrivoRixAPI
             For i As Integer = 0 To supplierCount - 1
                 If Me.bgwDownloadSuppliers.CancellationPending Then
                     e.Cancel = True
+                    Exit Sub
                 End If
 
                 Dim supplier As Vendor = listSuppliers(i)

@@ -297,7 +297,16 @@ Public Class ServiceTests
         Dim settingsFile As New SettingsFileKept()
         ResetDownloadedRecords()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        Dim culture As Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
         Try
+            ' On a month-first machine the form shows today's date with the saved schedule time.
+            Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Using answerer As New DialogAnswerer(), frm As New frmBrivoRixAPI()
+                frm.Show()
+                Assert.Empty(answerer.Texts)
+                Assert.Equal(Date.Today, frm.dtpScheduleAt.Value.Date)
+            End Using
+            Thread.CurrentThread.CurrentCulture = culture
             Using tmrCloser As New Threading.Timer(AddressOf TryToCloseWaitForms, Nothing, 500, 500), answerer As New DialogAnswerer(), frm As New frmBrivoRixAPI()
                 frm.Show()
                 frm.btnTestDBConnection.PerformClick()
@@ -312,6 +321,7 @@ Public Class ServiceTests
             End Using
             Assert.Equal("Erp", clsSettings.LoadSettings().SQLDBNameBrivoRix)
         Finally
+            Thread.CurrentThread.CurrentCulture = culture
             settingsFile.PutBack()
         End Try
     End Sub
