@@ -292,6 +292,7 @@ CREATE TABLE [dbo].[SectionType] (
     [SectionTypeID] int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Name] nvarchar(255) NULL,
     [TaxCodeID] int NULL,
+    [NestingAndOrderingTypeID] int NULL,
     [SectionRollTypeID] int NULL,
     [WeightCalcTypeID] int NULL,
     [CreatedBy] nvarchar(255) NULL,

@@ -126,10 +126,11 @@ Public Class WelreRixTests
     End Sub
 
     <Fact>
-    Public Sub ContactNameIsBuiltFromFirstNameAndSurname()
+    Public Sub ContactNameIsBuiltFromFirstNameAndSurnameAndAnUnreadableUpdateThrows()
         Dim contact As Base.BaseIntegrationObject = [Shared].Factory.Create("Contact")
         Dim intID As Integer = contact.Insert("<ContactObject><Contact><FirstName> Ann </FirstName><Surname>Lee </Surname></Contact></ContactObject>")
         Assert.Equal("Ann, Lee", Text(contact.GetByID(intID), "/ContactObject/Contact/Name"))
+        Assert.Throws(Of XmlException)(Sub() contact.Update("<ContactObject><Contact>"))
     End Sub
 
     <Fact>

@@ -79,15 +79,14 @@ Namespace Contact
         End Function
 
         ''' <summary>
-        ''' Returns silently when the string does not parse, so the caller cannot tell that nothing
-        ''' was updated.
+        ''' Passes the parse error on when the string does not parse, so nothing is updated.
         ''' </summary>
         Public Overrides Sub Update(ByVal xmlString As String)
             Dim xmlDoc As New System.Xml.XmlDocument
             Try
                 xmlDoc.LoadXml(xmlString)
             Catch ex As Exception
-                Return
+                Throw
             End Try
 
             Me.Update(xmlDoc)

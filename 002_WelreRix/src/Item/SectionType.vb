@@ -17,7 +17,7 @@ Public Class SectionType
         Me.Relations.Add(rel)
 
         'GetSchemaDataSet boilerplate requirements- provide details of what constitutes a lookup column
-        Me.LookupColumns.Add(New LookupColumn("NESTINGANDORDERINGTYPE", "//SectionTypeObject/SectionType/TaxCodeID"))
+        Me.LookupColumns.Add(New LookupColumn("NESTINGANDORDERINGTYPE", "//SectionTypeObject/SectionType/NestingAndOrderingTypeID"))
         Me.LookupColumns.Add(New LookupColumn("SECTIONROLLTYPE", "//SectionTypeObject/SectionType/SectionRollTypeID"))
         Me.LookupColumns.Add(New LookupColumn("LINEARWEIGHTCALCTYPEWITHEACH", "//SectionTypeObject/SectionType/WeightCalcTypeID"))
 

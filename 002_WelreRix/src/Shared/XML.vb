@@ -22,6 +22,7 @@ Class XML
         xDoc.LoadXml(xmlString)
         xDoc.Schemas.Add("", Path.Combine(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location), xsdFileName))
         mvalidXML = True
+        mValidationErrors = ""
 
         ' With a handler attached, validation carries on past the first problem, so every message
         ' ends up in the one exception.
